@@ -1,0 +1,4 @@
+Partial Class frmMainGrid
+    Inherits System.Windows.Forms.Form
+
+End Class

@@ -1,0 +1,57 @@
+Partial Class frmScanPO
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents tbPO As System.Windows.Forms.TextBox
+    Friend WithEvents btnFind As System.Windows.Forms.Button
+    Friend WithEvents lvItems As ListViewEx
+    Friend WithEvents Label2 As System.Windows.Forms.Label
+    Friend WithEvents lblPOInfo1 As System.Windows.Forms.Label
+    Friend WithEvents lblPOInfo2 As System.Windows.Forms.Label
+    Friend WithEvents GroupBox1 As System.Windows.Forms.GroupBox
+    Friend WithEvents chSKU As System.Windows.Forms.ColumnHeader
+    Friend WithEvents chVendorSKU As System.Windows.Forms.ColumnHeader
+    Friend WithEvents chProductName As System.Windows.Forms.ColumnHeader
+    Friend WithEvents chQtyOrdered As System.Windows.Forms.ColumnHeader
+    Friend WithEvents chReceived As System.Windows.Forms.ColumnHeader
+    Friend WithEvents chToBeReceived As System.Windows.Forms.ColumnHeader
+    Friend WithEvents chLOC As System.Windows.Forms.ColumnHeader
+    Friend WithEvents btnMark As System.Windows.Forms.Button
+    Friend WithEvents tbSKU As System.Windows.Forms.TextBox
+    Friend WithEvents Label3 As System.Windows.Forms.Label
+    Friend WithEvents lblStatus As System.Windows.Forms.Label
+    Friend WithEvents btnSave As System.Windows.Forms.Button
+    Friend WithEvents toolTip As System.Windows.Forms.ToolTip
+    Friend WithEvents Timer1 As System.Windows.Forms.Timer
+    Friend WithEvents Label4 As System.Windows.Forms.Label
+    Friend WithEvents btnSetMultipleQty As System.Windows.Forms.Button
+    Friend WithEvents nudQty As System.Windows.Forms.NumericUpDown
+    Friend WithEvents btnRefPO As System.Windows.Forms.Button
+    Friend WithEvents chWarehouse As System.Windows.Forms.ColumnHeader
+    Friend WithEvents chSerials As System.Windows.Forms.ColumnHeader
+    Friend WithEvents btnAddMultipleSerials As System.Windows.Forms.Button
+    Friend WithEvents ContextMenuStrip1 As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents DeleteSerialsToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents AddSerialNumberToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem1 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents AddMultipleSerialNumbers As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem2 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ListSerialNumbersToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents EditSerialNumbersToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents chCrossDock As System.Windows.Forms.ColumnHeader
+    Friend WithEvents chQOH As System.Windows.Forms.ColumnHeader
+    Friend WithEvents t As System.Windows.Forms.Timer
+    Friend WithEvents btnAssignUPC As System.Windows.Forms.Button
+    Friend WithEvents btnClosePO As System.Windows.Forms.Button
+    Friend WithEvents btnPrintLabels As System.Windows.Forms.Button
+    Friend WithEvents PrintLabelsToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem3 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents CreatePicklistToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents btnPopQty As System.Windows.Forms.Button
+    Friend WithEvents cbCheckAll As System.Windows.Forms.CheckBox
+    Friend WithEvents CopySKUToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents llPO As LinkLabel
+    Friend WithEvents tbPONum As TextBox
+    Friend WithEvents Button1 As Button
+    Friend WithEvents pnlProgress As Panel
+End Class
