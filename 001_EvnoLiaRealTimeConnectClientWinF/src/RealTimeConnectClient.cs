@@ -1066,6 +1066,12 @@ namespace EvnoLia.RealTimeConnect.Client.WinForms
             {
                 await LogStatusAsync(string.Format(_TEXT_REQUESTED_FILES, filters.CorrelationId)).ConfigureAwait(false);
 
+                if (!string.IsNullOrEmpty(filters.MarkerId) && filters.MarkerId != _markerId)
+                {
+                    await LogStatusAsync(string.Format(_TEXT_REQUESTED_FILES_MARKER_ERROR, filters.MarkerId)).ConfigureAwait(false);
+                    return;
+                }
+
                 if (FilesRequested != null)
                 {
                     await FilesRequested(filters).ConfigureAwait(false);
@@ -1104,8 +1110,12 @@ namespace EvnoLia.RealTimeConnect.Client.WinForms
         //Create Sender SignalR Hub   ----------------------------------------------------------------------------
         private ISenderHubClient CreateSenderHub() 
         {
-            // The hub lives at /hubs/sender on the RTC host and is always reached over https.
-            var hubUri = new Uri("https://rtc.example".WithRoute("/hubs/sender")).WithScheme("https");
+            // The hub lives at Constants.ROUTE on the RTC host, reached over Constants.SCHEME, unless
+            // the ServerURL setting names another server, e.g. http://127.0.0.1:5000 on this machine.
+            var serverUrl = _settings.GetString(Setting.ServerURL);
+            var hubUri = string.IsNullOrEmpty(serverUrl)
+                ? new Uri(Constants.URL.WithRoute(Constants.ROUTE)).WithScheme(Constants.SCHEME)
+                : new Uri(serverUrl.WithRoute(Constants.ROUTE));
             // Team, web service URL, user and password are read at this point. Changing the
             // TeamName, WebServiceURL or UserName properties later does not reach an existing hub.
             var hub = new SenderHubClient(
