@@ -21,7 +21,7 @@ namespace RealTimeConnect.Tests
     /// </summary>
     public sealed class HubHost : IDisposable
     {
-        readonly Process _process;
+        Process _process;
         readonly HttpClient _http;
         public string Url { get; }
 
@@ -33,6 +33,12 @@ namespace RealTimeConnect.Tests
             listener.Stop();
             Url = "http://127.0.0.1:" + port;
 
+            _http = new HttpClient { BaseAddress = new Uri(Url) };
+            Start();
+        }
+
+        void Start()
+        {
             var root = AppDomain.CurrentDomain.BaseDirectory;
             while (!File.Exists(Path.Combine(root, "All.slnx")))
                 root = Path.GetDirectoryName(root.TrimEnd('/', '\\'));
@@ -48,8 +54,23 @@ namespace RealTimeConnect.Tests
             _process.ErrorDataReceived += (s, e) => { };
             _process.BeginOutputReadLine();
             _process.BeginErrorReadLine();
-            _http = new HttpClient { BaseAddress = new Uri(Url) };
             Wait.Until(() => { try { return _http.GetAsync("/admin/installations").Result.IsSuccessStatusCode; } catch { return false; } }, 30);
+        }
+
+        void Stop()
+        {
+            try { _process.Kill(); } catch (InvalidOperationException) { }
+            _process.WaitForExit(10000);
+            _process.Dispose();
+        }
+
+        /// <summary>
+        /// The hub goes away and comes back on the same address, with nothing kept.
+        /// </summary>
+        public void Restart()
+        {
+            Stop();
+            Start();
         }
 
         public JsonElement Post(string path, string json = null, string contentType = "application/json")
@@ -80,10 +101,8 @@ namespace RealTimeConnect.Tests
 
         public void Dispose()
         {
+            Stop();
             _http.Dispose();
-            try { _process.Kill(); } catch (InvalidOperationException) { }
-            _process.WaitForExit(10000);
-            _process.Dispose();
         }
     }
 

@@ -39,15 +39,35 @@ namespace RealTimeConnect.Tests
         }
 
         [Fact]
-        public void Connect_RegistersTheInstallationAndUploadsItsSettings()
+        public void HubGoesAway_ClientReconnectsAndRegistersAgain()
         {
+            Hub.Restart();
+            Wait.Until(() => _host.Logged("Reconnecting to RTC Server"));
+            // The policy's first delay is ten seconds.
+            Wait.Until(() => Hub.Received("RegisterInstallation").Any(), 40);
             Assert.Equal(HubConnectionState.Connected, _host.Client.ConnectionState);
+            Wait.Until(() => _host.Logged("Reconnected to RTC Server with ConnectionID"));
+        }
+
+        [Fact]
+        public async Task ConnectAndDisconnect()
+        {
+            Hub.Post("/admin/receivers/join?name=Carol");
+            var client = _host.CreateClient(_host.OnUi(() => new MenuStrip()));
+            await client.ConnectAsync();
+
+            Assert.Equal(HubConnectionState.Connected, client.ConnectionState);
             var installation = Hub.Received("RegisterInstallation").Last();
             Assert.Equal(RealTimeConnectClient.GetHubMarker(InstallationProduct.Receivebridge.ToString()), installation.GetProperty("markerId").GetString());
             Assert.Equal("Dock A", installation.GetProperty("locationStation").GetProperty("locationName").GetString());
             Assert.Equal(3, installation.GetProperty("warehouseId").GetInt32());
             Assert.Equal("Zebra", Hub.Received("StoreSettings").Last().GetProperty("Printer").GetString());
-            Assert.True(_host.Logged("Active announcements received."));
+            Assert.True(_host.Logged("Subscribed receiver: Carol"));
+
+            await client.DisconnectAsync();
+
+            Assert.Equal(HubConnectionState.Disconnected, client.ConnectionState);
+            Hub.WaitReceived("Disconnected", d => d.ValueKind == JsonValueKind.Null);
         }
 
         [Fact]

@@ -55,10 +55,7 @@ namespace RealTimeConnect.Tests
                 MainForm.Controls.Add(MenuStrip1);
                 MainForm.Load += (s, e) =>
                 {
-                    Client = new RealTimeConnectClient(InstallationProduct.Receivebridge, "1.0.0",
-                        TEAM, "http://127.0.0.1/ws", "alice", "secret",
-                        PnlMain, MenuStrip1, 3, 7, "Dock A", 2, "Station 2");
-                    Attach(Client);
+                    Client = CreateClient(MenuStrip1);
                     ready.Set();
                 };
                 Application.Run(MainForm);
@@ -67,6 +64,21 @@ namespace RealTimeConnect.Tests
             _uiThread.Start();
             ready.Wait();
             Client.ConnectAsync().Wait();
+        }
+
+        /// <summary>
+        /// On the UI thread, with the arguments frmMainGrid.2.vb passes. Each client puts its bell
+        /// on the menu strip in place of an earlier one, so a second client gets a strip of its own.
+        /// </summary>
+        public RealTimeConnectClient CreateClient(MenuStrip menuStrip)
+        {
+            if (MainForm.InvokeRequired)
+                return OnUi(() => CreateClient(menuStrip));
+            var client = new RealTimeConnectClient(InstallationProduct.Receivebridge, "1.0.0",
+                TEAM, "http://127.0.0.1/ws", "alice", "secret",
+                PnlMain, menuStrip, 3, 7, "Dock A", 2, "Station 2");
+            Attach(client);
+            return client;
         }
 
         public static void SetConfigHome(string path) => Environment.SetEnvironmentVariable("XDG_CONFIG_HOME", path);
