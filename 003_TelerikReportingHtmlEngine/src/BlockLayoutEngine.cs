@@ -233,13 +233,13 @@ namespace Telerik.Reporting.HtmlEngine
                 switch (childNode.Display)
                 {
                     case Display.Block:
-                    case Display.Line:
+                    case Display.ListItem:
                         LayoutChildNode(g, zoom, childNode);
                         break;
 
-                    case Display.List:
+                    case Display.Inline:
                         NodeLayoutEngine childEngine = NodeLayoutEngine.Create(childNode, this);
-                        // List nodes are laid out with zero width and zero height limit, and their
+                        // Inline nodes are laid out with zero width and zero height limit, and their
                         // element is not added to this block here.
                         childEngine.Layout(g, zoom, 0, 0);
                         break;

@@ -1,5 +1,6 @@
 using System.Drawing;
 using Telerik.Reporting.Drawing;
+using Font = System.Drawing.Font;
 using System;
 
 namespace Telerik.Reporting.HtmlEngine

@@ -6,6 +6,7 @@ using System.Drawing.Drawing2D;
 using System.Diagnostics.CodeAnalysis;
 
 using Telerik.Reporting.Drawing;
+using Font = System.Drawing.Font;
 
 namespace Telerik.Reporting.HtmlEngine
 {
