@@ -1,6 +1,7 @@
 using System;
 using System.Drawing;
 using Telerik.Reporting.Processing;
+using Telerik.Reporting.HtmlEngine;
 
 namespace Telerik.Reporting.ImageRendering
 {

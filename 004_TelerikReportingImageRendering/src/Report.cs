@@ -129,7 +129,7 @@ namespace Telerik.Reporting.ImageRendering
                 foreach (var processingElement in report.ChildElements)
                 {
                     // Page sections are not stacked with the body sections.
-                    if (processingElement is PageSection)
+                    if (processingElement is Processing.PageSection)
                     {
                         continue;
                     }

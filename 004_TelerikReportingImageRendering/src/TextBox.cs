@@ -3,6 +3,8 @@ using System.Diagnostics;
 using Telerik.Reporting.Drawing;
 using Telerik.Reporting.ImageRendering.Borders;
 using Telerik.Reporting.Processing;
+using Telerik.Reporting.HtmlEngine;
+using Font = System.Drawing.Font;
 
 namespace Telerik.Reporting.ImageRendering
 {

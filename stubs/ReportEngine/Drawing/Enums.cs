@@ -39,3 +39,24 @@ namespace Telerik.Reporting.Drawing
         Bottom
     }
 }
+
+namespace Telerik.Reporting.Drawing
+{
+    public enum LineStyle
+    {
+        Solid,
+        Dashed,
+        Dotted
+    }
+
+    public enum ImageSizeMode
+    {
+        AutoSize,
+        CenterImage,
+        Clip,
+        StretchImage,
+        ZoomImage,
+        ScaleProportional = ZoomImage,
+        Fit = StretchImage
+    }
+}

@@ -20,6 +20,7 @@ namespace Telerik.Reporting.Drawing
             this.BorderColor = new BorderColor();
             this.BackgroundImage = new BackgroundStyle();
             this.BackgroundColor = Color.Empty;
+            this.LineWidth = Unit.Point(1);
         }
 
         public Style Parent { get; set; }
@@ -37,6 +38,10 @@ namespace Telerik.Reporting.Drawing
         public BackgroundStyle BackgroundImage { get; private set; }
 
         public Color BackgroundColor { get; set; }
+
+        public LineStyle LineStyle { get; set; }
+
+        public Unit LineWidth { get; set; }
 
         public Color Color
         {

@@ -78,7 +78,7 @@ namespace Telerik.Reporting.Drawing
             return this.value * MmPerUnit(this.type);
         }
 
-        public float ToPoints()
+        internal float ToPoints()
         {
             return this.ToMm() * 72 / 25.4f;
         }
