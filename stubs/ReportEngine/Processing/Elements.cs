@@ -126,6 +126,21 @@ namespace Telerik.Reporting.Processing
         }
 
         /// <summary>
+        /// Adds a section below the ones added before, as wide as this element; this element and
+        /// the groups and report that hold it grow by its height.
+        /// </summary>
+        protected T Stack<T>(T section, float height) where T : ProcessingElement
+        {
+            float top = this.Measurements.Height;
+            for (ProcessingElement e = this; e is Report || e is Group; e = e.Parent)
+            {
+                e.Measurements.Height += height;
+            }
+
+            return this.Add(section, 0, top, this.Measurements.Width, height);
+        }
+
+        /// <summary>
         /// Called once the item has its place and size.
         /// </summary>
         protected virtual void OnPlaced()
@@ -204,26 +219,27 @@ namespace Telerik.Reporting.Processing
         public PageSection PageFooter { get; private set; }
 
         /// <summary>
-        /// Adds a section below the ones added before, as wide as the report; a page header or
-        /// footer is also kept as such.
+        /// Adds a section below the ones added before, as wide as the report. A page header or
+        /// footer is kept as such instead.
         /// </summary>
         public T AddSection<T>(T section, float height) where T : ProcessingElement
         {
             var pageSection = section as PageSection;
-            if (pageSection != null)
+            if (pageSection == null)
             {
-                if (pageSection.IsHeader)
-                {
-                    this.PageHeader = pageSection;
-                }
-                else
-                {
-                    this.PageFooter = pageSection;
-                }
+                return this.Stack(section, height);
             }
 
-            this.Measurements.Height += height;
-            return this.Add(section, 0, this.Measurements.Height - height, this.Measurements.Width, height);
+            if (pageSection.IsHeader)
+            {
+                this.PageHeader = pageSection;
+            }
+            else
+            {
+                this.PageFooter = pageSection;
+            }
+
+            return this.Add(section, 0, 0, this.Measurements.Width, height);
         }
     }
 
@@ -275,6 +291,9 @@ namespace Telerik.Reporting.Processing
 
         public GroupKeepTogether GroupKeepTogether { get; set; }
 
+        /// <summary>
+        /// Adds the header first, then details or inner groups, then the footer.
+        /// </summary>
         public T AddSection<T>(T section, float height) where T : ProcessingElement
         {
             var groupSection = section as GroupSection;
@@ -290,13 +309,7 @@ namespace Telerik.Reporting.Processing
                 }
             }
 
-            this.Measurements.Height += height;
-            return this.Add(section, 0, this.Measurements.Height - height, this.Measurements.Width, height);
-        }
-
-        protected override void OnPlaced()
-        {
-            this.Measurements.Height = 0;
+            return this.Stack(section, height);
         }
     }
 
