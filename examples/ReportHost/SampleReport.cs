@@ -45,11 +45,12 @@ namespace ReportHost
             pageNumber.Style.TextAlign = HorizontalAlign.Right;
 
             ReportSection summary = report.AddSection(new ReportSection(), 75);
-            TextBox intro = summary.Add(new TextBox("Summary of the orders received this week, with every order line listed below."), 0, 0, 110, 12);
+            var intro = new TextBox("Summary of the orders received this week, with every order line listed below.");
             intro.BookmarkId = "summary";
             intro.Style.BackgroundColor = Color.FromArgb(235, 242, 250);
             intro.Style.Padding.Left = intro.Style.Padding.Top = Unit.Point(3);
             SetBorder(intro.Style, BorderType.Solid, Color.SteelBlue);
+            summary.Add(intro, 0, 0, 110, 12);
             summary.Add(new HtmlTextBox(
                 "<p>Orders are <b>shipped</b> within <i>two days</i> &mdash; prices in &euro;.</p>" +
                 "<ul><li>Express delivery</li><li style=\"color: green\">Free returns</li></ul>"), 0, 15, 110, 30);
@@ -71,11 +72,12 @@ namespace ReportHost
                 {
                     string text = row == 0 ? headings[column] : CellText(row, column);
                     TableCell cell = table[row, column];
-                    TextBox box = cell.Add(new TextBox(text), 0, 0, table.Columns[column].Width, 7);
+                    var box = new TextBox(text);
                     box.Style.Padding.Left = Unit.Point(2);
                     box.Style.VerticalAlign = VerticalAlign.Middle;
                     box.Style.Font.Bold = row == 0;
                     box.Style.BackgroundColor = row == 0 ? Color.LightSteelBlue : Color.Empty;
+                    cell.Add(box, 0, 0, table.Columns[column].Width, 7);
                     SetBorder(cell.Style, BorderType.Solid, Color.Gray);
                 }
             }

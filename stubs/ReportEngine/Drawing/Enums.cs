@@ -38,10 +38,7 @@ namespace Telerik.Reporting.Drawing
         Middle,
         Bottom
     }
-}
 
-namespace Telerik.Reporting.Drawing
-{
     public enum LineStyle
     {
         Solid,
