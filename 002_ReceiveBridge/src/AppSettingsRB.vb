@@ -184,7 +184,7 @@ Public Class AppSettingsRB
             Dim result As New List(Of SavedCredentials)
             If val.Length > 0 Then
                 Dim listOfStrings As String() = val.Split("|".ToCharArray(), StringSplitOptions.RemoveEmptyEntries)
-                For Each str In listOfStrings
+                For Each str As String In listOfStrings
                     Dim saveThis As New SavedCredentials()
                     Dim strs = str.Split("~".ToCharArray(), StringSplitOptions.RemoveEmptyEntries)
                     saveThis.WebService = strs(0)
@@ -439,7 +439,7 @@ Public Class AppSettingsRB
             End If
             Dim lst As New List(Of String)
             Dim strs() = val.Split("|".ToCharArray(), StringSplitOptions.RemoveEmptyEntries)
-            For Each str In strs
+            For Each str As String In strs
                 lst.Add(str)
             Next
             Return lst

@@ -36,7 +36,7 @@ End Class
 ''' <summary>
 ''' Wraps a Warehouse so the combo box shows its Name through ToString.
 ''' </summary>
-Public Class ComboBoxItem
+Partial Public Class ComboBoxItem
 
     Public WH As Warehouse
     Public Sub New(ByVal w As Warehouse)
@@ -44,6 +44,6 @@ Public Class ComboBoxItem
     End Sub
 
     Public Overrides Function ToString() As String
-        Return WH.Name
+        Return If(WH IsNot Nothing, WH.Name, Text)
     End Function
 End Class

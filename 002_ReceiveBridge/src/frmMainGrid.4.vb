@@ -87,6 +87,7 @@ Partial Public Class frmMainGrid
             ModePO.Enabled = enabled
             ModeRMA.Enabled = enabled
         End If
+        ModePOReceived.Enabled = enabled
         grdMain.Enabled = enabled
         grdRMA.Enabled = enabled
         grdReceived.Enabled = enabled
