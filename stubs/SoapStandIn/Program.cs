@@ -31,6 +31,7 @@ app.MapPost("/{**path}", async (HttpContext ctx) =>
         var envelope = await XDocument.LoadAsync(ctx.Request.Body, LoadOptions.None, ctx.RequestAborted);
         var call = new SoapCall(envelope, store, $"{ctx.Request.Scheme}://{ctx.Request.Host}");
         op = call.Operation;
+        Console.WriteLine($"call {op}");
         if (!operations.TryGetValue(op, out var handler))
             throw new SoapFault($"Operation '{op}' is not served by the stand-in.");
         object? result;

@@ -1,0 +1,67 @@
+Imports System.Diagnostics
+Imports System.IO
+
+''' <summary>
+''' Starts the SOAP stand-in (stubs/SoapStandIn) on a free port of 127.0.0.1 and stops it on
+''' Dispose. Calls lists the operations it answered, in order.
+''' </summary>
+Public NotInheritable Class StandIn
+    Implements IDisposable
+
+    Private ReadOnly process As Process
+    Private ReadOnly _calls As New List(Of String)
+
+    Public ReadOnly Property Url As String
+
+    Public Sub New(Optional seedFile As String = Nothing)
+        Dim dll = Directory.GetFiles(Path.Combine(RepositoryRoot(), "stubs", "SoapStandIn", "bin"), "SoapStandIn.dll", SearchOption.AllDirectories).
+            OrderByDescending(Function(f) File.GetLastWriteTimeUtc(f)).First()
+        Dim args = $"""{dll}"" --port 0"
+        If seedFile IsNot Nothing Then args &= $" --seed ""{seedFile}"""
+        process = Process.Start(New ProcessStartInfo("dotnet", args) With {.UseShellExecute = False, .RedirectStandardOutput = True, .RedirectStandardError = True})
+        Dim ready As New Threading.ManualResetEventSlim()
+        Dim address As String = Nothing
+        AddHandler process.OutputDataReceived,
+            Sub(s, e)
+                If e.Data Is Nothing Then Return
+                If e.Data.StartsWith("SoapStandIn listening on ") Then
+                    address = e.Data.Substring("SoapStandIn listening on ".Length)
+                    ready.Set()
+                ElseIf e.Data.StartsWith("call ") Then
+                    SyncLock _calls
+                        _calls.Add(e.Data.Substring(5))
+                    End SyncLock
+                End If
+            End Sub
+        process.BeginOutputReadLine()
+        If Not ready.Wait(TimeSpan.FromSeconds(60)) Then
+            Dispose()
+            Throw New TimeoutException("The SOAP stand-in did not start.")
+        End If
+        Url = address
+    End Sub
+
+    ''' <summary>The folder of All.slnx, above the test's output folder.</summary>
+    Public Shared Function RepositoryRoot() As String
+        Dim root As New DirectoryInfo(AppDomain.CurrentDomain.BaseDirectory)
+        While Not File.Exists(Path.Combine(root.FullName, "All.slnx"))
+            root = root.Parent
+        End While
+        Return root.FullName
+    End Function
+
+    Public Function Calls(operation As String) As Integer
+        SyncLock _calls
+            Return _calls.Where(Function(c) c = operation).Count()
+        End SyncLock
+    End Function
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        Try
+            If Not process.HasExited Then process.Kill()
+            process.WaitForExit(5000)
+        Catch ex As InvalidOperationException
+        End Try
+        process.Dispose()
+    End Sub
+End Class
