@@ -93,6 +93,46 @@ Namespace Global.ShipBridge
             End Get
         End Property
 
+        ''' <summary>Options › "Require login at startup": without it a saved login starts the program at once.</summary>
+        Public Shared Property RequireLogin As Boolean
+            Get
+                Return RegistryManager.GetBoolean("RequireLogin", True)
+            End Get
+            Set(value As Boolean)
+                RegistryManager.SetBoolean("RequireLogin", value)
+            End Set
+        End Property
+
+        ''' <summary>Options › "Download orders on demand": the main window lists nothing until Refresh List.</summary>
+        Public Shared Property DownloadOnDemand As Boolean
+            Get
+                Return RegistryManager.GetBoolean("DownloadOnDemand", False)
+            End Get
+            Set(value As Boolean)
+                RegistryManager.SetBoolean("DownloadOnDemand", value)
+            End Set
+        End Property
+
+        ''' <summary>Options › log off after this many idle minutes; 0 is off.</summary>
+        Public Shared Property AutoLogOffMinutes As Integer
+            Get
+                Return CInt(Val(RegistryManager.GetValue("AutoLogOffMinutes", "0")))
+            End Get
+            Set(value As Integer)
+                RegistryManager.SetValue("AutoLogOffMinutes", value.ToString())
+            End Set
+        End Property
+
+        ''' <summary>An on/off option of the Options window that no other code reads, by its registry key: "AutoLogin", "UseDeltaLinks", "LinkGrid", "Impersonate", "SaveUnrecognizedUPC".</summary>
+        Public Shared Property OptionFlag(key As String) As Boolean
+            Get
+                Return RegistryManager.GetBoolean(key, False)
+            End Get
+            Set(value As Boolean)
+                RegistryManager.SetBoolean(key, value)
+            End Set
+        End Property
+
         Public Shared Property SortColumns As IEnumerable(Of SortColumnInfo)
             Get
                 Return GetSorts("SortColumns")
