@@ -6,22 +6,26 @@ Public Class WebHelper
 
     Private Shared checkedLogin As String
 
-    ''' <summary>The orders web service; AppSettings.WebServiceURL, when set, replaces the program's setting.</summary>
-    Public Shared Function GetWebService() As WebService
+    ''' <summary>
+    ''' The orders web service; AppSettings.WebServiceURL, when set, replaces the program's setting.
+    ''' Arguments given stand for the saved address and login (the Options' Test Connection).
+    ''' </summary>
+    Public Shared Function GetWebService(Optional url As String = Nothing, Optional userName As String = Nothing, Optional password As String = Nothing) As WebService
         Dim ws As New WebService()
-        If Not String.IsNullOrEmpty(AppSettings.WebServiceURL) Then ws.Url = AppSettings.WebServiceURL
+        url = If(url, AppSettings.WebServiceURL)
+        If Not String.IsNullOrEmpty(url) Then ws.Url = url
         ws.AuthHeaderValue = New SCOrdersWebService.AuthHeader With {
             .ApplicationName = RegistryManager.ProductName, .ApplicationVersion = Log.ProductVersion,
-            .UserName = AppSettings.Username, .Password = AppSettings.Password}
+            .UserName = If(userName, AppSettings.Username), .Password = If(password, AppSettings.Password)}
         Return ws
     End Function
 
     ''' <summary>The purchase order service at the program's setting ReceiveBridge_POServices_POServices.</summary>
-    Public Shared Function GetPurchaseOrderService() As POServices.POServices
+    Public Shared Function GetPurchaseOrderService(Optional userName As String = Nothing, Optional password As String = Nothing) As POServices.POServices
         Dim ps As New POServices.POServices()
         ps.AuthHeaderValue = New POServices.AuthHeader With {
             .ApplicationName = RegistryManager.ProductName, .ApplicationVersion = Log.ProductVersion,
-            .UserName = AppSettings.Username, .Password = AppSettings.Password}
+            .UserName = If(userName, AppSettings.Username), .Password = If(password, AppSettings.Password)}
         Return ps
     End Function
 

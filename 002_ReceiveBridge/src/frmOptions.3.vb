@@ -1,0 +1,307 @@
+Imports System.Drawing.Printing
+Imports System.Reflection
+Imports Microsoft.Win32
+Imports ShipBridge.SCOrdersWebService
+
+''' <summary>
+''' The handlers of the options: every control shows its setting on Load, and Save writes them back
+''' to the registry (AppSettingsRB and ShipBridge.AppSettings), where the main window and the scan
+''' window read them.
+''' </summary>
+Partial Public Class frmOptions
+
+    ''' <summary>The tab shown before the Admin tab was chosen; a wrong password goes back to it.</summary>
+    Private lastPage As TabPage
+
+    ''' <summary>Each check box and the AppSettingsRB property it shows.</summary>
+    Private Function SettingBoxes() As Dictionary(Of CheckBox, String)
+        Return New Dictionary(Of CheckBox, String) From {
+            {cbVendorID, NameOf(AppSettingsRB.ShowVendorID)}, {cbDef1, NameOf(AppSettingsRB.DefaultTo1)},
+            {cbAllowPrintPicklist, NameOf(AppSettingsRB.AllowPrintPicklist)}, {cbIsLabelPrinterThermal, NameOf(AppSettingsRB.IsLabelPrinterThermal)},
+            {cbRMAQueuedJob, NameOf(AppSettingsRB.RMAQueuedJob)}, {cbWarnOverr, NameOf(AppSettingsRB.WarnWhenOverr)},
+            {cbInvCalcSKU, NameOf(AppSettingsRB.InvCalcSKU)}, {cbSerialsShowQty, NameOf(AppSettingsRB.SerialsShowQty)},
+            {cbUniqueSerials, NameOf(AppSettingsRB.UniqueSerials)}, {cbOnlyOrderedPOs, NameOf(AppSettingsRB.OnlyOrderedPOs)},
+            {cbHideTotals, NameOf(AppSettingsRB.HideTotals)}, {cbDoNotAllowNonActive, NameOf(AppSettingsRB.DoNotAllowNonActive)},
+            {cbOverreceiveScan, NameOf(AppSettingsRB.OverreceiveScan)}, {cbSortByLast, NameOf(AppSettingsRB.SortByLastScanned)},
+            {cbSaveAsAliases, NameOf(AppSettingsRB.SaveAsAliases)}, {cbWarnWhenOverreceivingFromTheBeginning, NameOf(AppSettingsRB.WarnWhenOverreceivingFromTheBeginning)},
+            {cbShowItemDetails, NameOf(AppSettingsRB.ShowItemDetails)}, {cbAllowManualEditQtyToBeReceived, NameOf(AppSettingsRB.AllowManualEditQtyToBeReceived)},
+            {cbHighlight, NameOf(AppSettingsRB.HighlightLastScanned)}, {cbAutoHit, NameOf(AppSettingsRB.AutoHitEnter)},
+            {cbSerials, NameOf(AppSettingsRB.Serials)}, {cbResetReceive, NameOf(AppSettingsRB.ResetReceiveSerials)},
+            {cbSerialDifferentFromSKU, NameOf(AppSettingsRB.SerialDifferentFromSKU)}, {cbQOH, NameOf(AppSettingsRB.QOH)},
+            {cbSingleItems, NameOf(AppSettingsRB.CrossDockSingleItems)}, {cbCrossDock, NameOf(AppSettingsRB.CrossDock)},
+            {cbManualQty, NameOf(AppSettingsRB.ManualQty)}, {cbManualQtyRMA, NameOf(AppSettingsRB.ManualQtyRMA)},
+            {cbP_PI, NameOf(AppSettingsRB.PromptDetails)}, {cbP_R_D, NameOf(AppSettingsRB.Require_DIM)},
+            {cbP_R_L, NameOf(AppSettingsRB.Require_LocNotes)}, {cbP_R_W, NameOf(AppSettingsRB.Require_W)},
+            {cbRequireBin, NameOf(AppSettingsRB.RequireProductSpecificBin)}, {cbBarcodes, NameOf(AppSettingsRB.Barcodes)},
+            {cbAvailQty, NameOf(AppSettingsRB.CrossDockUseInventoryAvailableQty)}, {cb3x1, NameOf(AppSettingsRB.LabelStock3x1)},
+            {cbInvMoreThanZero, NameOf(AppSettingsRB.InvMoreThanZero)}, {cbLinkPO, NameOf(AppSettingsRB.LinkPO)},
+            {cbAllPop, NameOf(AppSettingsRB.AllowPopAll)}, {cbSNV, NameOf(AppSettingsRB.RMASerialValidation)},
+            {cbLessZero, NameOf(AppSettingsRB.LessThanZero)}, {cbPOSerialValidate, NameOf(AppSettingsRB.POSerialValidate)},
+            {cbRestrictoCurrentWarehouse, NameOf(AppSettingsRB.RestrictWHToCurrent)}, {cbMoreSerials, NameOf(AppSettingsRB.MoreSerials)},
+            {cbRMAOnly, NameOf(AppSettingsRB.RMAOnly)}, {cbWareLoad, NameOf(AppSettingsRB.ShowPOsForCurrentWarehouseOnly)},
+            {cbAckNotes, NameOf(AppSettingsRB.AckNotes)}, {cbFirstCheckSelected, NameOf(AppSettingsRB.FirstCheckSelected)},
+            {cbQtyOneByOne, NameOf(AppSettingsRB.QtyOneByOne)}, {cbEnableFBAAllocation, NameOf(AppSettingsRB.EnableFBAAllocation)},
+            {cbShowSKULink, NameOf(AppSettingsRB.ShowSKULink)}, {cbPOSaveProductChanges, NameOf(AppSettingsRB.POSaveProductChanges)},
+            {cbPOChunks, NameOf(AppSettingsRB.LoadPOsInChunks)}, {cbZPL, NameOf(AppSettingsRB.UseZPL)}}
+    End Function
+
+    ''' <summary>The check boxes kept through AppSettings.OptionFlag, by their registry key.</summary>
+    Private Function FlagBoxes() As Dictionary(Of CheckBox, String)
+        Return New Dictionary(Of CheckBox, String) From {
+            {cbAutoLogin, "AutoLogin"}, {cbUseDeltaLinks, "UseDeltaLinks"}, {cbLinkGrid, "LinkGrid"},
+            {cbImpersonate, "Impersonate"}, {cbupc, "SaveUnrecognizedUPC"}}
+    End Function
+
+    Private Shared Function RBProperty(name As String) As PropertyInfo
+        Return GetType(AppSettingsRB).GetProperty(name)
+    End Function
+
+    ''' <summary>The orders service the connection fields point at: the Admin URL, or else the program's setting.</summary>
+    Private Function EnteredWebServiceURL() As String
+        Dim url = tbWebURLAdmin.Text.Trim()
+        Return If(url.Length > 0, url, My.MySettings.Default.ShipBridge_SCOrdersWebService_WebService)
+    End Function
+
+    Private Sub frmOptions_Load(sender As Object, e As EventArgs) Handles Me.Load
+        isLoading = True
+        tbTeamName.Text = AppSettings.TeamName
+        tbUsername.Text = AppSettings.Username
+        tbPassword.Text = AppSettings.Password
+        tbWebURLAdmin.Text = AppSettings.WebServiceURL
+        tbWebURL.Text = AppSettings.WebServiceURL
+        lblURLSetByAdmin.Visible = tbWebURLAdmin.Text.Length > 0
+
+        For Each printer As String In PrinterSettings.InstalledPrinters
+            cmbPrinter.Items.Add(printer)
+        Next
+        LoadOptions()
+        LoadLocations()
+        For Each login In AppSettingsRB.SavedLoginCredentials
+            AddLogin(login)
+        Next
+
+        lastPage = tcPages.SelectedTab
+        isLoading = False
+        loaded = True
+    End Sub
+
+    ''' <summary>Shows the stored options (every tab but the connection, the location and the saved logins).</summary>
+    Private Sub LoadOptions()
+        For Each pair In SettingBoxes()
+            pair.Key.Checked = CBool(RBProperty(pair.Value).GetValue(Nothing))
+        Next
+        For Each pair In FlagBoxes()
+            pair.Key.Checked = AppSettings.OptionFlag(pair.Value)
+        Next
+        cbLogout.Checked = AppSettings.RequireLogin
+        cbNoAutoDl.Checked = AppSettings.DownloadOnDemand
+        cbAutoLogOffMin.Checked = AppSettings.AutoLogOffMinutes > 0
+        If cbAutoLogOffMin.Checked Then nudAutoLogOffMin.Value = Math.Max(nudAutoLogOffMin.Minimum, Math.Min(nudAutoLogOffMin.Maximum, AppSettings.AutoLogOffMinutes))
+        cbRestrictWH.Checked = frmMainGrid.RestrictWH
+        rbLaser.Checked = AppSettingsRB.LabelPrinterLaser
+        rbThermal.Checked = AppSettingsRB.LabelPrinterThermal
+        nudPOChunks.Value = AppSettingsRB.PurchaseOrdersPerChunk
+        tbSkipSerialNumberPromptForVendor.Text = AppSettingsRB.VendorNameToSkipSerialNumberPrompt
+
+        Dim printer = AppSettingsRB.PrinterLabels
+        If printer.Length > 0 AndAlso Not cmbPrinter.Items.Contains(printer) Then cmbPrinter.Items.Add(printer)
+        cmbPrinter.SelectedIndex = cmbPrinter.Items.IndexOf(printer)
+        Dependents_CheckedChanged(Nothing, EventArgs.Empty)
+    End Sub
+
+    ''' <summary>Fills the locations and stations of the saved login from the service; lblLocationNo tells when they could not be read.</summary>
+    Private Sub LoadLocations()
+        Dim key = AppSettings.WebServiceURL & "|" & AppSettings.Username
+        If Not MapLocations.ContainsKey(key) Then
+            Dim locations = AppSettingsRB.GetLocations()
+            Dim stations = AppSettingsRB.GetStations()
+            If locations IsNot Nothing AndAlso stations IsNot Nothing Then
+                MapLocations(key) = locations.ToList()
+                MapStations(key) = CType(stations, Dictionary(Of Integer, List(Of ShippingStation)))
+            End If
+        End If
+        isLoaded = MapLocations.ContainsKey(key)
+        lblLocationNo.Visible = Not isLoaded
+        pnlLocation.Enabled = isLoaded
+        If Not isLoaded Then Return
+
+        tbLocation.DisplayMember = NameOf(SCOrdersWebService.Location.LocationName)
+        tbStation.DisplayMember = NameOf(ShippingStation.StationName)
+        tbLocation.Items.Clear()
+        tbLocation.Items.AddRange(MapLocations(key).ToArray())
+        tbLocation.SelectedItem = MapLocations(key).FirstOrDefault(Function(l) l.Id = AppSettings.LocationID)
+    End Sub
+
+    ''' <summary>Lists the stations of the chosen location, keeping the saved station when it is one of them.</summary>
+    Private Sub tbLocation_SelectedIndexChanged(sender As Object, e As EventArgs) Handles tbLocation.SelectedIndexChanged
+        Dim location = TryCast(tbLocation.SelectedItem, Location)
+        Dim stations As List(Of ShippingStation) = Nothing
+        Dim key = AppSettings.WebServiceURL & "|" & AppSettings.Username
+        If location IsNot Nothing AndAlso MapStations.ContainsKey(key) Then MapStations(key).TryGetValue(location.Id, stations)
+        stations = If(stations, New List(Of ShippingStation))
+
+        tbStation.Items.Clear()
+        tbStation.Items.AddRange(stations.ToArray())
+        tbStation.SelectedItem = If(stations.FirstOrDefault(Function(s) s.Id = AppSettings.StationID), stations.FirstOrDefault())
+    End Sub
+
+    Private Sub AddLogin(login As SavedCredentials)
+        Dim item = lvLogins.Items.Add(login.WebService)
+        item.SubItems.Add(login.Username)
+        item.SubItems.Add(WebServices.WebHelper.GetTeamNameFromWebServiceURL(login.WebService))
+        item.Tag = login
+    End Sub
+
+    ''' <summary>True when a username and a password are entered; otherwise says so and goes to them.</summary>
+    Private Function CredentialsEntered() As Boolean
+        If tbUsername.Text.Trim().Length > 0 AndAlso tbPassword.Text.Length > 0 Then Return True
+        tcPages.SelectedTab = tbWeb
+        MessageBox.Show("Please enter your username and password.", Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Warning)
+        If tbUsername.Text.Trim().Length = 0 Then tbUsername.Focus() Else tbPassword.Focus()
+        Return False
+    End Function
+
+    Private Sub btnSave_Click(sender As Object, e As EventArgs) Handles btnSave.Click
+        failedValidation = Not CredentialsEntered()
+        If failedValidation Then Return
+
+        AppSettings.TeamName = tbTeamName.Text.Trim()
+        AppSettings.Username = tbUsername.Text.Trim()
+        AppSettings.Password = tbPassword.Text
+        AppSettings.WebServiceURL = tbWebURLAdmin.Text.Trim()
+        If isLoaded Then
+            AppSettings.LocationID = If(TryCast(tbLocation.SelectedItem, Location)?.Id, 0)
+            AppSettings.StationID = If(TryCast(tbStation.SelectedItem, ShippingStation)?.Id, 0)
+        End If
+        AppSettingsRB.SavedLoginCredentials = lvLogins.Items.Cast(Of ListViewItem).Select(Function(i) CType(i.Tag, SavedCredentials)).ToList()
+
+        For Each pair In SettingBoxes()
+            RBProperty(pair.Value).SetValue(Nothing, pair.Key.Checked)
+        Next
+        For Each pair In FlagBoxes()
+            AppSettings.OptionFlag(pair.Value) = pair.Key.Checked
+        Next
+        AppSettings.RequireLogin = cbLogout.Checked
+        AppSettings.DownloadOnDemand = cbNoAutoDl.Checked
+        AppSettings.AutoLogOffMinutes = If(cbAutoLogOffMin.Checked, CInt(nudAutoLogOffMin.Value), 0)
+        frmMainGrid.RestrictWH = cbRestrictWH.Checked
+        AppSettingsRB.LabelPrinterLaser = rbLaser.Checked
+        AppSettingsRB.LabelPrinterThermal = rbThermal.Checked
+        AppSettingsRB.PurchaseOrdersPerChunk = CInt(nudPOChunks.Value)
+        AppSettingsRB.VendorNameToSkipSerialNumberPrompt = tbSkipSerialNumberPromptForVendor.Text.Trim()
+        AppSettingsRB.PrinterLabels = CStr(If(cmbPrinter.SelectedItem, ""))
+
+        ' What changed since the form was made: a new login is checked again by the service.
+        Dim changed = frmImportExportOptions.GetSettingsList(True).Where(Function(p) Not oldList.ContainsKey(p.Key) OrElse oldList(p.Key) <> p.Value).Select(Function(p) p.Key).ToList()
+        Log.ToMain("Options saved; changed: {0}", String.Join(", ", changed))
+        If changed.Intersect({"TeamName", "Username", "Password", "WebServiceURL"}).Any() Then WebHelper.Clear()
+        DialogResult = DialogResult.OK
+    End Sub
+
+    Private Sub btnCancel_Click(sender As Object, e As EventArgs) Handles btnCancel.Click
+        DialogResult = DialogResult.Cancel
+        Close()
+    End Sub
+
+    ''' <summary>Tries the entered login (and Admin URL) against the services without saving it.</summary>
+    Private Sub btnTest_Click(sender As Object, e As EventArgs) Handles btnTest.Click
+        If Not CredentialsEntered() Then Return
+        Try
+            Using New ShipBridge.ExtensibilityCSharp.WaitCursor(Me)
+                Using ps = WebHelper.GetPurchaseOrderService(tbUsername.Text.Trim(), tbPassword.Text)
+                    ps.Authenticate()
+                End Using
+                Using ws = WebHelper.GetWebService(EnteredWebServiceURL(), tbUsername.Text.Trim(), tbPassword.Text)
+                    ws.ListAllLocations()
+                End Using
+            End Using
+            MessageBox.Show("Connection test succeeded.", Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Information)
+        Catch ex As Exception
+            Log.ToMain("Options test connection: {0}", ex.Message)
+            MessageBox.Show("Connection test failed: " & SoapWebHelper.CleanUpSoapError(ex), Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Warning)
+        End Try
+    End Sub
+
+    ''' <summary>The Admin tab opens only after the password of the saved login is entered.</summary>
+    Private Sub tcPages_SelectedIndexChanged(sender As Object, e As EventArgs) Handles tcPages.SelectedIndexChanged
+        If pass OrElse Not loaded Then Return
+        If tcPages.SelectedTab Is tpAdmin AndAlso Not isUnlocked Then
+            Dim entered = InputBox("Admin password:", Me.Text)
+            If entered.Length > 0 AndAlso entered = AppSettings.Password Then
+                isUnlocked = True
+                btnCopy.Enabled = True
+            Else
+                If entered.Length > 0 Then MessageBox.Show("Wrong password.", Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Warning)
+                pass = True
+                tcPages.SelectedTab = lastPage
+                pass = False
+            End If
+        End If
+        lastPage = tcPages.SelectedTab
+    End Sub
+
+    ''' <summary>Puts the connection's address and login on the clipboard.</summary>
+    Private Sub btnCopy_Click(sender As Object, e As EventArgs) Handles btnCopy.Click
+        Clipboard.SetText(String.Join(Environment.NewLine, "Web Service URL: " & EnteredWebServiceURL(), "Team Name: " & tbTeamName.Text.Trim(),
+                                      "Username: " & tbUsername.Text.Trim(), "Password: " & tbPassword.Text))
+    End Sub
+
+    Private Sub btnLoginAdd_Click(sender As Object, e As EventArgs) Handles btnLoginAdd.Click
+        If Not CredentialsEntered() Then Return
+        AddLogin(New SavedCredentials With {.WebService = EnteredWebServiceURL(), .Username = tbUsername.Text.Trim(), .Password = tbPassword.Text})
+    End Sub
+
+    Private Sub btnLoginRemove_Click(sender As Object, e As EventArgs) Handles btnLoginRemove.Click
+        For Each item As ListViewItem In lvLogins.SelectedItems
+            item.Remove()
+        Next
+    End Sub
+
+    ''' <summary>Puts the chosen saved login into the connection fields; Save makes it the login.</summary>
+    Private Sub btnLoginUse_Click(sender As Object, e As EventArgs) Handles btnLoginUse.Click
+        Dim login = CType(lvLogins.SelectedItems(0).Tag, SavedCredentials)
+        tbWebURLAdmin.Text = If(login.WebService = My.MySettings.Default.ShipBridge_SCOrdersWebService_WebService, "", login.WebService)
+        tbUsername.Text = login.Username
+        tbPassword.Text = login.Password
+        Dim team = WebServices.WebHelper.GetTeamNameFromWebServiceURL(login.WebService)
+        If team.Length > 0 Then tbTeamName.Text = team
+    End Sub
+
+    Private Sub lvLogins_SelectedIndexChanged(sender As Object, e As EventArgs) Handles lvLogins.SelectedIndexChanged
+        btnLoginUse.Enabled = lvLogins.SelectedItems.Count = 1
+        btnLoginRemove.Enabled = lvLogins.SelectedItems.Count = 1
+    End Sub
+
+    ''' <summary>Shows every option at its default; Save stores them, Cancel keeps what was stored.</summary>
+    Private Sub btnRestore_Click(sender As Object, e As EventArgs) Handles btnRestore.Click
+        If MessageBox.Show("Restore the default settings? The connection, the location and the saved logins stay as they are.", Me.Text, MessageBoxButtons.YesNo, MessageBoxIcon.Question) <> DialogResult.Yes Then Return
+        Dim stored = RegistryManager.GetAll()
+        Registry.CurrentUser.DeleteSubKeyTree(RegistryManager.KeyPath, False)
+        Try
+            LoadOptions()
+        Finally
+            For Each pair In stored
+                RegistryManager.SetValue(pair.Key, pair.Value)
+            Next
+        End Try
+    End Sub
+
+    ''' <summary>The options that only apply with another one are enabled with it.</summary>
+    Private Sub Dependents_CheckedChanged(sender As Object, e As EventArgs) Handles cbCrossDock.CheckedChanged, cbLinkGrid.CheckedChanged, cbAutoLogOffMin.CheckedChanged, cbPOChunks.CheckedChanged, cbQOH.CheckedChanged
+        For Each box In {cbSingleItems, cbAvailQty, cbInvMoreThanZero}
+            box.Enabled = cbCrossDock.Checked
+        Next
+        cbImpersonate.Enabled = cbLinkGrid.Checked
+        nudAutoLogOffMin.Enabled = cbAutoLogOffMin.Checked
+        nudPOChunks.Enabled = cbPOChunks.Checked
+        cbLessZero.Enabled = cbQOH.Checked
+    End Sub
+
+    ''' <summary>Finds out whether the scanner sends Enter itself; the answer sets "Automatically hit Enter after input".</summary>
+    Private Sub Button1_Click(sender As Object, e As EventArgs) Handles Button1.Click
+        Using frm As New frmRecognizeBarcodeScanner()
+            If frm.ShowDialog(Me) = DialogResult.OK Then cbAutoHit.Checked = frm.AutoHit
+        End Using
+    End Sub
+
+End Class
