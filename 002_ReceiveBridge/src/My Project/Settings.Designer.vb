@@ -5,7 +5,8 @@ Namespace My
 
     ''' <summary>
     ''' The program's application settings (ReceiveBridge.exe.config, section
-    ''' applicationSettings/ReceiveBridge.My.MySettings): the addresses of the two SOAP services.
+    ''' applicationSettings/ReceiveBridge.My.MySettings): the addresses of the two SOAP services and
+    ''' of the 4D scale hub.
     ''' </summary>
     <Global.System.Runtime.CompilerServices.CompilerGeneratedAttribute(),
      Global.System.ComponentModel.EditorBrowsableAttribute(Global.System.ComponentModel.EditorBrowsableState.Advanced)>
@@ -37,6 +38,15 @@ Namespace My
         Public ReadOnly Property ShipBridge_SCOrdersWebService_WebService() As String
             Get
                 Return CType(Me("ShipBridge_SCOrdersWebService_WebService"), String)
+            End Get
+        End Property
+
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(),
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),
+         Global.System.Configuration.DefaultSettingValueAttribute("https://scale.example/hubs/receiver")>
+        Public ReadOnly Property Skustack_Scale_HubURL() As String
+            Get
+                Return CType(Me("Skustack_Scale_HubURL"), String)
             End Get
         End Property
     End Class
