@@ -8,7 +8,7 @@ public class Named { public int Id { get; set; } public string Name { get; set; 
 public class Location { public int Id { get; set; } public string Name { get; set; } = ""; public int WarehouseId { get; set; } }
 public class Station { public int Id { get; set; } public string Name { get; set; } = ""; public int LocationId { get; set; } }
 
-public class PurchaseItem
+public partial class PurchaseItem
 {
     public int Id { get; set; }
     public string Sku { get; set; } = "";
@@ -81,7 +81,7 @@ public class Serial
     public int PurchaseReceiveId { get; set; }
 }
 
-public class Store
+public partial class Store
 {
     public List<User> Users { get; set; } = [];
     public List<Location> Locations { get; set; } = [];

@@ -847,6 +847,8 @@ Namespace POServices
      System.Xml.Serialization.XmlTypeAttribute([Namespace]:="http://api.evnolia.com/")>  _
     Public Enum ProductStatus
         Unknown
+        Active
+        Inactive
     End Enum
 
     <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Xml", "4.8.9032.0"),  _

@@ -88,9 +88,9 @@ public static class PurchaseOrderOperations
         Array("Items", "PurchaseItem", p.Items.Select(i => (object?)new[]
         {
             E("ID", i.Id), E("PurchaseID", p.Id), E("ProductID", i.Sku), E("ProductName", i.Name),
-            E("QtyOrdered", i.QtyOrdered), E("QtyReceived", i.QtyReceived), E("UnitPrice", i.UnitPrice),
+            E("QtyOrdered", i.QtyOrdered), E("QtyReceived", i.QtyReceived), E("UnitPrice", i.UnitPrice), E("Notes", i.Notes),
         })),
-        Dictionary("ProductUPCs", "string", "string", p.Items.Where(i => i.Upc != null).Select(i => KeyValuePair.Create(i.Sku, i.Upc))),
+        Dictionary("ProductUPCs", "string", "string", p.Items.Where(i => i.Upc != null).Select(i => KeyValuePair.Create(i.Sku, i.Upc)).Concat(ReceivingOperations.AssignedUpcs(store, p))),
         Dictionary("ProductVendorSKUs", "string", "string", p.Items.Where(i => i.VendorSku != null).Select(i => KeyValuePair.Create(i.Sku, i.VendorSku))),
         E("VendorName", store.VendorName(p.VendorId)),
         E("NumberOfProducts", p.Items.Count),
