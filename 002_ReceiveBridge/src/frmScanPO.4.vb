@@ -128,7 +128,7 @@ Partial Public Class frmScanPO
         End Try
         ReloadPurchase()
         lblStatus.Text = String.Format("Saved {0} units of {1} items.", units, rows.Count)
-        frmMainGrid.Instance?.RefreshList()
+        MainGrid()?.RefreshList()
     End Sub
 
     ''' <summary>Gives the last unknown scanned code to the selected product, as an alias (SaveAsAliases) or a UPC.</summary>
@@ -175,7 +175,7 @@ Partial Public Class frmScanPO
             Return
         End Try
         ReloadPurchase()
-        frmMainGrid.Instance?.RefreshList()
+        MainGrid()?.RefreshList()
     End Sub
 
     Private Sub CopySKUToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles CopySKUToolStripMenuItem.Click
@@ -321,7 +321,8 @@ Partial Public Class frmScanPO
             lblNoInvoices.Visible = If(orders, {}).Length = 0
             If lblNoInvoices.Visible Then Return
             Dim lines = orders.Select(Function(o) String.Format("Order {0}: {1} x {2}", o.OrderID, o.Qty, o.ProductID))
-            frmMainGrid.Instance?.UpdatePrintedSuccessfully(LabelPrinter.PrintPicklist("Picklist " & id, String.Join(vbCrLf, lines)))
+            Dim printed = LabelPrinter.PrintPicklist("Picklist " & id, String.Join(vbCrLf, lines))
+            MainGrid()?.UpdatePrintedSuccessfully(printed)
         Catch ex As Exception
             MessageBox.Show("Could not print the picklist: " & SoapWebHelper.CleanUpSoapError(ex), Text, MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
         End Try
@@ -338,7 +339,7 @@ Partial Public Class frmScanPO
                                                               currentPurchase.FBASKUs?.GetByKey(ItemOf(r).ProductID, True),
                                                               If(AppSettingsRB.DefaultTo1, 1, Math.Max(1, ToBeReceived(r))))).ToList()
         Dim printed = LabelPrinter.PrintLabels(labels)
-        frmMainGrid.Instance?.UpdatePrintedSuccessfully(printed)
+        MainGrid()?.UpdatePrintedSuccessfully(printed)
         If printed Then lblStatus.Text = String.Format("Printed {0} labels.", labels.Sum(Function(l) l.Copies))
     End Sub
 End Class

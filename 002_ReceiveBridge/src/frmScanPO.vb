@@ -340,6 +340,12 @@ Partial Public Class frmScanPO
         ReleaseLock()
     End Sub
 
+    ''' <summary>The main window while it is open, to show what was received and printed.</summary>
+    Friend Shared Function MainGrid() As frmMainGrid
+        If frmMainGrid.Instance Is Nothing OrElse frmMainGrid.Instance.IsDisposed Then Return Nothing
+        Return frmMainGrid.Instance
+    End Function
+
     Private Sub Button1_Click(sender As Object, e As EventArgs) Handles Button1.Click
         Close()
     End Sub

@@ -131,7 +131,7 @@ Public Class frmScanRMA
         End Try
         btnFind.PerformClick()
         lblStatus.Text = String.Format("Saved {0} items.", rows.Count)
-        frmMainGrid.Instance?.RefreshList()
+        frmScanPO.MainGrid()?.RefreshList()
     End Sub
 
     Private Function ConfirmDiscardUnsaved() As Boolean
