@@ -58,6 +58,13 @@ Namespace Global.ShipBridge
                 Return CType(found, Expirable(Of T))
             End SyncLock
         End Function
+
+        ''' <summary>Forgets every entry, so the next use of each asks the service again.</summary>
+        Public Shared Sub Clear()
+            SyncLock cache
+                cache.Clear()
+            End SyncLock
+        End Sub
     End Class
 
     ''' <summary>The product's log file, in its folder under the local application data.</summary>
