@@ -56,7 +56,21 @@ Public NotInheritable Class StandIn
         End SyncLock
     End Function
 
+    ''' <summary>Logs in as demo / demo on the stand-in: the program's settings point at it.</summary>
+    Public Sub PointProgramAtIt()
+        ShipBridge.AppSettings.Username = "demo"
+        ShipBridge.AppSettings.Password = "demo"
+        ShipBridge.AppSettings.WebServiceURL = ""
+        Global.ReceiveBridge.My.MySettings.Default("ReceiveBridge_POServices_POServices") = Url & "/POServices.asmx"
+        Global.ReceiveBridge.My.MySettings.Default("ShipBridge_SCOrdersWebService_WebService") = Url & "/WebService.asmx"
+        Global.ReceiveBridge.WebHelper.Clear()
+    End Sub
+
     Public Sub Dispose() Implements IDisposable.Dispose
+        StopProcess(process)
+    End Sub
+
+    Public Shared Sub StopProcess(process As Process)
         Try
             If Not process.HasExited Then process.Kill()
             process.WaitForExit(5000)
