@@ -170,10 +170,10 @@ Namespace PrinterClasses
         End Function
 
         Private Shared Function GetZPL(label As ProductLabel, settings As LabelSettings) As String
-            ' Field data goes through ^FH\ so that ^, ~ and \ in the data are sent as hex escapes.
+            ' The data is UTF-8 (^CI28), each field through ^FH\ so that ^, ~ and \ in the data are sent as hex escapes.
             Dim zplText = Function(s As String) s.Replace("\", "\5C").Replace("^", "\5E").Replace("~", "\7E")
             Return Layout(label, settings,
-                          $"^XA{vbLf}^PW{settings.WidthInches * DPI}^LL{DPI}^LH0,0{vbLf}",
+                          $"^XA{vbLf}^CI28^PW{settings.WidthInches * DPI}^LL{DPI}^LH0,0{vbLf}",
                           Function(y, text) $"^FO10,{y}^A0N,24,24^FH\^FD{zplText(text)}^FS",
                           Function(y, value) $"^FO10,{y}^BY2^BCN,70,N,N,N^FH\^FD{zplText(value)}^FS",
                           Function(y, text) $"^FO10,{y}^A0N,20,20^FH\^FD{zplText(text)}^FS",
@@ -220,7 +220,7 @@ Namespace PrinterClasses
         ''' The labels drawn side by side in cells of the stock's size (hundredths of an inch), row
         ''' after row, as many pages as they take.
         ''' </summary>
-        Public Shared Function CreateLaserDocument(labels As List(Of ProductLabel), settings As LabelSettings) As PrintDocument
+        Private Shared Function CreateLaserDocument(labels As List(Of ProductLabel), settings As LabelSettings) As PrintDocument
             Dim queue As New List(Of ProductLabel)
             For Each label In labels
                 For i = 1 To label.Copies
