@@ -52,7 +52,9 @@ Public NotInheritable Class HubStandIn
     End Function
 
     Public Sub Dispose() Implements IDisposable.Dispose
-        StandIn.StopProcess(process)
+        If Not process.HasExited Then process.Kill()
+        process.WaitForExit(5000)
+        process.Dispose()
     End Sub
 End Class
 
@@ -134,7 +136,7 @@ Public Class DevicesTests
     End Sub
 
     Private Shared Function OpenMainWindowOnTheHub(service As StandIn, hub As HubStandIn, configHome As String) As frmMainGrid
-        service.PointProgramAtIt()
+        service.UseForProgram()
         AppSettings.TeamName = "team1"
         Environment.SetEnvironmentVariable("XDG_CONFIG_HOME", configHome)
         Directory.CreateDirectory(Path.Combine(configHome, "Receivebridge"))

@@ -56,8 +56,8 @@ Public NotInheritable Class StandIn
         End SyncLock
     End Function
 
-    ''' <summary>Logs in as demo / demo on the stand-in: the program's settings point at it.</summary>
-    Public Sub PointProgramAtIt()
+    ''' <summary>Points the program's settings at this stand-in and logs in as demo.</summary>
+    Public Sub UseForProgram()
         ShipBridge.AppSettings.Username = "demo"
         ShipBridge.AppSettings.Password = "demo"
         ShipBridge.AppSettings.WebServiceURL = ""
@@ -67,10 +67,6 @@ Public NotInheritable Class StandIn
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
-        StopProcess(process)
-    End Sub
-
-    Public Shared Sub StopProcess(process As Process)
         Try
             If Not process.HasExited Then process.Kill()
             process.WaitForExit(5000)
