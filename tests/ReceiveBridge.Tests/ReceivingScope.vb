@@ -17,13 +17,8 @@ Public MustInherit Class ReceivingScope
 
     Protected Sub New()
         service = New StandIn()
-        AppSettings.Username = "demo"
-        AppSettings.Password = "demo"
-        AppSettings.WebServiceURL = ""
+        service.UseForProgram()
         AppSettings.LocationID = 0
-        Global.ReceiveBridge.My.MySettings.Default("ReceiveBridge_POServices_POServices") = service.Url & "/POServices.asmx"
-        Global.ReceiveBridge.My.MySettings.Default("ShipBridge_SCOrdersWebService_WebService") = service.Url & "/WebService.asmx"
-        WebHelper.Clear()
         frmMainGrid.CurrentWarehouses.Clear()
         AppSettingsRB.AutoHitEnter = True
     End Sub
