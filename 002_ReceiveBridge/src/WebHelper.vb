@@ -13,6 +13,7 @@ Public Class WebHelper
         ws.AuthHeaderValue = New SCOrdersWebService.AuthHeader With {
             .ApplicationName = RegistryManager.ProductName, .ApplicationVersion = Log.ProductVersion,
             .UserName = AppSettings.Username, .Password = AppSettings.Password}
+        If Not AppSettings.UseProxy Then ws.Proxy = New Net.WebProxy()
         Return ws
     End Function
 
@@ -22,6 +23,7 @@ Public Class WebHelper
         ps.AuthHeaderValue = New POServices.AuthHeader With {
             .ApplicationName = RegistryManager.ProductName, .ApplicationVersion = Log.ProductVersion,
             .UserName = AppSettings.Username, .Password = AppSettings.Password}
+        If Not AppSettings.UseProxy Then ps.Proxy = New Net.WebProxy()
         Return ps
     End Function
 

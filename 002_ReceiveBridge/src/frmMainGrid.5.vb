@@ -11,6 +11,8 @@ Partial Public Class frmMainGrid
     Private Sub frmMainGrid_Load(sender As Object, e As EventArgs) Handles Me.Load
         UsernameToolStripMenuItem.Text = AppSettings.Username
         PrepareGrid()
+        LoadFilters()
+        ShowProxyState()
         If Not overrideRefresh Then
             RefreshList()
         End If
@@ -208,8 +210,14 @@ Partial Public Class frmMainGrid
         Return grdMain
     End Function
 
-    ''' <summary>Adds a row, taking each column's value by its key.</summary>
-    Private Shared Sub AddRow(g As RadGridView, values As Dictionary(Of String, Object))
+    ''' <summary>Adds a row, taking each column's value by its key; given a row, sets its values instead, keeping its tick.</summary>
+    Private Shared Sub AddRow(g As RadGridView, values As Dictionary(Of String, Object), Optional row As GridViewRowInfo = Nothing)
+        If row IsNot Nothing Then
+            For Each c As GridViewDataColumn In g.Columns
+                If c.UniqueName <> SELECT_COL_NAME Then row.Cells(c.UniqueName).Value = If(values.ContainsKey(c.UniqueName), values(c.UniqueName), Nothing)
+            Next
+            Return
+        End If
         Dim cells As New List(Of Object)
         For Each c As GridViewDataColumn In g.Columns
             Dim value As Object = Nothing
@@ -225,7 +233,7 @@ Partial Public Class frmMainGrid
     End Function
 
     ''' <summary>A purchase order as a row of the grid of the current purchase order mode.</summary>
-    Private Sub AddPO(po As POServices.PurchaseOrderInfo)
+    Private Sub AddPO(po As POServices.PurchaseOrderInfo, Optional row As GridViewRowInfo = Nothing)
         Dim p = po.Purchase
         AddRow(If(CurrentStateRB.Mode = RBMode.POReceived, grdReceived, grdMain), New Dictionary(Of String, Object) From {
             {SELECT_COL_NAME, False},
@@ -245,11 +253,11 @@ Partial Public Class frmMainGrid
             {"Receive", p.ReceivingStatus.ToString()},
             {"Payment", p.PaymentStatus.ToString()},
             {"Vendor", po.VendorName},
-            {"VendorInvoice", p.VendorInvoiceNumber}})
+            {"VendorInvoice", p.VendorInvoiceNumber}}, row)
     End Sub
 
     ''' <summary>An RMA as a row of the RMA grid; its products come from the original order items.</summary>
-    Private Sub AddRMA(r As POServices.RMAData)
+    Private Sub AddRMA(r As POServices.RMAData, Optional row As GridViewRowInfo = Nothing)
         Dim items = If(r.Items, {})
         Dim originals = If(r.OriginalItems, {})
         Dim products = items.Select(Function(i) originals.FirstOrDefault(Function(o) o.ID = i.OriginalOrderItemID)).Where(Function(o) o IsNot Nothing).ToList()
@@ -269,7 +277,7 @@ Partial Public Class frmMainGrid
             {"ProductNames", String.Join(", ", products.Select(Function(o) o.ProductName).Distinct())},
             {"SourceOrderID", String.Join(", ", If(r.OriginalOrderSourceOrderIDs, {}))},
             {"OrderID", String.Join(", ", If(r.OriginalOrderIDs, {}))},
-            {"CustomerName", r.CustomerName}})
+            {"CustomerName", r.CustomerName}}, row)
     End Sub
 
     ''' <summary>

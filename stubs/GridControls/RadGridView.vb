@@ -58,7 +58,30 @@ Namespace Telerik.WinControls.UI
             AddHandler View.CellClick, Sub(s, e) RaiseEvent CellClick(Me, New GridViewCellEventArgs(e.RowIndex, e.ColumnIndex))
             AddHandler View.CellEndEdit, Sub(s, e) RaiseEvent CellEndEdit(Me, New GridViewCellEventArgs(e.RowIndex, e.ColumnIndex))
             AddHandler View.CellContentClick, AddressOf View_CellContentClick
+            AddHandler View.CellMouseDown, AddressOf View_CellMouseDown
         End Sub
+
+        ''' <summary>A right click makes the row under the mouse the current row, before the row menu opens.</summary>
+        Private Sub View_CellMouseDown(sender As Object, e As DataGridViewCellMouseEventArgs)
+            If e.Button = MouseButtons.Right AndAlso e.RowIndex >= 0 Then CurrentRow = Rows(e.RowIndex)
+        End Sub
+
+        ''' <summary>The grid's menu opens over its rows too.</summary>
+        Protected Overrides Sub OnContextMenuStripChanged(e As EventArgs)
+            MyBase.OnContextMenuStripChanged(e)
+            View.ContextMenuStrip = ContextMenuStrip
+        End Sub
+
+        ''' <summary>The row of the current cell, or Nothing.</summary>
+        Public Property CurrentRow As GridViewRowInfo
+            Get
+                Dim row = View.CurrentRow
+                Return If(row Is Nothing OrElse row.IsNewRow, Nothing, New GridViewRowInfo(Me, row))
+            End Get
+            Set(value As GridViewRowInfo)
+                View.CurrentCell = If(value Is Nothing, Nothing, value.Row.Cells.Cast(Of DataGridViewCell)().FirstOrDefault(Function(c) c.Visible))
+            End Set
+        End Property
 
         ''' <summary>Controls placed on the grid (the check-all box) stay in front of it.</summary>
         Protected Overrides Sub OnControlAdded(e As ControlEventArgs)
@@ -276,10 +299,13 @@ Namespace Telerik.WinControls.UI
             End Set
         End Property
 
-        ''' <summary>Setting an order other than None sorts the rows by this column.</summary>
+        ''' <summary>Setting an order other than None sorts the rows by this column; a sort by a click on a header shows here too.</summary>
         Public Property SortOrder As RadSortOrder
             Get
-                Return _sortOrder
+                Dim view = Column.DataGridView
+                If view Is Nothing OrElse view.SortedColumn Is Nothing Then Return _sortOrder
+                If view.SortedColumn IsNot Column Then Return RadSortOrder.None
+                Return If(view.SortOrder = Windows.Forms.SortOrder.Descending, RadSortOrder.Descending, RadSortOrder.Ascending)
             End Get
             Set(value As RadSortOrder)
                 _sortOrder = value
@@ -396,10 +422,12 @@ Namespace Telerik.WinControls.UI
             End Get
         End Property
 
-        ''' <summary>Adds a row with one value per column, in column order.</summary>
+        ''' <summary>Adds a row with one value per column, in column order; a sorted grid stays sorted.</summary>
         Public Function Add(ParamArray values() As Object) As GridViewRowInfo
-            Dim index = grid.View.Rows.Add(values)
-            Return Item(index)
+            Dim row = grid.View.Rows(grid.View.Rows.Add(values))
+            Dim sorted = grid.View.SortedColumn
+            If sorted IsNot Nothing Then grid.View.Sort(sorted, If(grid.View.SortOrder = SortOrder.Descending, ListSortDirection.Descending, ListSortDirection.Ascending))
+            Return New GridViewRowInfo(grid, row)
         End Function
 
         Public Sub Clear()

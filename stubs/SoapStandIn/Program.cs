@@ -51,7 +51,7 @@ app.MapPost("/{**path}", async (HttpContext ctx) =>
         await Soap.Write(ctx, 500, Soap.Fault($"Bad request to '{op}': {ex.Message}"));
     }
 });
-app.MapGet("/web/{type}/{id}", (string type, string id) => Results.Text($"<html><body><h1>{type} {id}</h1></body></html>", "text/html"));
+app.MapGet("/web/{type}/{id}", (string type, string id) => Results.Text(MainGridOperations.WebPage(store, type, id), "text/html"));
 
 await app.StartAsync();
 var address = app.Services.GetRequiredService<IServer>().Features.Get<IServerAddressesFeature>()!.Addresses.First();

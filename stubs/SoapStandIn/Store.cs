@@ -81,7 +81,7 @@ public class Serial
     public int PurchaseReceiveId { get; set; }
 }
 
-public class Store
+public partial class Store
 {
     public List<User> Users { get; set; } = [];
     public List<Location> Locations { get; set; } = [];

@@ -14,15 +14,17 @@ Public Class MainGridTests
 
     Private service As StandIn
 
-    Private Sub Connect(Optional seedFile As String = Nothing)
-        service = New StandIn(seedFile)
+    ''' <summary>Starts the stand-in and points the program's settings at it, logged in as demo.</summary>
+    Friend Shared Function Connect(Optional seedFile As String = Nothing) As StandIn
+        Dim service = New StandIn(seedFile)
         AppSettings.Username = "demo"
         AppSettings.Password = "demo"
         AppSettings.WebServiceURL = ""
         Global.ReceiveBridge.My.MySettings.Default("ReceiveBridge_POServices_POServices") = service.Url & "/POServices.asmx"
         Global.ReceiveBridge.My.MySettings.Default("ShipBridge_SCOrdersWebService_WebService") = service.Url & "/WebService.asmx"
         WebHelper.Clear()
-    End Sub
+        Return service
+    End Function
 
     Public Overrides Sub Dispose()
         service?.Dispose()
@@ -30,7 +32,7 @@ Public Class MainGridTests
     End Sub
 
     ''' <summary>Pumps the window's messages until the list has loaded and the controls are back on.</summary>
-    Private Shared Sub WaitForList(frm As frmMainGrid)
+    Friend Shared Sub WaitForList(frm As frmMainGrid)
         Dim giveUp = DateTime.Now.AddSeconds(120)
         Do
             Application.DoEvents()
@@ -39,19 +41,19 @@ Public Class MainGridTests
         Assert.True(frm.btnRefresh.Enabled, "The list did not finish loading.")
     End Sub
 
-    Private Shared Function IDs(frm As frmMainGrid, gridName As String) As String()
+    Friend Shared Function IDs(frm As frmMainGrid, gridName As String) As String()
         Dim grid = CType(frm.Controls.Find(gridName, True).Single(), RadGridView)
         Return grid.Rows.Select(Function(r) CStr(r.Cells("ID").Value)).ToArray()
     End Function
 
-    Private Shared Function Open() As frmMainGrid
+    Friend Shared Function Open() As frmMainGrid
         Dim frm As New frmMainGrid(Nothing, True)
         frm.Show()
         WaitForList(frm)
         Return frm
     End Function
 
-    Private Shared Sub ShowMode(frm As frmMainGrid, mode As ToolStripItem)
+    Friend Shared Sub ShowMode(frm As frmMainGrid, mode As ToolStripItem)
         mode.PerformClick()
         WaitForList(frm)
         frm.btnRefresh.PerformClick()
@@ -60,7 +62,7 @@ Public Class MainGridTests
 
     <Fact>
     Public Sub EachModeListsItsRecordsFromTheService()
-        Connect()
+        service = Connect()
         Using frm = Open()
             Assert.Equal({"1001", "1002", "1003", "1004"}, IDs(frm, "grdMain"))
 
@@ -75,7 +77,7 @@ Public Class MainGridTests
 
     <Fact>
     Public Sub OnlyOrderedPOsKeepsTheOpenModeToOrderedPurchaseOrders()
-        Connect()
+        service = Connect()
         AppSettingsRB.OnlyOrderedPOs = True
         Using frm = Open()
             Assert.Equal({"1001", "1003"}, IDs(frm, "grdMain"))
@@ -94,7 +96,7 @@ Public Class MainGridTests
             seed = Path.GetTempFileName()
             File.WriteAllText(seed, File.ReadAllText(original).Replace("""useOneOrderChunks"": false", """useOneOrderChunks"": true"))
         End If
-        Connect(seed)
+        service = Connect(seed)
         AppSettingsRB.LoadPOsInChunks = inChunks
         AppSettingsRB.PurchaseOrdersPerChunk = 3
         Using frm = Open()

@@ -86,6 +86,16 @@ Namespace Global.ShipBridge
             End Get
         End Property
 
+        ''' <summary>False sends the web requests straight to the services, past the system's proxy.</summary>
+        Public Shared Property UseProxy As Boolean
+            Get
+                Return RegistryManager.GetBoolean("UseProxy", True)
+            End Get
+            Set(value As Boolean)
+                RegistryManager.SetBoolean("UseProxy", value)
+            End Set
+        End Property
+
         ''' <summary>Set where the product runs as a scan station only; the grids' controls are then hidden.</summary>
         Public Shared ReadOnly Property ShouldUseScanShipOnlyForAnyReason As Boolean
             Get
@@ -165,27 +175,37 @@ Namespace Global.ShipBridge
         Public Property ColumnKey As String
         Public Property Width As Integer
 
+        ''' <summary>The widths of the RMA grid.</summary>
         Public Shared Function LoadSettingsShipped() As List(Of GridSetting)
-            Return Load("GridSettingsShipped")
+            Return Load("GridRMA")
         End Function
 
+        ''' <summary>The widths of the purchase order grids.</summary>
         Public Shared Function LoadSettingsUnshipped() As List(Of GridSetting)
-            Return Load("GridSettingsUnshipped")
+            Return Load("GridPO")
         End Function
 
-        ''' <summary>The hidden columns of a grid ("GridPO", "GridRMA"), stored as "Key|Key".</summary>
+        ''' <summary>The hidden columns of a grid ("GridPO", "GridRMA"), stored as "Key|Key" under POHiddenColumns, RMAHiddenColumns.</summary>
         Public Shared Function LoadHiddenByKey(key As String) As List(Of String)
-            Return RegistryManager.GetValue(key & "Hidden").Split({"|"c}, StringSplitOptions.RemoveEmptyEntries).ToList()
+            Return RegistryManager.GetValue(HiddenName(key)).Split({"|"c}, StringSplitOptions.RemoveEmptyEntries).ToList()
         End Function
 
-        ''' <summary>Widths are stored as "Key:Width|Key:Width".</summary>
-        Private Shared Function Load(key As String) As List(Of GridSetting)
+        Public Shared Sub SaveHiddenByKey(key As String, hidden As IEnumerable(Of String))
+            RegistryManager.SetValue(HiddenName(key), String.Join("|", hidden))
+        End Sub
+
+        Private Shared Function HiddenName(key As String) As String
+            Return key.Substring("Grid".Length) & "HiddenColumns"
+        End Function
+
+        ''' <summary>Each width is stored under "ColWidth_{grid}_{column}".</summary>
+        Private Shared Function Load(grid As String) As List(Of GridSetting)
+            Dim prefix = "ColWidth_" & grid & "_"
             Dim result As New List(Of GridSetting)
-            For Each part In RegistryManager.GetValue(key).Split({"|"c}, StringSplitOptions.RemoveEmptyEntries)
-                Dim fields = part.Split(":"c)
+            For Each pair In RegistryManager.GetAll().Where(Function(p) p.Key.StartsWith(prefix))
                 Dim width As Integer
-                If fields.Length = 2 AndAlso Integer.TryParse(fields(1), width) Then
-                    result.Add(New GridSetting With {.ColumnKey = fields(0), .Width = width})
+                If Integer.TryParse(pair.Value, width) Then
+                    result.Add(New GridSetting With {.ColumnKey = pair.Key.Substring(prefix.Length), .Width = width})
                 End If
             Next
             Return result

@@ -14,10 +14,11 @@ Namespace Global.ShipBridge
         Currency
     End Enum
 
-    ''' <summary>The kinds of record the web site has a page for.</summary>
+    ''' <summary>The kinds of page the web site has: a record's, and the product's change log.</summary>
     Public Enum UrlType
         PurchaseOrder
         RMA
+        ChangeLog
     End Enum
 
     ''' <summary>A cached object that counts as expired some minutes after it was last set.</summary>
@@ -139,6 +140,22 @@ Namespace Global.ShipBridge
                 all.Remove("SavedLoginCredentials")
             End If
             Return all
+        End Function
+
+        ''' <summary>Writes the settings to an XML file: a Setting element, by Name, for each.</summary>
+        Public Shared Sub ExportToFile(fileName As String, includeCredentials As Boolean)
+            Dim doc As New XDocument(New XElement("Settings", New XAttribute("Product", RegistryManager.ProductName),
+                GetSettingsList(includeCredentials).OrderBy(Function(p) p.Key).Select(Function(p) New XElement("Setting", New XAttribute("Name", p.Key), p.Value))))
+            doc.Save(fileName)
+        End Sub
+
+        ''' <summary>Stores each setting of a file that ExportToFile wrote; returns how many.</summary>
+        Public Shared Function ImportFromFile(fileName As String) As Integer
+            Dim settings = XDocument.Load(fileName).Root.Elements("Setting").ToList()
+            For Each setting In settings
+                RegistryManager.SetValue(CStr(setting.Attribute("Name")), setting.Value)
+            Next
+            Return settings.Count
         End Function
     End Class
 

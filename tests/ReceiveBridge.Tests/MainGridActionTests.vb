@@ -1,0 +1,340 @@
+Imports System.Drawing
+Imports System.IO
+Imports System.Net
+Imports ReceiveBridge
+Imports ShipBridge
+Imports Telerik.WinControls.UI
+
+''' <summary>
+''' The main grid's filters, row menu and main menu, run through the window's own handlers against
+''' the stand-in service. Dialogs are answered as they open.
+''' </summary>
+Public Class MainGridActionTests
+    Inherits RegistryScope
+
+    Private service As StandIn
+
+    Public Overrides Sub Dispose()
+        frmScanPO.instance?.Dispose()
+        service?.Dispose()
+        MyBase.Dispose()
+    End Sub
+
+    ''' <summary>Runs answer on the next modal window that isFor picks (any, without it), once it shows.</summary>
+    Private Shared Sub WhenDialogOpens(answer As Action(Of Form), Optional isFor As Func(Of Form, Boolean) = Nothing)
+        Dim timer As New Timer With {.Interval = 50}
+        AddHandler timer.Tick,
+            Sub(s, e)
+                Dim dialog = Application.OpenForms.Cast(Of Form)().LastOrDefault(Function(f) f.Modal AndAlso f.Visible AndAlso (isFor Is Nothing OrElse isFor(f)))
+                If dialog Is Nothing Then Return
+                timer.Dispose()
+                answer(dialog)
+            End Sub
+        timer.Start()
+    End Sub
+
+    Private Shared Function All(Of T As Control)(parent As Control) As List(Of T)
+        Dim found As New List(Of T)
+        For Each c As Control In parent.Controls
+            If TypeOf c Is T Then found.Add(CType(c, T))
+            found.AddRange(All(Of T)(c))
+        Next
+        Return found
+    End Function
+
+    Private Shared Sub Click(dialog As Form, text As String)
+        All(Of Button)(dialog).First(Function(b) b.Text.Replace("&", "") = text).PerformClick()
+    End Sub
+
+    ''' <summary>Types the text into a prompt and accepts it.</summary>
+    Private Shared Sub Answer(prompt As Form, text As String)
+        All(Of TextBox)(prompt).Single().Text = text
+        prompt.AcceptButton.PerformClick()
+    End Sub
+
+    ''' <summary>Starts the stand-in and opens the window on it, showing the RMAs when asked.</summary>
+    Private Function Connected(Optional rmaMode As Boolean = False, Optional seed As String = Nothing) As frmMainGrid
+        service = MainGridTests.Connect(seed)
+        Dim frm = MainGridTests.Open()
+        If rmaMode Then MainGridTests.ShowMode(frm, frm.ModeRMA)
+        Return frm
+    End Function
+
+    ''' <summary>Makes the row of that PO # or RMA # the grid's current row.</summary>
+    Private Shared Function AtRow(frm As frmMainGrid, gridName As String, id As String) As RadGridView
+        Dim g = Grid(frm, gridName)
+        g.CurrentRow = RowOf(g, id)
+        Return g
+    End Function
+
+    Private Shared Function Grid(frm As frmMainGrid, name As String) As RadGridView
+        Return CType(frm.Controls.Find(name, True).Single(), RadGridView)
+    End Function
+
+    Private Shared Function RowOf(g As RadGridView, id As String) As GridViewRowInfo
+        Return g.Rows.First(Function(r) CStr(r.Cells("ID").Value) = id)
+    End Function
+
+    Private Shared Sub Refresh(frm As frmMainGrid)
+        frm.btnRefresh.PerformClick()
+        MainGridTests.WaitForList(frm)
+    End Sub
+
+    <Fact>
+    Public Sub DateFiltersReachTheSearchAndAreKeptForTheNextStart()
+        Using frm = Connected()
+            frm.dtpFrom.Value = New Date(2024, 3, 5)
+            frm.cbDateFrom.Checked = True
+            Assert.True(frm.dtpFrom.Enabled)
+            Assert.StartsWith("Filter: From", frm.CurrentFilterLabel.Text)
+            Refresh(frm)
+            Assert.Equal({"1002", "1003", "1004"}, MainGridTests.IDs(frm, "grdMain"))
+        End Using
+        Using frm = MainGridTests.Open()
+            Assert.True(frm.cbDateFrom.Checked)
+            Assert.Equal(New Date(2024, 3, 5), frm.dtpFrom.Value.Date)
+            Assert.Equal({"1002", "1003", "1004"}, MainGridTests.IDs(frm, "grdMain"))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub AChosenVendorShowsInTheStatusBarAndReachesTheSearch()
+        Using frm = Connected()
+            frm.cmbFilterVendor.SelectedIndex = frm.cmbFilterVendor.FindStringExact("Bolt & Nut Co")
+            Assert.Equal("Filter: Vendor Bolt & Nut Co", frm.CurrentFilterLabel.Text)
+            Refresh(frm)
+            Assert.Equal({"1002"}, MainGridTests.IDs(frm, "grdMain"))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub ANonNumericRMAOrderIDIsMarkedAndSetsNoFilter()
+        Using frm = Connected(True)
+            frm.tbFilterOrderID.Text = "90x2"
+            Assert.NotEqual("", frm.errProviderOrderID.GetError(frm.tbFilterOrderID))
+            Refresh(frm)
+            Assert.Equal({"501", "502", "503"}, MainGridTests.IDs(frm, "grdRMA"))
+
+            frm.tbFilterOrderID.Text = "9002"
+            Assert.Equal("", frm.errProviderOrderID.GetError(frm.tbFilterOrderID))
+            Refresh(frm)
+            Assert.Equal({"502"}, MainGridTests.IDs(frm, "grdRMA"))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub TheCustomerNameHidesTheLoadedRowsOfOtherCustomers()
+        Using frm = Connected(True)
+            frm.tbFilterCustomerName.Text = "dan"
+            Dim shown = Grid(frm, "grdRMA").Rows.Where(Function(r) r.IsVisible).Select(Function(r) CStr(r.Cells("ID").Value))
+            Assert.Equal({"502"}, shown)
+            Assert.Equal("Showing 1 of 3", frm.TotalNumberOfOrders.Text)
+        End Using
+    End Sub
+
+    ''' <summary>Only the newer RMA search takes a source order #.</summary>
+    <Fact>
+    Public Sub ASourceOrderNumberIsMarkedWhenTheServiceCannotSearchByIt()
+        Dim seed = Path.GetTempFileName()
+        File.WriteAllText(seed, File.ReadAllText(Path.Combine(StandIn.RepositoryRoot(), "stubs", "SoapStandIn", "seed.json")).Replace("""features"": [ ""RMAPOFILTERS"" ]", """features"": [ ]"))
+        Using frm = Connected(True, seed)
+            frm.tbFilterOrderSourceOrderID.Text = "WEB-33017"
+            Assert.NotEqual("", frm.errProviderSourceOrderID.GetError(frm.tbFilterOrderSourceOrderID))
+        End Using
+        File.Delete(seed)
+    End Sub
+
+    <Fact>
+    Public Sub TheRowMenuOpensOnARowWithTheActionsOfTheMode()
+        Using frm = Connected()
+            Dim g = Grid(frm, "grdMain")
+            g.CurrentRow = Nothing
+            frm.ctxMenu.Show(g, New Point(40, 40))
+            Assert.False(frm.ctxMenu.Visible)
+
+            g.CurrentRow = g.Rows(1)
+            frm.ctxMenu.Show(g, New Point(40, 40))
+            Assert.True(frm.ctxMenu.Visible)
+            Assert.True(frm.EditReceivingsToolStripMenuItem.Available AndAlso frm.AddDocumentsToolStripMenuItem.Available AndAlso frm.ManageDocumentsToolStripMenuItem.Available)
+            frm.ctxMenu.Close()
+
+            MainGridTests.ShowMode(frm, frm.ModeRMA)
+            Dim rmas = Grid(frm, "grdRMA")
+            rmas.CurrentRow = rmas.Rows(0)
+            frm.ctxMenu.Show(rmas, New Point(40, 40))
+            Assert.False(frm.EditReceivingsToolStripMenuItem.Available OrElse frm.AddDocumentsToolStripMenuItem.Available OrElse frm.ManageDocumentsToolStripMenuItem.Available)
+            frm.ctxMenu.Close()
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub OpenInScanDialogPutsTheRowsPurchaseOrderInTheOneReceivingWindow()
+        Using frm = Connected()
+            Dim g = AtRow(frm, "grdMain", "1002")
+            frm.MarkForShippingToolStripMenuItem.PerformClick()
+            Dim scan = frmScanPO.instance
+            Assert.True(scan IsNot Nothing AndAlso scan.Visible)
+            Assert.Equal("1002", scan.tbPO.Text)
+
+            frm.btnOpenScanReceive.PerformClick()
+            Assert.Same(scan, frmScanPO.instance)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub DeletedReceivingsLeaveTheServiceAndTheRowShowsIt()
+        Using frm = Connected()
+            Dim g = AtRow(frm, "grdMain", "1002")
+            WhenDialogOpens(
+                Sub(dialog)
+                    Dim receivings = All(Of DataGridView)(dialog).Single()
+                    Assert.Equal(2, receivings.Rows.Count)
+                    receivings.SelectAll()
+                    WhenDialogOpens(Sub(box) Click(box, "Yes"), Function(f) f IsNot dialog)
+                    Click(dialog, "Delete")
+                    Assert.Equal(0, receivings.Rows.Count)
+                    Click(dialog, "Close")
+                End Sub)
+            frm.EditReceivingsToolStripMenuItem.PerformClick()
+            Assert.Equal(2, service.Calls("PurchaseItemReceive_Delete"))
+            Assert.Equal("NotReceived", RowOf(g, "1002").Cells("Receive").Value)
+        End Using
+    End Sub
+
+    ''' <summary>A received quantity must be a whole number, 0 or more; only a changed one is sent.</summary>
+    <Fact>
+    Public Sub OnlyAValidChangedQuantityOfAReceivingIsSent()
+        Using frm = Connected()
+            Dim g = AtRow(frm, "grdMain", "1002")
+            WhenDialogOpens(
+                Sub(dialog)
+                    Dim qty = All(Of DataGridView)(dialog).Single().Rows(0).Cells("QtyReceived")
+                    qty.Value = "-3"
+                    WhenDialogOpens(Sub(box) Click(box, "OK"), Function(f) f IsNot dialog)
+                    Click(dialog, "Save")
+                    Assert.Equal(0, service.Calls("PurchaseItemReceive_Update"))
+                    qty.Value = "420"
+                    Click(dialog, "Save")
+                End Sub)
+            frm.EditReceivingsToolStripMenuItem.PerformClick()
+            Assert.Equal(1, service.Calls("PurchaseItemReceive_Update"))
+            Using ps = WebHelper.GetPurchaseOrderService()
+                Assert.Equal({420, 80}, ps.PurchaseItemReceive_ListAllByPurchaseID(1002).Select(Function(r) r.QtyReceived))
+                Assert.Equal(500, ps.GetPurchaseOrderInfos({1002})(0).Items.First(Function(i) i.ProductID = "BLT-M6").QtyReceived)
+            End Using
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub NotesGoToThePurchaseOrderOrTheRMA()
+        Using frm = Connected()
+            AtRow(frm, "grdMain", "1001")
+            WhenDialogOpens(Sub(prompt) Answer(prompt, "Pallet damaged"))
+            frm.AddNotToolStripMenuItem.PerformClick()
+            Using web As New WebClient()
+                Assert.Contains("Pallet damaged", web.DownloadString(service.Url & "/web/PurchaseOrder/1001"))
+            End Using
+
+            MainGridTests.ShowMode(frm, frm.ModeRMA)
+            Dim rmas = AtRow(frm, "grdRMA", "502")
+            WhenDialogOpens(Sub(prompt) Answer(prompt, "Box opened"))
+            frm.AddNotToolStripMenuItem.PerformClick()
+            Assert.Equal("Box opened", RowOf(rmas, "502").Cells("Notes").Value)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub CustomizeInterfaceHidesTheColumnsLeftUnticked()
+        Using frm = Connected()
+            WhenDialogOpens(
+                Sub(dialog)
+                    Dim columns = All(Of CheckedListBox)(dialog).Single()
+                    columns.SetItemChecked(columns.Items.IndexOf("Vendor"), False)
+                    Click(dialog, "OK")
+                End Sub)
+            frm.CustomizeInterfaceToolStripMenuItem.PerformClick()
+            Assert.False(Grid(frm, "grdMain").Columns("Vendor").IsVisible)
+            Assert.False(Grid(frm, "grdReceived").Columns("Vendor").IsVisible)
+            Assert.Equal({"Vendor"}, AppSettingsRB.POHiddenColumns)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub RecognizeScannerKeepsThatTheScannerSendsNoEnter()
+        AppSettingsRB.AutoHitEnter = False
+        Using frm = Connected()
+            WhenDialogOpens(
+                Sub(dialog)
+                    WhenDialogOpens(Sub(box) Click(box, "OK"), Function(f) f IsNot dialog)
+                    All(Of TextBox)(dialog).Single().Text = "012345678905"
+                End Sub)
+            frm.RecognizeStripMenuItem.PerformClick()
+            Assert.True(AppSettingsRB.AutoHitEnter)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub OptionsSavedWithRMAOnlyShowTheRMAs()
+        Using frm = Connected()
+            WhenDialogOpens(
+                Sub(options)
+                    AppSettingsRB.RMAOnly = True
+                    options.DialogResult = DialogResult.OK
+                End Sub, Function(f) TypeOf f Is frmOptions)
+            frm.OptionsToolStripMenuItem.PerformClick()
+            MainGridTests.WaitForList(frm)
+            Assert.Equal(RBMode.RMA, CurrentStateRB.Mode)
+            Assert.False(frm.ModePO.Available)
+            Assert.Equal({"501", "502", "503"}, MainGridTests.IDs(frm, "grdRMA"))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub TurningTheProxyOffSendsTheCallsStraightToTheService()
+        Using frm = Connected()
+            frm.TurnOffToolStripMenuItem.PerformClick()
+            Assert.True(frm.TurnOffToolStripMenuItem.Checked AndAlso Not frm.TurnOnToolStripMenuItem.Checked)
+            Using ps = WebHelper.GetPurchaseOrderService()
+                Assert.Null(DirectCast(ps.Proxy, WebProxy).Address)
+            End Using
+            Refresh(frm)
+            Assert.Equal(4, MainGridTests.IDs(frm, "grdMain").Length)
+
+            frm.TurnOnToolStripMenuItem.PerformClick()
+            Using ps = WebHelper.GetPurchaseOrderService()
+                Assert.Null(ps.Proxy)
+            End Using
+        End Using
+    End Sub
+
+    ''' <summary>Closing keeps the widths and sorts for the next window, and closes the receiving window.</summary>
+    <Fact>
+    Public Sub ClosingKeepsColumnWidthsAndSortsAndClosesTheReceivingWindow()
+        Using frm = Connected()
+            Dim g = Grid(frm, "grdMain")
+            g.Columns("Vendor").Width = 321
+            g.Columns("Description").SortOrder = RadSortOrder.Descending
+            frm.btnOpenScanReceive.PerformClick()
+            frm.Close()
+            Assert.Null(frmScanPO.instance)
+        End Using
+        Using frm = MainGridTests.Open()
+            Assert.Equal(321, Grid(frm, "grdMain").Columns("Vendor").Width)
+            Assert.Equal({"1001", "1004", "1003", "1002"}, MainGridTests.IDs(frm, "grdMain"))
+        End Using
+    End Sub
+
+    ''' <summary>The password and saved logins go into a settings file only when asked for.</summary>
+    <Fact>
+    Public Sub ExportedSettingsAreImportedBack()
+        Dim file = Path.GetTempFileName()
+        AppSettings.Password = "secret"
+        AppSettingsRB.HideTotals = True
+        frmImportExportOptions.ExportToFile(file, False)
+        Assert.DoesNotContain("Password", IO.File.ReadAllText(file))
+        AppSettingsRB.HideTotals = False
+        Assert.True(frmImportExportOptions.ImportFromFile(file) > 0)
+        Assert.True(AppSettingsRB.HideTotals)
+        IO.File.Delete(file)
+    End Sub
+End Class
