@@ -1,7 +1,9 @@
-Imports System.Drawing.Printing
 Imports System.Reflection
 Imports Microsoft.Win32
+Imports ReceiveBridge.PrinterClasses
 Imports ShipBridge.SCOrdersWebService
+Imports Skustack.Scale.Api.Client.SignalR.Concrete
+Imports Skustack.Scale.Api.Client.SignalR.Contracts
 
 ''' <summary>
 ''' The handlers of the options: every control shows its setting on Load, and Save writes them back
@@ -12,6 +14,8 @@ Partial Public Class frmOptions
 
     ''' <summary>The tab shown before the Admin tab was chosen; a wrong password goes back to it.</summary>
     Private lastPage As TabPage
+    ''' <summary>The scale hub client the form was given; Cancel hands it back.</summary>
+    Private hubAtLoad As IReceiverHubClient
 
     ''' <summary>Each check box and the AppSettingsRB property it shows.</summary>
     Private Function SettingBoxes() As Dictionary(Of CheckBox, String)
@@ -42,7 +46,8 @@ Partial Public Class frmOptions
             {cbAckNotes, NameOf(AppSettingsRB.AckNotes)}, {cbFirstCheckSelected, NameOf(AppSettingsRB.FirstCheckSelected)},
             {cbQtyOneByOne, NameOf(AppSettingsRB.QtyOneByOne)}, {cbEnableFBAAllocation, NameOf(AppSettingsRB.EnableFBAAllocation)},
             {cbShowSKULink, NameOf(AppSettingsRB.ShowSKULink)}, {cbPOSaveProductChanges, NameOf(AppSettingsRB.POSaveProductChanges)},
-            {cbPOChunks, NameOf(AppSettingsRB.LoadPOsInChunks)}, {cbZPL, NameOf(AppSettingsRB.UseZPL)}}
+            {cbPOChunks, NameOf(AppSettingsRB.LoadPOsInChunks)}, {cbZPL, NameOf(AppSettingsRB.UseZPL)},
+            {cbActivate4DScale, NameOf(AppSettingsRB.Activate4DScale)}}
     End Function
 
     ''' <summary>The check boxes kept through AppSettings.OptionFlag, by their registry key.</summary>
@@ -71,9 +76,8 @@ Partial Public Class frmOptions
         tbWebURL.Text = AppSettings.WebServiceURL
         lblURLSetByAdmin.Visible = tbWebURLAdmin.Text.Length > 0
 
-        For Each printer As String In PrinterSettings.InstalledPrinters
-            cmbPrinter.Items.Add(printer)
-        Next
+        hubAtLoad = currentHub
+        cmbPrinter.Items.AddRange(LabelPrinter.GetInstalledPrinters().ToArray())
         LoadOptions()
         LoadLocations()
         For Each login In AppSettingsRB.SavedLoginCredentials
@@ -107,6 +111,7 @@ Partial Public Class frmOptions
         If printer.Length > 0 AndAlso Not cmbPrinter.Items.Contains(printer) Then cmbPrinter.Items.Add(printer)
         cmbPrinter.SelectedIndex = cmbPrinter.Items.IndexOf(printer)
         Dependents_CheckedChanged(Nothing, EventArgs.Empty)
+        Show4DScale()
     End Sub
 
     ''' <summary>Fills the locations and stations of the saved login from the service; lblLocationNo tells when they could not be read.</summary>
@@ -185,6 +190,12 @@ Partial Public Class frmOptions
         AppSettings.DownloadOnDemand = cbNoAutoDl.Checked
         AppSettings.AutoLogOffMinutes = If(cbAutoLogOffMin.Checked, CInt(nudAutoLogOffMin.Value), 0)
         frmMainGrid.RestrictWH = cbRestrictWH.Checked
+        If cbActivate4DScale.Checked Then
+            AppSettingsRB.Selected4DScale = If(currentHub?.SelectedScale, "")
+        ElseIf currentHub IsNot Nothing Then
+            currentHub.DisconnectAsync()
+            currentHub = Nothing
+        End If
         AppSettingsRB.LabelPrinterLaser = rbLaser.Checked
         AppSettingsRB.LabelPrinterThermal = rbThermal.Checked
         AppSettingsRB.PurchaseOrdersPerChunk = CInt(nudPOChunks.Value)
@@ -199,6 +210,9 @@ Partial Public Class frmOptions
     End Sub
 
     Private Sub btnCancel_Click(sender As Object, e As EventArgs) Handles btnCancel.Click
+        If currentHub IsNot hubAtLoad Then currentHub?.DisconnectAsync()
+        currentHub = hubAtLoad
+        currentHub?.SelectScale(AppSettingsRB.Selected4DScale)
         DialogResult = DialogResult.Cancel
         Close()
     End Sub
@@ -302,6 +316,87 @@ Partial Public Class frmOptions
         Using frm As New frmRecognizeBarcodeScanner()
             If frm.ShowDialog(Me) = DialogResult.OK Then cbAutoHit.Checked = frm.AutoHit
         End Using
+    End Sub
+
+    ''' <summary>Prints a sample label with the printer and options chosen on the Labels page, saved or not.</summary>
+    Private Sub Button2_Click(sender As Object, e As EventArgs) Handles Button2.Click
+        Dim settings = LabelSettings.Current()
+        settings.PrinterName = CStr(cmbPrinter.SelectedItem)
+        settings.IsThermal = cbIsLabelPrinterThermal.Checked
+        settings.UseZPL = cbZPL.Checked
+        settings.Stock3x1 = cb3x1.Checked
+        settings.Barcodes = cbBarcodes.Checked
+        If LabelPrinter.PrintTestLabel(settings) Then
+            MessageBox.Show("A test label was sent to " & settings.PrinterName & ".", Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Information)
+        End If
+    End Sub
+
+    ''' <summary>Opens the scale test window (one at a time) on the form's scale hub client.</summary>
+    Private Sub btnScale_Click(sender As Object, e As EventArgs) Handles btnScale.Click
+        If m_frmTest Is Nothing OrElse m_frmTest.IsDisposed Then m_frmTest = New frmTesting(currentHub)
+        m_frmTest.Show(Me)
+        m_frmTest.Activate()
+    End Sub
+
+    ''' <summary>Shows the 4D scale's state; its commands are enabled while it is activated.</summary>
+    Private Sub Show4DScale()
+        For Each button In {btnSelect4DScale, btnTare4DScale, btnCalibrate4DScale, btnGetReadings4DScale, btnGoToAccount4DScale}
+            button.Enabled = cbActivate4DScale.Checked AndAlso currentHub IsNot Nothing
+        Next
+        lblSelected4DScale.Text = "Selected scale: " & If(String.IsNullOrEmpty(currentHub?.SelectedScale), "(first of the account)", currentHub?.SelectedScale)
+        lbl4DScaleStatus.Text = "Status: " & If(currentHub IsNot Nothing AndAlso currentHub.IsConnected, "connected", "not connected")
+    End Sub
+
+    ''' <summary>Activating makes a client of the scale hub (kept on Save) and connects it.</summary>
+    Private Async Sub cbActivate4DScale_CheckedChanged(sender As Object, e As EventArgs) Handles cbActivate4DScale.CheckedChanged
+        If cbActivate4DScale.Checked Then
+            currentHub = If(currentHub, New ReceiverHubClient(My.MySettings.Default.Skustack_Scale_HubURL, AppSettingsRB.Selected4DScale))
+        End If
+        Show4DScale()
+        If cbActivate4DScale.Checked AndAlso Not currentHub.IsConnected Then
+            Await currentHub.ConnectAsync()
+            If Not IsDisposed Then Show4DScale()
+        End If
+    End Sub
+
+    ''' <summary>Lists the account's scales under the button; the one chosen gets the commands.</summary>
+    Private Async Sub btnSelect4DScale_Click(sender As Object, e As EventArgs) Handles btnSelect4DScale.Click
+        Try
+            Dim scales = Await currentHub.ListScalesAsync()
+            btnSelect4DScale.ContextMenuStrip = New ContextMenuStrip()
+            For Each id In scales
+                btnSelect4DScale.ContextMenuStrip.Items.Add(id, Nothing, Sub()
+                                                                             currentHub.SelectScale(id)
+                                                                             Show4DScale()
+                                                                         End Sub)
+            Next
+            btnSelect4DScale.ContextMenuStrip.Show(btnSelect4DScale, 0, btnSelect4DScale.Height)
+        Catch ex As Exception
+            MessageBox.Show(ex.Message, Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Warning)
+        End Try
+        Show4DScale()
+    End Sub
+
+    ''' <summary>The scale commands, as in the main window's 4D Scale menu, and the scale account's web page.</summary>
+    Private Async Sub Scale4D_Click(sender As Object, e As EventArgs) Handles btnTare4DScale.Click, btnCalibrate4DScale.Click, btnGetReadings4DScale.Click, btnGoToAccount4DScale.Click
+        Dim message As String = Nothing
+        Try
+            If sender Is btnTare4DScale Then
+                Await currentHub.TareAsync()
+                message = "The scale has been tared."
+            ElseIf sender Is btnCalibrate4DScale Then
+                Await currentHub.CalibrateAsync()
+                message = "The scale has been calibrated."
+            ElseIf sender Is btnGetReadings4DScale Then
+                message = (Await currentHub.GetReadingsAsync()).ToString()
+            Else
+                Process.Start(currentHub.AccountUrl)
+            End If
+        Catch ex As Exception
+            MessageBox.Show(ex.Message, Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Warning)
+        End Try
+        Show4DScale()
+        If message IsNot Nothing Then MessageBox.Show(message, Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Information)
     End Sub
 
 End Class

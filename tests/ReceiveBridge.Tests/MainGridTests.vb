@@ -16,12 +16,7 @@ Public Class MainGridTests
 
     Private Sub Connect(Optional seedFile As String = Nothing)
         service = New StandIn(seedFile)
-        AppSettings.Username = "demo"
-        AppSettings.Password = "demo"
-        AppSettings.WebServiceURL = ""
-        Global.ReceiveBridge.My.MySettings.Default("ReceiveBridge_POServices_POServices") = service.Url & "/POServices.asmx"
-        Global.ReceiveBridge.My.MySettings.Default("ShipBridge_SCOrdersWebService_WebService") = service.Url & "/WebService.asmx"
-        WebHelper.Clear()
+        service.UseForProgram()
     End Sub
 
     Public Overrides Sub Dispose()

@@ -56,6 +56,16 @@ Public NotInheritable Class StandIn
         End SyncLock
     End Function
 
+    ''' <summary>Points the program's settings at this stand-in and logs in as demo.</summary>
+    Public Sub UseForProgram()
+        ShipBridge.AppSettings.Username = "demo"
+        ShipBridge.AppSettings.Password = "demo"
+        ShipBridge.AppSettings.WebServiceURL = ""
+        Global.ReceiveBridge.My.MySettings.Default("ReceiveBridge_POServices_POServices") = Url & "/POServices.asmx"
+        Global.ReceiveBridge.My.MySettings.Default("ShipBridge_SCOrdersWebService_WebService") = Url & "/WebService.asmx"
+        Global.ReceiveBridge.WebHelper.Clear()
+    End Sub
+
     Public Sub Dispose() Implements IDisposable.Dispose
         Try
             If Not process.HasExited Then process.Kill()

@@ -1,0 +1,283 @@
+Imports System.IO
+Imports ReceiveBridge
+Imports ShipBridge
+Imports ShipBridge.SCOrdersWebService
+
+''' <summary>
+''' The options window on the stand-in service: every control shows its stored setting, Save writes
+''' them back (Cancel does not), and its buttons do their jobs.
+''' </summary>
+Public Class OptionsTests
+    Inherits RegistryScope
+
+    Private ReadOnly service As New StandIn()
+    Private ReadOnly answers As New ModalAnswers()
+
+    Public Sub New()
+        service.UseForProgram()
+    End Sub
+
+    Public Overrides Sub Dispose()
+        answers.Dispose()
+        service.Dispose()
+        MyBase.Dispose()
+    End Sub
+
+    Private Shared Function Open() As frmOptions
+        Dim frm As New frmOptions()
+        frm.Show()
+        Application.DoEvents()
+        Return frm
+    End Function
+
+    ''' <summary>Pumps messages until the condition holds (the boxes are answered on a timer).</summary>
+    Private Shared Sub WaitFor(condition As Func(Of Boolean))
+        Dim giveUp = DateTime.Now.AddSeconds(30)
+        While Not condition() AndAlso DateTime.Now < giveUp
+            Application.DoEvents()
+            Threading.Thread.Sleep(20)
+        End While
+        Assert.True(condition(), "Timed out.")
+    End Sub
+
+    Private Sub Click(button As Button, Optional messages As Integer = 1)
+        Dim before = answers.Messages.Count
+        button.PerformClick()
+        WaitFor(Function() answers.Messages.Count >= before + messages)
+    End Sub
+
+    <Fact>
+    Public Sub OptionsShowTheStoredSettingsAndSaveWritesTheChangesBack()
+        AppSettingsRB.HideTotals = True
+        AppSettingsRB.PurchaseOrdersPerChunk = 12
+        AppSettings.AutoLogOffMinutes = 15
+        AppSettings.LocationID = 2
+        AppSettings.StationID = 3
+        AppSettingsRB.VendorNameToSkipSerialNumberPrompt = "Acme"
+        Using frm = Open()
+            Assert.True(frm.cbHideTotals.Checked)
+            Assert.Equal(12D, frm.nudPOChunks.Value)
+            Assert.True(frm.cbAutoLogOffMin.Checked)
+            Assert.Equal(15D, frm.nudAutoLogOffMin.Value)
+            Assert.Equal("Annex", CType(frm.tbLocation.SelectedItem, Location).LocationName)
+            Assert.Equal("Annex Desk", CType(frm.tbStation.SelectedItem, ShippingStation).StationName)
+            Assert.Equal("Acme", frm.tbSkipSerialNumberPromptForVendor.Text)
+            Assert.Equal("demo", frm.tbUsername.Text)
+
+            frm.cbHideTotals.Checked = False
+            frm.cbNoAutoDl.Checked = True
+            frm.cbAutoLogOffMin.Checked = False
+            frm.tbLocation.SelectedIndex = 0
+            frm.tbTeamName.Text = "acme"
+            frm.btnSave.PerformClick()
+
+            Assert.Equal(DialogResult.OK, frm.DialogResult)
+        End Using
+        Assert.False(AppSettingsRB.HideTotals)
+        Assert.True(AppSettings.DownloadOnDemand)
+        Assert.Equal(0, AppSettings.AutoLogOffMinutes)
+        Assert.Equal({1, 1}, {AppSettings.LocationID, AppSettings.StationID})
+        Assert.Equal("acme", AppSettings.TeamName)
+        Assert.Equal(12, AppSettingsRB.PurchaseOrdersPerChunk)
+    End Sub
+
+    <Fact>
+    Public Sub CancelLeavesEverySettingAsItWas()
+        Dim before = RegistryManager.GetAll()
+        Using frm = Open()
+            frm.cbSerials.Checked = Not frm.cbSerials.Checked
+            frm.tbUsername.Text = "someone"
+            frm.btnCancel.PerformClick()
+            Assert.Equal(DialogResult.Cancel, frm.DialogResult)
+        End Using
+        Assert.Equal(before, RegistryManager.GetAll())
+    End Sub
+
+    <Fact>
+    Public Sub TestConnectionTellsAGoodLoginFromAWrongPassword()
+        Using frm = Open()
+            Click(frm.btnTest)
+            frm.tbPassword.Text = "wrong"
+            Click(frm.btnTest)
+        End Using
+        Assert.Equal({"Connection test succeeded.", "Connection test failed: Invalid username or password."}, answers.Messages)
+        Assert.Equal("demo", AppSettings.Password)
+    End Sub
+
+    <Fact>
+    Public Sub ChoosingALocationListsItsStations()
+        Using frm = Open()
+            frm.tbLocation.SelectedIndex = 0
+            Assert.Equal({"Dock 1", "Dock 2"}, frm.tbStation.Items.Cast(Of ShippingStation).Select(Function(s) s.StationName))
+            frm.tbLocation.SelectedIndex = 1
+            Assert.Equal({"Annex Desk"}, frm.tbStation.Items.Cast(Of ShippingStation).Select(Function(s) s.StationName))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub SavedLoginsAreAddedUsedAndRemoved()
+        answers.Input = "demo"
+        Using frm = Open()
+            frm.tcPages.SelectedTab = frm.tpAdmin
+            frm.btnLoginAdd.PerformClick()
+            frm.tbUsername.Text = "other"
+            frm.tbPassword.Text = "pw"
+            frm.btnLoginAdd.PerformClick()
+            Assert.Equal(2, frm.lvLogins.Items.Count)
+
+            frm.lvLogins.Items.Cast(Of ListViewItem).Single(Function(i) i.SubItems(1).Text = "demo").Selected = True
+            Assert.True(frm.btnLoginUse.Enabled)
+            frm.btnLoginUse.PerformClick()
+            Assert.Equal({"demo", "demo"}, {frm.tbUsername.Text, frm.tbPassword.Text})
+            Assert.Equal("", frm.tbWebURLAdmin.Text)
+
+            frm.btnLoginRemove.PerformClick()
+            frm.btnSave.PerformClick()
+        End Using
+        Dim saved = AppSettingsRB.SavedLoginCredentials.Single()
+        Assert.Equal({"other", "pw", service.Url & "/WebService.asmx"}, {saved.Username, saved.Password, saved.WebService})
+    End Sub
+
+    <Fact>
+    Public Sub TheAdminTabOpensOnlyWithThePasswordAndThenCopiesTheCredentials()
+        Using frm = Open()
+            answers.Input = "wrong"
+            frm.tcPages.SelectedTab = frm.tpAdmin
+            WaitFor(Function() answers.Messages.Count = 1)
+            Assert.Equal("Wrong password.", answers.Messages(0))
+            Assert.Same(frm.tbWeb, frm.tcPages.SelectedTab)
+            Assert.False(frm.btnCopy.Enabled)
+
+            answers.Input = "demo"
+            frm.tcPages.SelectedTab = frm.tpAdmin
+            Assert.Same(frm.tpAdmin, frm.tcPages.SelectedTab)
+            Assert.True(frm.btnCopy.Enabled)
+            frm.btnCopy.PerformClick()
+            Assert.Contains("Username: demo", Clipboard.GetText())
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub AnEmptyUsernameIsNotSaved()
+        Using frm = Open()
+            frm.tbUsername.Text = ""
+            Click(frm.btnSave)
+            Assert.True(frm.failedValidation)
+            Assert.NotEqual(DialogResult.OK, frm.DialogResult)
+        End Using
+        Assert.Equal("Please enter your username and password.", answers.Messages.Single())
+        Assert.Equal("demo", AppSettings.Username)
+    End Sub
+
+    <Fact>
+    Public Sub RestoreShowsTheDefaultsWhichOnlySaveStores()
+        AppSettingsRB.Barcodes = False
+        AppSettingsRB.ShowVendorID = True
+        answers.Input = "demo"
+        Using frm = Open()
+            frm.tcPages.SelectedTab = frm.tpAdmin
+            Click(frm.btnRestore)
+            Assert.True(frm.cbBarcodes.Checked)
+            Assert.False(frm.cbVendorID.Checked)
+            Assert.Equal("demo", frm.tbUsername.Text)
+            Assert.False(AppSettingsRB.Barcodes)
+            frm.btnSave.PerformClick()
+        End Using
+        Assert.True(AppSettingsRB.Barcodes)
+        Assert.False(AppSettingsRB.ShowVendorID)
+        Assert.Equal("demo", AppSettings.Username)
+    End Sub
+
+    <Fact>
+    Public Sub DependentOptionsAreEnabledWithTheirCheckBox()
+        Using frm = Open()
+            Dim dependents = {frm.cbSingleItems, frm.cbAvailQty, frm.cbInvMoreThanZero, frm.cbImpersonate, frm.cbLessZero}
+            Assert.All(dependents, Sub(c) Assert.False(c.Enabled))
+            frm.cbCrossDock.Checked = True
+            frm.cbLinkGrid.Checked = True
+            frm.cbQOH.Checked = True
+            Assert.All(dependents, Sub(c) Assert.True(c.Enabled))
+            frm.cbPOChunks.Checked = False
+            Assert.False(frm.nudPOChunks.Enabled)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub RecognizingAScannerThatSendsNoEnterTicksAutoHit()
+        answers.OnWindow = Sub(w) w.Controls.OfType(Of TextBox)().Single().Text = "012345678905"
+        Using frm = Open()
+            frm.cbAutoHit.Checked = False
+            frm.tcPages.SelectedTab = frm.TabPage1
+            Click(frm.Button1)
+            Assert.Equal("Scanner does *not* appear to automatically send a Return character (Enter).", answers.Messages.Single())
+            Assert.True(frm.cbAutoHit.Checked)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub TheLabelTestPrintsOnTheChosenPrinter()
+        Dim spool = Path.Combine(Path.GetTempPath(), "rb-options-" & Guid.NewGuid().ToString("N"))
+        Directory.CreateDirectory(Path.Combine(spool, "Zebra"))
+        Environment.SetEnvironmentVariable("RB_PRINTER_SPOOL", spool)
+        Try
+            Using frm = Open()
+                frm.cmbPrinter.SelectedItem = "Zebra"
+                frm.cbIsLabelPrinterThermal.Checked = True
+                frm.cbZPL.Checked = True
+                frm.tcPages.SelectedTab = frm.TabPage2
+                Click(frm.Button2)
+            End Using
+            Assert.Equal("A test label was sent to Zebra.", answers.Messages.Single())
+            Assert.StartsWith("^XA", File.ReadAllText(Directory.GetFiles(Path.Combine(spool, "Zebra"), "*.prn").Single()))
+        Finally
+            Environment.SetEnvironmentVariable("RB_PRINTER_SPOOL", Nothing)
+            Directory.Delete(spool, True)
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub TheScaleTestSaysWhenNoScaleIsConnected()
+        Using frm = Open()
+            frm.tcPages.SelectedTab = frm.TabPage1
+            frm.btnScale.PerformClick()
+            Dim test = Application.OpenForms.OfType(Of frmTesting)().Single()
+            WaitFor(Function() test.lblStatus.Text.Length > 0)
+            Assert.Equal(New Skustack.Scale.Api.Client.SignalR.Contracts.ScaleNotConnectedException().Message, test.lblStatus.Text)
+        End Using
+    End Sub
+
+    ''' <summary>Every check box keeps its own setting: all of them turned over come back turned over.</summary>
+    <Fact>
+    Public Sub EveryCheckBoxComesBackAfterSaving()
+        Dim boxes As Dictionary(Of String, Boolean)
+        Dim restrictWH = frmMainGrid.RestrictWH
+        Using frm = Open()
+            Dim all = AllCheckBoxes(frm).Where(Function(c) c IsNot frm.cbActivate4DScale).ToList()
+            For Each box In all
+                box.Checked = Not box.Checked
+            Next
+            boxes = all.ToDictionary(Function(c) c.Name, Function(c) c.Checked)
+            frm.btnSave.PerformClick()
+        End Using
+        Using frm = Open()
+            Assert.Equal(boxes, AllCheckBoxes(frm).Where(Function(c) boxes.ContainsKey(c.Name)).ToDictionary(Function(c) c.Name, Function(c) c.Checked))
+        End Using
+        frmMainGrid.RestrictWH = restrictWH
+    End Sub
+
+    Private Shared Function AllCheckBoxes(parent As Control) As IEnumerable(Of CheckBox)
+        Return parent.Controls.Cast(Of Control).SelectMany(Function(c) If(TypeOf c Is CheckBox, {CType(c, CheckBox)}, AllCheckBoxes(c)))
+    End Function
+
+    <Fact>
+    Public Sub WithoutStoredValuesTheOptionsShowTheirDefaults()
+        Microsoft.Win32.Registry.CurrentUser.DeleteSubKeyTree(RegistryManager.KeyPath, False)
+        AppSettings.Username = "demo"
+        AppSettings.Password = "demo"
+        Using frm = Open()
+            Dim checkedByDefault = AllCheckBoxes(frm).Where(Function(c) c.Checked).Select(Function(c) c.Name).OrderBy(Function(n) n)
+            Assert.Equal({"cbAutoHit", "cbBarcodes", "cbInvCalcSKU", "cbLinkPO", "cbLogout", "cbPOChunks", "cbRestrictWH", "cbSaveAsAliases", "cbWarnOverr"}, checkedByDefault)
+            Assert.Equal(40D, frm.nudPOChunks.Value)
+        End Using
+    End Sub
+End Class
