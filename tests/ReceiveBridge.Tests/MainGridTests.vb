@@ -17,12 +17,7 @@ Public Class MainGridTests
     ''' <summary>Starts the stand-in and points the program's settings at it, logged in as demo.</summary>
     Friend Shared Function Connect(Optional seedFile As String = Nothing) As StandIn
         Dim service = New StandIn(seedFile)
-        AppSettings.Username = "demo"
-        AppSettings.Password = "demo"
-        AppSettings.WebServiceURL = ""
-        Global.ReceiveBridge.My.MySettings.Default("ReceiveBridge_POServices_POServices") = service.Url & "/POServices.asmx"
-        Global.ReceiveBridge.My.MySettings.Default("ShipBridge_SCOrdersWebService_WebService") = service.Url & "/WebService.asmx"
-        WebHelper.Clear()
+        service.UseForProgram()
         Return service
     End Function
 
