@@ -11,8 +11,6 @@ Partial Public Class frmMainGrid
     Private Sub frmMainGrid_Load(sender As Object, e As EventArgs) Handles Me.Load
         UsernameToolStripMenuItem.Text = AppSettings.Username
         PrepareGrid()
-        LoadFilters()
-        ShowProxyState()
         If Not overrideRefresh Then
             RefreshList()
         End If

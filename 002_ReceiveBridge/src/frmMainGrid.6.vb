@@ -1,7 +1,9 @@
 Imports System.ComponentModel
 Imports System.IO
 Imports ShipBridge
+Imports ReceiveBridge.PrinterClasses
 Imports ShipBridge.ExtensibilityCSharp
+Imports Skustack.Scale.Api.Client.SignalR.Contracts
 Imports Telerik.WinControls.UI
 
 ''' <summary>
@@ -9,6 +11,33 @@ Imports Telerik.WinControls.UI
 ''' </summary>
 Partial Public Class frmMainGrid
     Inherits System.Windows.Forms.Form
+
+    ''' <summary>
+    ''' Before the Load handlers list anything: the kept filters, the proxy ticks, the 4D scale
+    ''' menu and the auto log-off.
+    ''' </summary>
+    Protected Overrides Sub OnLoad(e As EventArgs)
+        LoadFilters()
+        ShowProxyState()
+        If hub4DScale Is Nothing Then hub4DScale = AppSettingsRB.Get4DScaleHub()
+        Show4DScaleMenu()
+        StartLogOffTimer()
+        MyBase.OnLoad(e)
+    End Sub
+
+    ''' <summary>Checks every few seconds whether the list has been idle for the minutes of Options' auto log-off.</summary>
+    Private Sub StartLogOffTimer()
+        logoffTimer?.Dispose()
+        logoffTimer = Nothing
+        If AppSettings.AutoLogOffMinutes > 0 Then logoffTimer = New Threading.Timer(AddressOf LogOffWhenIdle, Nothing, 5000, 5000)
+    End Sub
+
+    Private Sub LogOffWhenIdle(state As Object)
+        If IsIdle AndAlso DateTime.Now - IdleSince >= TimeSpan.FromMinutes(AppSettings.AutoLogOffMinutes) AndAlso IsHandleCreated Then
+            logoffTimer?.Dispose()
+            BeginInvoke(New LogOutDelegate(AddressOf LogOut), False, True)
+        End If
+    End Sub
 
 #Region "Filters"
 
@@ -290,6 +319,8 @@ Partial Public Class frmMainGrid
         UsernameToolStripMenuItem.Text = AppSettings.Username
         UpdateSaveButton()
         ShowProxyState()
+        Show4DScaleMenu()
+        StartLogOffTimer()
         If AppSettingsRB.RMAOnly AndAlso CurrentStateRB.Mode <> RBMode.RMA Then SwitchMode(RBMode.RMA)
         If Not VendorCache.ContainsKey(AppSettings.WebServiceURLCached & "|" & AppSettings.Username) Then
             ReloadWarehouses()
@@ -362,6 +393,90 @@ Partial Public Class frmMainGrid
     Private Sub ShowProxyState()
         TurnOnToolStripMenuItem.Checked = AppSettings.UseProxy
         TurnOffToolStripMenuItem.Checked = Not AppSettings.UseProxy
+    End Sub
+
+#End Region
+
+#Region "Labels and the 4D scale"
+
+    ''' <summary>
+    ''' Labels of the products of the ticked purchase orders (ordered quantity) or RMAs (returned
+    ''' quantity), or one each with DefaultTo1, on the label printer of the options.
+    ''' </summary>
+    Private Sub btnPrintLabels_Click(sender As Object, e As EventArgs) Handles btnPrintLabels.Click, PrintLabelsToolStripMenuItem.Click
+        Dim ids = CurrentGrid().Rows.Where(Function(r) r.IsVisible AndAlso CBool(If(r.Cells(SELECT_COL_NAME).Value, False))).Select(Function(r) CInt(Val(CStr(r.Cells("ID").Value)))).ToArray()
+        If ids.Length = 0 Then
+            MessageBox.Show("Please tick the orders to print labels for.", Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Information)
+            Return
+        End If
+        Dim labels As New List(Of ProductLabel)
+        Try
+            Using wait As New WaitCursor(Me), service = WebHelper.GetPurchaseOrderService()
+                If CurrentStateRB.Mode = RBMode.RMA Then
+                    For Each r In service.RMA_GetRMAs(ids)
+                        For Each i In If(r?.Items, {})
+                            Dim original = r.OriginalItems?.FirstOrDefault(Function(o) o.ID = i.OriginalOrderItemID)
+                            If original IsNot Nothing Then labels.Add(New ProductLabel(original.ProductID, original.ProductName, copies:=If(AppSettingsRB.DefaultTo1, 1, i.QtyReturned)))
+                        Next
+                    Next
+                Else
+                    For Each po In service.GetPurchaseOrderInfos(ids)
+                        For Each i In If(po?.Items, {})
+                            labels.Add(New ProductLabel(i.ProductID, i.ProductName, FirstBin(po, i.ProductID), po.FBASKUs?.GetByKey(i.ProductID, True), If(AppSettingsRB.DefaultTo1, 1, i.QtyOrdered)))
+                        Next
+                    Next
+                End If
+            End Using
+        Catch ex As Exception
+            MessageBox.Show(SoapWebHelper.CleanUpSoapError(ex), Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Warning)
+            Return
+        End Try
+        UpdatePrintedSuccessfully(LabelPrinter.PrintLabels(labels))
+    End Sub
+
+    ''' <summary>The first bin of the product in the purchase order's warehouse, if it has one.</summary>
+    Private Shared Function FirstBin(po As POServices.PurchaseOrderInfo, sku As String) As String
+        Dim keys = po.WarehouseBins?.Keys
+        Dim i = If(keys Is Nothing, -1, Array.IndexOf(keys, sku))
+        If i < 0 Then Return Nothing
+        Return po.WarehouseBins.Values(i)?.FirstOrDefault()?.BinName
+    End Function
+
+    ''' <summary>The 4D scale menu shows while a scale is activated in the options.</summary>
+    Private Sub Show4DScaleMenu()
+        For Each item As ToolStripItem In {FourDScaleToolStripMenuItem, TareStripMenuItem, CalibrateToolStripMenuItem, GetReadingsStripMenuItem, menuItemGoToAccount4DScale}
+            item.Visible = hub4DScale IsNot Nothing
+        Next
+    End Sub
+
+    ''' <summary>Runs a command of the 4D scale; a scale that can't be reached gets the client's answer.</summary>
+    Private Async Function ScaleCommand(command As Func(Of Task), done As String) As Task
+        Try
+            Await command()
+            CurrentStatusLabel.Text = done
+        Catch ex As ScaleNotConnectedException
+            MessageBox.Show(ex.Message, Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Warning)
+        End Try
+    End Function
+
+    Private Async Sub TareStripMenuItem_Click(sender As Object, e As EventArgs) Handles TareStripMenuItem.Click
+        Await ScaleCommand(Function() hub4DScale.TareAsync(), "4D scale tared.")
+    End Sub
+
+    Private Async Sub CalibrateToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles CalibrateToolStripMenuItem.Click
+        Await ScaleCommand(Function() hub4DScale.CalibrateAsync(), "4D scale calibrated.")
+    End Sub
+
+    ''' <summary>The reading shows after the menu's title, "4D Scale:".</summary>
+    Private Async Sub GetReadingsStripMenuItem_Click(sender As Object, e As EventArgs) Handles GetReadingsStripMenuItem.Click
+        Await ScaleCommand(Async Function()
+                               Dim reading = Await hub4DScale.GetReadingsAsync()
+                               FourDScaleToolStripMenuItem.Text = "4D Scale: " & reading.ToString()
+                           End Function, "4D scale read.")
+    End Sub
+
+    Private Sub menuItemGoToAccount4DScale_Click(sender As Object, e As EventArgs) Handles menuItemGoToAccount4DScale.Click
+        OpenFile(hub4DScale.AccountUrl)
     End Sub
 
 #End Region

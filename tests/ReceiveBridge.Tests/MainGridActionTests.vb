@@ -13,24 +13,18 @@ Public Class MainGridActionTests
     Inherits RegistryScope
 
     Private service As StandIn
+    Private ReadOnly answers As New ModalAnswers()
 
     Public Overrides Sub Dispose()
+        answers.Dispose()
         frmScanPO.instance?.Dispose()
         service?.Dispose()
         MyBase.Dispose()
     End Sub
 
-    ''' <summary>Runs answer on the next modal window that isFor picks (any, without it), once it shows.</summary>
-    Private Shared Sub WhenDialogOpens(answer As Action(Of Form), Optional isFor As Func(Of Form, Boolean) = Nothing)
-        Dim timer As New Timer With {.Interval = 50}
-        AddHandler timer.Tick,
-            Sub(s, e)
-                Dim dialog = Application.OpenForms.Cast(Of Form)().LastOrDefault(Function(f) f.Modal AndAlso f.Visible AndAlso (isFor Is Nothing OrElse isFor(f)))
-                If dialog Is Nothing Then Return
-                timer.Dispose()
-                answer(dialog)
-            End Sub
-        timer.Start()
+    ''' <summary>Works a dialog the program opens, once its own message loop runs; message boxes it shows are answered.</summary>
+    Private Sub InDialog(work As Action(Of Form))
+        answers.OnWindow = Sub(dialog) dialog.BeginInvoke(work, dialog)
     End Sub
 
     Private Shared Function All(Of T As Control)(parent As Control) As List(Of T)
@@ -44,12 +38,6 @@ Public Class MainGridActionTests
 
     Private Shared Sub Click(dialog As Form, text As String)
         All(Of Button)(dialog).First(Function(b) b.Text.Replace("&", "") = text).PerformClick()
-    End Sub
-
-    ''' <summary>Types the text into a prompt and accepts it.</summary>
-    Private Shared Sub Answer(prompt As Form, text As String)
-        All(Of TextBox)(prompt).Single().Text = text
-        prompt.AcceptButton.PerformClick()
     End Sub
 
     ''' <summary>Starts the stand-in and opens the window on it, showing the RMAs when asked.</summary>
@@ -185,17 +173,17 @@ Public Class MainGridActionTests
     Public Sub DeletedReceivingsLeaveTheServiceAndTheRowShowsIt()
         Using frm = Connected()
             Dim g = AtRow(frm, "grdMain", "1002")
-            WhenDialogOpens(
-                Sub(dialog)
-                    Dim receivings = All(Of DataGridView)(dialog).Single()
-                    Assert.Equal(2, receivings.Rows.Count)
-                    receivings.SelectAll()
-                    WhenDialogOpens(Sub(box) Click(box, "Yes"), Function(f) f IsNot dialog)
-                    Click(dialog, "Delete")
-                    Assert.Equal(0, receivings.Rows.Count)
-                    Click(dialog, "Close")
-                End Sub)
+            Dim shown = 0
+            InDialog(Sub(dialog)
+                         Dim receivings = All(Of DataGridView)(dialog).Single()
+                         shown = receivings.Rows.Count
+                         receivings.SelectAll()
+                         Click(dialog, "Delete")
+                         Click(dialog, "Close")
+                     End Sub)
             frm.EditReceivingsToolStripMenuItem.PerformClick()
+            Assert.Equal(2, shown)
+            Assert.Equal({"Delete 2 receiving(s)?"}, answers.Messages)
             Assert.Equal(2, service.Calls("PurchaseItemReceive_Delete"))
             Assert.Equal("NotReceived", RowOf(g, "1002").Cells("Receive").Value)
         End Using
@@ -206,17 +194,15 @@ Public Class MainGridActionTests
     Public Sub OnlyAValidChangedQuantityOfAReceivingIsSent()
         Using frm = Connected()
             Dim g = AtRow(frm, "grdMain", "1002")
-            WhenDialogOpens(
-                Sub(dialog)
-                    Dim qty = All(Of DataGridView)(dialog).Single().Rows(0).Cells("QtyReceived")
-                    qty.Value = "-3"
-                    WhenDialogOpens(Sub(box) Click(box, "OK"), Function(f) f IsNot dialog)
-                    Click(dialog, "Save")
-                    Assert.Equal(0, service.Calls("PurchaseItemReceive_Update"))
-                    qty.Value = "420"
-                    Click(dialog, "Save")
-                End Sub)
+            InDialog(Sub(dialog)
+                         Dim qty = All(Of DataGridView)(dialog).Single().Rows(0).Cells("QtyReceived")
+                         qty.Value = "-3"
+                         Click(dialog, "Save")
+                         qty.Value = "420"
+                         Click(dialog, "Save")
+                     End Sub)
             frm.EditReceivingsToolStripMenuItem.PerformClick()
+            Assert.Equal({"The quantity of receive #2 must be a whole number, 0 or more."}, answers.Messages)
             Assert.Equal(1, service.Calls("PurchaseItemReceive_Update"))
             Using ps = WebHelper.GetPurchaseOrderService()
                 Assert.Equal({420, 80}, ps.PurchaseItemReceive_ListAllByPurchaseID(1002).Select(Function(r) r.QtyReceived))
@@ -229,7 +215,7 @@ Public Class MainGridActionTests
     Public Sub NotesGoToThePurchaseOrderOrTheRMA()
         Using frm = Connected()
             AtRow(frm, "grdMain", "1001")
-            WhenDialogOpens(Sub(prompt) Answer(prompt, "Pallet damaged"))
+            answers.Input = "Pallet damaged"
             frm.AddNotToolStripMenuItem.PerformClick()
             Using web As New WebClient()
                 Assert.Contains("Pallet damaged", web.DownloadString(service.Url & "/web/PurchaseOrder/1001"))
@@ -237,7 +223,7 @@ Public Class MainGridActionTests
 
             MainGridTests.ShowMode(frm, frm.ModeRMA)
             Dim rmas = AtRow(frm, "grdRMA", "502")
-            WhenDialogOpens(Sub(prompt) Answer(prompt, "Box opened"))
+            answers.Input = "Box opened"
             frm.AddNotToolStripMenuItem.PerformClick()
             Assert.Equal("Box opened", RowOf(rmas, "502").Cells("Notes").Value)
         End Using
@@ -246,12 +232,11 @@ Public Class MainGridActionTests
     <Fact>
     Public Sub CustomizeInterfaceHidesTheColumnsLeftUnticked()
         Using frm = Connected()
-            WhenDialogOpens(
-                Sub(dialog)
-                    Dim columns = All(Of CheckedListBox)(dialog).Single()
-                    columns.SetItemChecked(columns.Items.IndexOf("Vendor"), False)
-                    Click(dialog, "OK")
-                End Sub)
+            InDialog(Sub(dialog)
+                         Dim columns = All(Of CheckedListBox)(dialog).Single()
+                         columns.SetItemChecked(columns.Items.IndexOf("Vendor"), False)
+                         Click(dialog, "OK")
+                     End Sub)
             frm.CustomizeInterfaceToolStripMenuItem.PerformClick()
             Assert.False(Grid(frm, "grdMain").Columns("Vendor").IsVisible)
             Assert.False(Grid(frm, "grdReceived").Columns("Vendor").IsVisible)
@@ -263,12 +248,9 @@ Public Class MainGridActionTests
     Public Sub RecognizeScannerKeepsThatTheScannerSendsNoEnter()
         AppSettingsRB.AutoHitEnter = False
         Using frm = Connected()
-            WhenDialogOpens(
-                Sub(dialog)
-                    WhenDialogOpens(Sub(box) Click(box, "OK"), Function(f) f IsNot dialog)
-                    All(Of TextBox)(dialog).Single().Text = "012345678905"
-                End Sub)
+            InDialog(Sub(dialog) All(Of TextBox)(dialog).Single().Text = "012345678905")
             frm.RecognizeStripMenuItem.PerformClick()
+            Assert.Equal({"Scanner does *not* appear to automatically send a Return character (Enter)."}, answers.Messages)
             Assert.True(AppSettingsRB.AutoHitEnter)
         End Using
     End Sub
@@ -276,11 +258,10 @@ Public Class MainGridActionTests
     <Fact>
     Public Sub OptionsSavedWithRMAOnlyShowTheRMAs()
         Using frm = Connected()
-            WhenDialogOpens(
-                Sub(options)
-                    AppSettingsRB.RMAOnly = True
-                    options.DialogResult = DialogResult.OK
-                End Sub, Function(f) TypeOf f Is frmOptions)
+            InDialog(Sub(options)
+                         CType(options, frmOptions).cbRMAOnly.Checked = True
+                         CType(options, frmOptions).btnSave.PerformClick()
+                     End Sub)
             frm.OptionsToolStripMenuItem.PerformClick()
             MainGridTests.WaitForList(frm)
             Assert.Equal(RBMode.RMA, CurrentStateRB.Mode)
@@ -321,6 +302,49 @@ Public Class MainGridActionTests
         Using frm = MainGridTests.Open()
             Assert.Equal(321, Grid(frm, "grdMain").Columns("Vendor").Width)
             Assert.Equal({"1001", "1004", "1003", "1002"}, MainGridTests.IDs(frm, "grdMain"))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub PrintLabelsPrintsTheProductsOfTheTickedOrders()
+        Dim spool = Path.Combine(Path.GetTempPath(), "rb-maingrid-" & Guid.NewGuid().ToString("N"))
+        Directory.CreateDirectory(Path.Combine(spool, "Zebra"))
+        Environment.SetEnvironmentVariable("RB_PRINTER_SPOOL", spool)
+        AppSettingsRB.PrinterLabels = "Zebra"
+        AppSettingsRB.IsLabelPrinterThermal = True
+        AppSettingsRB.UseZPL = True
+        Try
+            Using frm = Connected()
+                frm.btnPrintLabels.PerformClick()
+                Assert.Equal({"Please tick the orders to print labels for."}, answers.Messages)
+
+                RowOf(Grid(frm, "grdMain"), "1001").Cells(frmMainGrid.SELECT_COL_NAME).Value = True
+                frm.btnPrintLabels.PerformClick()
+                Dim job = File.ReadAllText(Directory.GetFiles(Path.Combine(spool, "Zebra"), "*.prn").Single())
+                Assert.Contains("WID-100", job)
+                Assert.Contains("^PQ20", job)
+                Assert.Contains("WID-200", job)
+                Assert.Equal("Printed: 1", frm.PrintedSoFar.Text)
+            End Using
+        Finally
+            Environment.SetEnvironmentVariable("RB_PRINTER_SPOOL", Nothing)
+            Directory.Delete(spool, True)
+        End Try
+    End Sub
+
+    ''' <summary>After the minutes of Options' auto log-off with the list idle, the window logs out.</summary>
+    <Fact>
+    Public Sub AnIdleListLogsOffAfterTheAutoLogOffMinutes()
+        AppSettings.AutoLogOffMinutes = 1
+        Using frm = Connected()
+            frmMainGrid.IdleSince = DateTime.Now.AddMinutes(-2)
+            Dim giveUp = DateTime.Now.AddSeconds(20)
+            Do
+                Application.DoEvents()
+                Threading.Thread.Sleep(50)
+            Loop Until frm.IsDisposed OrElse DateTime.Now > giveUp
+            Assert.True(frm.IsDisposed)
+            Assert.True(frmMainGrid.isLogOutOnly)
         End Using
     End Sub
 
