@@ -170,17 +170,20 @@ Partial Public Class frmMainGrid
     Private Sub OpenScanWindow(id As Integer)
         If CurrentStateRB.Mode = RBMode.RMA Then
             Dim frm = If(frmScanRMA.instance, New frmScanRMA())
-            frm.Show()
-            frm.Activate()
+            ShowScanWindow(frm, frm.tbRMA, frm.btnFind, id)
         Else
             Dim frm = If(frmScanPO.instance, New frmScanPO())
-            frm.Show()
-            frm.WindowState = FormWindowState.Normal
-            frm.Activate()
-            If id > 0 Then
-                frm.tbPO.Text = id.ToString()
-                frm.btnFind.PerformClick()
-            End If
+            ShowScanWindow(frm, frm.tbPO, frm.btnFind, id)
+        End If
+    End Sub
+
+    Private Shared Sub ShowScanWindow(frm As Form, number As TextBox, find As Button, id As Integer)
+        frm.Show()
+        frm.WindowState = FormWindowState.Normal
+        frm.Activate()
+        If id > 0 Then
+            number.Text = id.ToString()
+            find.PerformClick()
         End If
     End Sub
 

@@ -18,6 +18,7 @@ Public Class MainGridActionTests
     Public Overrides Sub Dispose()
         answers.Dispose()
         frmScanPO.instance?.Dispose()
+        frmScanRMA.instance?.Dispose()
         service?.Dispose()
         MyBase.Dispose()
     End Sub
@@ -156,16 +157,22 @@ Public Class MainGridActionTests
     End Sub
 
     <Fact>
-    Public Sub OpenInScanDialogPutsTheRowsPurchaseOrderInTheOneReceivingWindow()
+    Public Sub OpenInScanDialogFindsTheRowInTheOneReceivingWindowOfTheMode()
         Using frm = Connected()
-            Dim g = AtRow(frm, "grdMain", "1002")
+            AtRow(frm, "grdMain", "1002")
             frm.MarkForShippingToolStripMenuItem.PerformClick()
             Dim scan = frmScanPO.instance
             Assert.True(scan IsNot Nothing AndAlso scan.Visible)
             Assert.Equal("1002", scan.tbPO.Text)
-
+            Assert.Equal(2, scan.lvItems.Items.Count)
             frm.btnOpenScanReceive.PerformClick()
             Assert.Same(scan, frmScanPO.instance)
+
+            MainGridTests.ShowMode(frm, frm.ModeRMA)
+            AtRow(frm, "grdRMA", "502")
+            frm.MarkForShippingToolStripMenuItem.PerformClick()
+            Assert.Equal(502, frmScanRMA.instance.rmaID)
+            Assert.Equal(2, frmScanRMA.instance.lvItems.Items.Count)
         End Using
     End Sub
 

@@ -11,7 +11,7 @@ public static class ReceivingOperations
 {
     static KeyValuePair<string, T> KV<T>(string key, T value) => KeyValuePair.Create(key, value);
 
-    static PurchaseOrder Po(SoapCall c, int id) =>
+    internal static PurchaseOrder Po(SoapCall c, int id) =>
         c.Store.PurchaseOrders.FirstOrDefault(p => p.Id == id) ?? throw new SoapFault($"Purchase order # {id} does not exist.");
 
     static decimal Dec(XElement e, string name) => decimal.Parse(e.Element(Api + name)?.Value ?? "0", CultureInfo.InvariantCulture);
@@ -36,7 +36,7 @@ public static class ReceivingOperations
     static XElement?[] Serial(Serial s) =>
         [E("PurchaseID", s.PurchaseId), E("ProductID", s.Sku), E("PurchaseReceiveID", s.PurchaseReceiveId), E("SerialNumber", s.SerialNumber)];
 
-    static XElement?[] ReceiveElements(Receive r) =>
+    internal static XElement?[] ReceiveElements(Receive r) =>
     [
         E("ReceiveSessionID", r.SessionId), E("WarehouseID", r.WarehouseId), E("LocationBinName", r.BinName), E("Id", r.Id),
         E("PurchaseID", r.PurchaseId), E("PurchaseItemID", r.PurchaseItemId), E("ReceivedOn", r.ReceivedOn), E("ReceivedBy", r.ReceivedBy),
