@@ -19,7 +19,10 @@ Partial Public Class frmMainGrid
     Protected Overrides Sub OnLoad(e As EventArgs)
         LoadFilters()
         ShowProxyState()
-        If hub4DScale Is Nothing Then hub4DScale = AppSettingsRB.Get4DScaleHub()
+        ' A new window (after a log in) takes the scale of the settings; the one before lets go of the hub.
+        Dim previousHub = hub4DScale
+        hub4DScale = AppSettingsRB.Get4DScaleHub()
+        previousHub?.DisconnectAsync()
         Show4DScaleMenu()
         StartLogOffTimer()
         MyBase.OnLoad(e)
@@ -47,6 +50,9 @@ Partial Public Class frmMainGrid
     ''' </summary>
     Private Sub LoadFilters()
         lblSourceOrderNumber.Text = "Source" & vbCrLf & "Order #"
+        ' The order # boxes reach the right edge of their panels: their error marks go on the left.
+        errProviderOrderID.SetIconAlignment(tbFilterOrderID, ErrorIconAlignment.MiddleLeft)
+        errProviderSourceOrderID.SetIconAlignment(tbFilterOrderSourceOrderID, ErrorIconAlignment.MiddleLeft)
         Dim fromEnabled = RegistryManager.GetValue("Filters_DateFromEnabled") = "1"
         Dim toEnabled = RegistryManager.GetValue("Filters_DateToEnabled") = "1"
         Dim today = Date.Today.ToBinary().ToString()

@@ -339,6 +339,34 @@ Public Class MainGridActionTests
         End Try
     End Sub
 
+    <Fact>
+    Public Sub The4DScaleMenuShowsTheReadingAndTaresTheScale()
+        Using hub As New HubStandIn("ScaleHub", "--weight", "2.5")
+            Global.ReceiveBridge.My.MySettings.Default("Skustack_Scale_HubURL") = hub.Url & "/hubs/receiver"
+            AppSettingsRB.Activate4DScale = True
+            Using frm = Connected()
+                Assert.True(frm.FourDScaleToolStripMenuItem.Available)
+                frm.GetReadingsStripMenuItem.PerformClick()
+                DevicesTests.WaitFor(Function() frm.FourDScaleToolStripMenuItem.Text = "4D Scale: 2.5 lb", "No reading: " & frm.FourDScaleToolStripMenuItem.Text)
+                frm.TareStripMenuItem.PerformClick()
+                DevicesTests.WaitFor(Function() frm.CurrentStatusLabel.Text = "4D scale tared.", "Not tared.")
+                frm.GetReadingsStripMenuItem.PerformClick()
+                DevicesTests.WaitFor(Function() frm.FourDScaleToolStripMenuItem.Text = "4D Scale: 0 lb", "Tare not read: " & frm.FourDScaleToolStripMenuItem.Text)
+            End Using
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub AScaleThatCannotBeReachedGetsTheClientsAnswer()
+        Global.ReceiveBridge.My.MySettings.Default("Skustack_Scale_HubURL") = "http://127.0.0.1:9/hubs/receiver"
+        AppSettingsRB.Activate4DScale = True
+        Using frm = Connected()
+            frm.CalibrateToolStripMenuItem.PerformClick()
+            DevicesTests.WaitFor(Function() answers.Messages.Count > 0, "No answer.")
+            Assert.Equal(New Skustack.Scale.Api.Client.SignalR.Contracts.ScaleNotConnectedException().Message, answers.Messages.Single())
+        End Using
+    End Sub
+
     ''' <summary>After the minutes of Options' auto log-off with the list idle, the window logs out.</summary>
     <Fact>
     Public Sub AnIdleListLogsOffAfterTheAutoLogOffMinutes()
