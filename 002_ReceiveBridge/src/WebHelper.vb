@@ -17,6 +17,7 @@ Public Class WebHelper
         ws.AuthHeaderValue = New SCOrdersWebService.AuthHeader With {
             .ApplicationName = RegistryManager.ProductName, .ApplicationVersion = Log.ProductVersion,
             .UserName = If(userName, AppSettings.Username), .Password = If(password, AppSettings.Password)}
+        If Not AppSettings.UseProxy Then ws.Proxy = New Net.WebProxy()
         Return ws
     End Function
 
@@ -26,6 +27,7 @@ Public Class WebHelper
         ps.AuthHeaderValue = New POServices.AuthHeader With {
             .ApplicationName = RegistryManager.ProductName, .ApplicationVersion = Log.ProductVersion,
             .UserName = If(userName, AppSettings.Username), .Password = If(password, AppSettings.Password)}
+        If Not AppSettings.UseProxy Then ps.Proxy = New Net.WebProxy()
         Return ps
     End Function
 

@@ -1,0 +1,399 @@
+Imports System.Drawing
+Imports System.IO
+Imports System.Net
+Imports ReceiveBridge
+Imports ShipBridge
+Imports Telerik.WinControls.UI
+
+''' <summary>
+''' The main grid's filters, row menu and main menu, run through the window's own handlers against
+''' the stand-in service. Dialogs are answered as they open.
+''' </summary>
+Public Class MainGridActionTests
+    Inherits RegistryScope
+
+    Private service As StandIn
+    Private ReadOnly answers As New ModalAnswers()
+
+    Public Overrides Sub Dispose()
+        answers.Dispose()
+        frmScanPO.instance?.Dispose()
+        frmScanRMA.instance?.Dispose()
+        service?.Dispose()
+        MyBase.Dispose()
+    End Sub
+
+    ''' <summary>Works a dialog the program opens, once its own message loop runs; message boxes it shows are answered.</summary>
+    Private Sub InDialog(work As Action(Of Form))
+        answers.OnWindow = Sub(dialog) dialog.BeginInvoke(work, dialog)
+    End Sub
+
+    Private Shared Function All(Of T As Control)(parent As Control) As List(Of T)
+        Dim found As New List(Of T)
+        For Each c As Control In parent.Controls
+            If TypeOf c Is T Then found.Add(CType(c, T))
+            found.AddRange(All(Of T)(c))
+        Next
+        Return found
+    End Function
+
+    Private Shared Sub Click(dialog As Form, text As String)
+        All(Of Button)(dialog).First(Function(b) b.Text.Replace("&", "") = text).PerformClick()
+    End Sub
+
+    ''' <summary>Starts the stand-in and opens the window on it, showing the RMAs when asked.</summary>
+    Private Function Connected(Optional rmaMode As Boolean = False, Optional seed As String = Nothing) As frmMainGrid
+        service = MainGridTests.Connect(seed)
+        Dim frm = MainGridTests.Open()
+        If rmaMode Then MainGridTests.ShowMode(frm, frm.ModeRMA)
+        Return frm
+    End Function
+
+    ''' <summary>Makes the row of that PO # or RMA # the grid's current row.</summary>
+    Private Shared Function AtRow(frm As frmMainGrid, gridName As String, id As String) As RadGridView
+        Dim g = Grid(frm, gridName)
+        g.CurrentRow = RowOf(g, id)
+        Return g
+    End Function
+
+    Private Shared Function Grid(frm As frmMainGrid, name As String) As RadGridView
+        Return CType(frm.Controls.Find(name, True).Single(), RadGridView)
+    End Function
+
+    Private Shared Function RowOf(g As RadGridView, id As String) As GridViewRowInfo
+        Return g.Rows.First(Function(r) CStr(r.Cells("ID").Value) = id)
+    End Function
+
+    Private Shared Sub Refresh(frm As frmMainGrid)
+        frm.btnRefresh.PerformClick()
+        MainGridTests.WaitForList(frm)
+    End Sub
+
+    <Fact>
+    Public Sub DateFiltersReachTheSearchAndAreKeptForTheNextStart()
+        Using frm = Connected()
+            frm.dtpFrom.Value = New Date(2024, 3, 5)
+            frm.cbDateFrom.Checked = True
+            Assert.True(frm.dtpFrom.Enabled)
+            Assert.StartsWith("Filter: From", frm.CurrentFilterLabel.Text)
+            Refresh(frm)
+            Assert.Equal({"1002", "1003", "1004"}, MainGridTests.IDs(frm, "grdMain"))
+        End Using
+        Using frm = MainGridTests.Open()
+            Assert.True(frm.cbDateFrom.Checked)
+            Assert.Equal(New Date(2024, 3, 5), frm.dtpFrom.Value.Date)
+            Assert.Equal({"1002", "1003", "1004"}, MainGridTests.IDs(frm, "grdMain"))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub AChosenVendorShowsInTheStatusBarAndReachesTheSearch()
+        Using frm = Connected()
+            frm.cmbFilterVendor.SelectedIndex = frm.cmbFilterVendor.FindStringExact("Bolt & Nut Co")
+            Assert.Equal("Filter: Vendor Bolt & Nut Co", frm.CurrentFilterLabel.Text)
+            Refresh(frm)
+            Assert.Equal({"1002"}, MainGridTests.IDs(frm, "grdMain"))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub ANonNumericRMAOrderIDIsMarkedAndSetsNoFilter()
+        Using frm = Connected(True)
+            frm.tbFilterOrderID.Text = "90x2"
+            Assert.NotEqual("", frm.errProviderOrderID.GetError(frm.tbFilterOrderID))
+            Refresh(frm)
+            Assert.Equal({"501", "502", "503"}, MainGridTests.IDs(frm, "grdRMA"))
+
+            frm.tbFilterOrderID.Text = "9002"
+            Assert.Equal("", frm.errProviderOrderID.GetError(frm.tbFilterOrderID))
+            Refresh(frm)
+            Assert.Equal({"502"}, MainGridTests.IDs(frm, "grdRMA"))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub TheCustomerNameHidesTheLoadedRowsOfOtherCustomers()
+        Using frm = Connected(True)
+            frm.tbFilterCustomerName.Text = "dan"
+            Dim shown = Grid(frm, "grdRMA").Rows.Where(Function(r) r.IsVisible).Select(Function(r) CStr(r.Cells("ID").Value))
+            Assert.Equal({"502"}, shown)
+            Assert.Equal("Showing 1 of 3", frm.TotalNumberOfOrders.Text)
+        End Using
+    End Sub
+
+    ''' <summary>Only the newer RMA search takes a source order #.</summary>
+    <Fact>
+    Public Sub ASourceOrderNumberIsMarkedWhenTheServiceCannotSearchByIt()
+        Dim seed = Path.GetTempFileName()
+        File.WriteAllText(seed, File.ReadAllText(Path.Combine(StandIn.RepositoryRoot(), "stubs", "SoapStandIn", "seed.json")).Replace("""features"": [ ""RMAPOFILTERS"" ]", """features"": [ ]"))
+        Using frm = Connected(True, seed)
+            frm.tbFilterOrderSourceOrderID.Text = "WEB-33017"
+            Assert.NotEqual("", frm.errProviderSourceOrderID.GetError(frm.tbFilterOrderSourceOrderID))
+        End Using
+        File.Delete(seed)
+    End Sub
+
+    <Fact>
+    Public Sub TheRowMenuOpensOnARowWithTheActionsOfTheMode()
+        Using frm = Connected()
+            Dim g = Grid(frm, "grdMain")
+            g.CurrentRow = Nothing
+            frm.ctxMenu.Show(g, New Point(40, 40))
+            Assert.False(frm.ctxMenu.Visible)
+
+            g.CurrentRow = g.Rows(1)
+            frm.ctxMenu.Show(g, New Point(40, 40))
+            Assert.True(frm.ctxMenu.Visible)
+            Assert.True(frm.EditReceivingsToolStripMenuItem.Available AndAlso frm.AddDocumentsToolStripMenuItem.Available AndAlso frm.ManageDocumentsToolStripMenuItem.Available)
+            frm.ctxMenu.Close()
+
+            MainGridTests.ShowMode(frm, frm.ModeRMA)
+            Dim rmas = Grid(frm, "grdRMA")
+            rmas.CurrentRow = rmas.Rows(0)
+            frm.ctxMenu.Show(rmas, New Point(40, 40))
+            Assert.False(frm.EditReceivingsToolStripMenuItem.Available OrElse frm.AddDocumentsToolStripMenuItem.Available OrElse frm.ManageDocumentsToolStripMenuItem.Available)
+            frm.ctxMenu.Close()
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub OpenInScanDialogFindsTheRowInTheOneReceivingWindowOfTheMode()
+        Using frm = Connected()
+            AtRow(frm, "grdMain", "1002")
+            frm.MarkForShippingToolStripMenuItem.PerformClick()
+            Dim scan = frmScanPO.instance
+            Assert.True(scan IsNot Nothing AndAlso scan.Visible)
+            Assert.Equal("1002", scan.tbPO.Text)
+            Assert.Equal(2, scan.lvItems.Items.Count)
+            frm.btnOpenScanReceive.PerformClick()
+            Assert.Same(scan, frmScanPO.instance)
+
+            MainGridTests.ShowMode(frm, frm.ModeRMA)
+            AtRow(frm, "grdRMA", "502")
+            frm.MarkForShippingToolStripMenuItem.PerformClick()
+            Assert.Equal(502, frmScanRMA.instance.rmaID)
+            Assert.Equal(2, frmScanRMA.instance.lvItems.Items.Count)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub DeletedReceivingsLeaveTheServiceAndTheRowShowsIt()
+        Using frm = Connected()
+            Dim g = AtRow(frm, "grdMain", "1002")
+            Dim shown = 0
+            InDialog(Sub(dialog)
+                         Dim receivings = All(Of DataGridView)(dialog).Single()
+                         shown = receivings.Rows.Count
+                         receivings.SelectAll()
+                         Click(dialog, "Delete")
+                         Click(dialog, "Close")
+                     End Sub)
+            frm.EditReceivingsToolStripMenuItem.PerformClick()
+            Assert.Equal(2, shown)
+            Assert.Equal({"Delete 2 receiving(s)?"}, answers.Messages)
+            Assert.Equal(2, service.Calls("PurchaseItemReceive_Delete"))
+            Assert.Equal("NotReceived", RowOf(g, "1002").Cells("Receive").Value)
+        End Using
+    End Sub
+
+    ''' <summary>A received quantity must be a whole number, 0 or more; only a changed one is sent.</summary>
+    <Fact>
+    Public Sub OnlyAValidChangedQuantityOfAReceivingIsSent()
+        Using frm = Connected()
+            Dim g = AtRow(frm, "grdMain", "1002")
+            InDialog(Sub(dialog)
+                         Dim qty = All(Of DataGridView)(dialog).Single().Rows(0).Cells("QtyReceived")
+                         qty.Value = "-3"
+                         Click(dialog, "Save")
+                         qty.Value = "420"
+                         Click(dialog, "Save")
+                     End Sub)
+            frm.EditReceivingsToolStripMenuItem.PerformClick()
+            Assert.Equal({"The quantity of receive #2 must be a whole number, 0 or more."}, answers.Messages)
+            Assert.Equal(1, service.Calls("PurchaseItemReceive_Update"))
+            Using ps = WebHelper.GetPurchaseOrderService()
+                Assert.Equal({420, 80}, ps.PurchaseItemReceive_ListAllByPurchaseID(1002).Select(Function(r) r.QtyReceived))
+                Assert.Equal(500, ps.GetPurchaseOrderInfos({1002})(0).Items.First(Function(i) i.ProductID = "BLT-M6").QtyReceived)
+            End Using
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub NotesGoToThePurchaseOrderOrTheRMA()
+        Using frm = Connected()
+            AtRow(frm, "grdMain", "1001")
+            answers.Input = "Pallet damaged"
+            frm.AddNotToolStripMenuItem.PerformClick()
+            Using web As New WebClient()
+                Assert.Contains("Pallet damaged", web.DownloadString(service.Url & "/web/PurchaseOrder/1001"))
+            End Using
+
+            MainGridTests.ShowMode(frm, frm.ModeRMA)
+            Dim rmas = AtRow(frm, "grdRMA", "502")
+            answers.Input = "Box opened"
+            frm.AddNotToolStripMenuItem.PerformClick()
+            Assert.Equal("Box opened", RowOf(rmas, "502").Cells("Notes").Value)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub CustomizeInterfaceHidesTheColumnsLeftUnticked()
+        Using frm = Connected()
+            InDialog(Sub(dialog)
+                         Dim columns = All(Of CheckedListBox)(dialog).Single()
+                         columns.SetItemChecked(columns.Items.IndexOf("Vendor"), False)
+                         Click(dialog, "OK")
+                     End Sub)
+            frm.CustomizeInterfaceToolStripMenuItem.PerformClick()
+            Assert.False(Grid(frm, "grdMain").Columns("Vendor").IsVisible)
+            Assert.False(Grid(frm, "grdReceived").Columns("Vendor").IsVisible)
+            Assert.Equal({"Vendor"}, AppSettingsRB.POHiddenColumns)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub RecognizeScannerKeepsThatTheScannerSendsNoEnter()
+        AppSettingsRB.AutoHitEnter = False
+        Using frm = Connected()
+            InDialog(Sub(dialog) All(Of TextBox)(dialog).Single().Text = "012345678905")
+            frm.RecognizeStripMenuItem.PerformClick()
+            Assert.Equal({"Scanner does *not* appear to automatically send a Return character (Enter)."}, answers.Messages)
+            Assert.True(AppSettingsRB.AutoHitEnter)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub OptionsSavedWithRMAOnlyShowTheRMAs()
+        Using frm = Connected()
+            InDialog(Sub(options)
+                         CType(options, frmOptions).cbRMAOnly.Checked = True
+                         CType(options, frmOptions).btnSave.PerformClick()
+                     End Sub)
+            frm.OptionsToolStripMenuItem.PerformClick()
+            MainGridTests.WaitForList(frm)
+            Assert.Equal(RBMode.RMA, CurrentStateRB.Mode)
+            Assert.False(frm.ModePO.Available)
+            Assert.Equal({"501", "502", "503"}, MainGridTests.IDs(frm, "grdRMA"))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub TurningTheProxyOffSendsTheCallsStraightToTheService()
+        Using frm = Connected()
+            frm.TurnOffToolStripMenuItem.PerformClick()
+            Assert.True(frm.TurnOffToolStripMenuItem.Checked AndAlso Not frm.TurnOnToolStripMenuItem.Checked)
+            Using ps = WebHelper.GetPurchaseOrderService()
+                Assert.Null(DirectCast(ps.Proxy, WebProxy).Address)
+            End Using
+            Refresh(frm)
+            Assert.Equal(4, MainGridTests.IDs(frm, "grdMain").Length)
+
+            frm.TurnOnToolStripMenuItem.PerformClick()
+            Using ps = WebHelper.GetPurchaseOrderService()
+                Assert.Null(ps.Proxy)
+            End Using
+        End Using
+    End Sub
+
+    ''' <summary>Closing keeps the widths and sorts for the next window, and closes the receiving window.</summary>
+    <Fact>
+    Public Sub ClosingKeepsColumnWidthsAndSortsAndClosesTheReceivingWindow()
+        Using frm = Connected()
+            Dim g = Grid(frm, "grdMain")
+            g.Columns("Vendor").Width = 321
+            g.Columns("Description").SortOrder = RadSortOrder.Descending
+            frm.btnOpenScanReceive.PerformClick()
+            frm.Close()
+            Assert.Null(frmScanPO.instance)
+        End Using
+        Using frm = MainGridTests.Open()
+            Assert.Equal(321, Grid(frm, "grdMain").Columns("Vendor").Width)
+            Assert.Equal({"1001", "1004", "1003", "1002"}, MainGridTests.IDs(frm, "grdMain"))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub PrintLabelsPrintsTheProductsOfTheTickedOrders()
+        Dim spool = Path.Combine(Path.GetTempPath(), "rb-maingrid-" & Guid.NewGuid().ToString("N"))
+        Directory.CreateDirectory(Path.Combine(spool, "Zebra"))
+        Environment.SetEnvironmentVariable("RB_PRINTER_SPOOL", spool)
+        AppSettingsRB.PrinterLabels = "Zebra"
+        AppSettingsRB.IsLabelPrinterThermal = True
+        AppSettingsRB.UseZPL = True
+        Try
+            Using frm = Connected()
+                frm.btnPrintLabels.PerformClick()
+                Assert.Equal({"Please tick the orders to print labels for."}, answers.Messages)
+
+                RowOf(Grid(frm, "grdMain"), "1001").Cells(frmMainGrid.SELECT_COL_NAME).Value = True
+                frm.btnPrintLabels.PerformClick()
+                Dim job = File.ReadAllText(Directory.GetFiles(Path.Combine(spool, "Zebra"), "*.prn").Single())
+                Assert.Contains("WID-100", job)
+                Assert.Contains("^PQ20", job)
+                Assert.Contains("WID-200", job)
+                Assert.Equal("Printed: 1", frm.PrintedSoFar.Text)
+            End Using
+        Finally
+            Environment.SetEnvironmentVariable("RB_PRINTER_SPOOL", Nothing)
+            Directory.Delete(spool, True)
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub The4DScaleMenuShowsTheReadingAndTaresTheScale()
+        Using hub As New HubStandIn("ScaleHub", "--weight", "2.5")
+            Global.ReceiveBridge.My.MySettings.Default("Skustack_Scale_HubURL") = hub.Url & "/hubs/receiver"
+            AppSettingsRB.Activate4DScale = True
+            Using frm = Connected()
+                Assert.True(frm.FourDScaleToolStripMenuItem.Available)
+                frm.GetReadingsStripMenuItem.PerformClick()
+                DevicesTests.WaitFor(Function() frm.FourDScaleToolStripMenuItem.Text = "4D Scale: 2.5 lb", "No reading: " & frm.FourDScaleToolStripMenuItem.Text)
+                frm.TareStripMenuItem.PerformClick()
+                DevicesTests.WaitFor(Function() frm.CurrentStatusLabel.Text = "4D scale tared.", "Not tared.")
+                frm.GetReadingsStripMenuItem.PerformClick()
+                DevicesTests.WaitFor(Function() frm.FourDScaleToolStripMenuItem.Text = "4D Scale: 0 lb", "Tare not read: " & frm.FourDScaleToolStripMenuItem.Text)
+            End Using
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub AScaleThatCannotBeReachedGetsTheClientsAnswer()
+        Global.ReceiveBridge.My.MySettings.Default("Skustack_Scale_HubURL") = "http://127.0.0.1:9/hubs/receiver"
+        AppSettingsRB.Activate4DScale = True
+        Using frm = Connected()
+            frm.CalibrateToolStripMenuItem.PerformClick()
+            DevicesTests.WaitFor(Function() answers.Messages.Count > 0, "No answer.")
+            Assert.Equal(New Skustack.Scale.Api.Client.SignalR.Contracts.ScaleNotConnectedException().Message, answers.Messages.Single())
+        End Using
+    End Sub
+
+    ''' <summary>After the minutes of Options' auto log-off with the list idle, the window logs out.</summary>
+    <Fact>
+    Public Sub AnIdleListLogsOffAfterTheAutoLogOffMinutes()
+        AppSettings.AutoLogOffMinutes = 1
+        Using frm = Connected()
+            frmMainGrid.IdleSince = DateTime.Now.AddMinutes(-2)
+            Dim giveUp = DateTime.Now.AddSeconds(20)
+            Do
+                Application.DoEvents()
+                Threading.Thread.Sleep(50)
+            Loop Until frm.IsDisposed OrElse DateTime.Now > giveUp
+            Assert.True(frm.IsDisposed)
+            Assert.True(frmMainGrid.isLogOutOnly)
+        End Using
+    End Sub
+
+    ''' <summary>The password and saved logins go into a settings file only when asked for.</summary>
+    <Fact>
+    Public Sub ExportedSettingsAreImportedBack()
+        Dim file = Path.GetTempFileName()
+        AppSettings.Password = "secret"
+        AppSettingsRB.HideTotals = True
+        frmImportExportOptions.ExportToFile(file, False)
+        Assert.DoesNotContain("Password", IO.File.ReadAllText(file))
+        AppSettingsRB.HideTotals = False
+        Assert.True(frmImportExportOptions.ImportFromFile(file) > 0)
+        Assert.True(AppSettingsRB.HideTotals)
+        IO.File.Delete(file)
+    End Sub
+End Class
