@@ -16,11 +16,11 @@ Public Class frmScanRMA
     Friend lblInfo As New Label With {.Location = New Point(340, 14), .AutoSize = True}
     Friend lvItems As New ListViewEx With {.Location = New Point(12, 44), .Size = New Size(760, 300), .View = View.Details, .FullRowSelect = True,
                                            .Anchor = AnchorStyles.Top Or AnchorStyles.Left Or AnchorStyles.Right Or AnchorStyles.Bottom}
-    Friend WithEvents tbSKU As New TextBox With {.Location = New Point(110, 356), .Width = 150, .Anchor = AnchorStyles.Bottom Or AnchorStyles.Left}
-    Friend WithEvents btnMark As New Button With {.Text = "Mark as Received", .Location = New Point(270, 354), .Width = 130, .Anchor = AnchorStyles.Bottom Or AnchorStyles.Left}
+    Friend WithEvents tbSKU As New TextBox With {.Location = New Point(130, 356), .Width = 150, .Anchor = AnchorStyles.Bottom Or AnchorStyles.Left}
+    Friend WithEvents btnMark As New Button With {.Text = "Mark as Received", .Location = New Point(290, 354), .Width = 130, .Anchor = AnchorStyles.Bottom Or AnchorStyles.Left}
     Friend WithEvents btnSave As New Button With {.Text = "Save Receive Data", .Location = New Point(12, 390), .Width = 150, .Anchor = AnchorStyles.Bottom Or AnchorStyles.Left}
     Friend WithEvents btnClose As New Button With {.Text = "Close RMA Window", .Location = New Point(622, 390), .Width = 150, .Anchor = AnchorStyles.Bottom Or AnchorStyles.Right}
-    Friend lblStatus As New Label With {.Location = New Point(410, 358), .AutoSize = True, .Anchor = AnchorStyles.Bottom Or AnchorStyles.Left}
+    Friend lblStatus As New Label With {.Location = New Point(430, 358), .AutoSize = True, .Anchor = AnchorStyles.Bottom Or AnchorStyles.Left}
 
     ''' <summary>The RMA shown and its items, as the service gives them for receiving.</summary>
     Friend rmaID As Integer
@@ -91,6 +91,7 @@ Public Class frmScanRMA
         Dim code As String = tbSKU.Text.Trim()
         If rmaID = 0 OrElse code = "" Then Return
         tbSKU.Clear()
+        tbSKU.Select()
         Dim rows = lvItems.Items.Cast(Of ListViewItem).Where(Function(r)
                                                                    Dim i = CType(r.Tag, RMAItemSummary)
                                                                    Return {i.ProductID, i.UPC}.Concat(If(i.Aliases, {})).Any(Function(c) String.Equals(c, code, StringComparison.OrdinalIgnoreCase))
