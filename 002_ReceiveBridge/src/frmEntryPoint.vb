@@ -19,6 +19,11 @@ Public Class frmEntryPoint
         tbPassword.Text = AppSettings.Password
     End Sub
 
+    ''' <summary>Without Options › "Require login at startup", a saved login starts the program at once.</summary>
+    Private Sub frmEntryPoint_Shown(sender As Object, e As EventArgs) Handles Me.Shown
+        If Not AppSettings.RequireLogin AndAlso tbUsername.Text.Length > 0 AndAlso tbPassword.Text.Length > 0 Then btnLogin.PerformClick()
+    End Sub
+
     Private Sub btnLogin_Click(sender As Object, e As EventArgs) Handles btnLogin.Click
         If String.IsNullOrWhiteSpace(tbUsername.Text) OrElse String.IsNullOrEmpty(tbPassword.Text) Then
             MessageBox.Show("Please enter your username and password.", Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Warning)

@@ -11,7 +11,7 @@ Partial Public Class frmMainGrid
     Private Sub frmMainGrid_Load(sender As Object, e As EventArgs) Handles Me.Load
         UsernameToolStripMenuItem.Text = AppSettings.Username
         PrepareGrid()
-        If Not overrideRefresh Then
+        If Not overrideRefresh AndAlso Not AppSettings.DownloadOnDemand Then
             RefreshList()
         End If
     End Sub
@@ -62,7 +62,7 @@ Partial Public Class frmMainGrid
                 firstVisit = isFirstTimeRMA
                 isFirstTimeRMA = False
         End Select
-        If firstVisit AndAlso Not beingLoaded Then
+        If firstVisit AndAlso Not beingLoaded AndAlso Not AppSettings.DownloadOnDemand Then
             RefreshList()
         End If
     End Sub

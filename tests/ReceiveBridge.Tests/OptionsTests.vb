@@ -37,7 +37,7 @@ Public Class OptionsTests
             Application.DoEvents()
             Threading.Thread.Sleep(20)
         End While
-        Assert.True(condition(), "Timed out.")
+        Assert.True(condition(), "Timed out. " & String.Join(", ", Application.OpenForms.Cast(Of Form).Select(Function(f) f.GetType().Name & ":" & f.Modal & ":" & f.Visible)))
     End Sub
 
     Private Sub Click(button As Button, Optional messages As Integer = 1)
@@ -79,6 +79,38 @@ Public Class OptionsTests
         Assert.Equal({1, 1}, {AppSettings.LocationID, AppSettings.StationID})
         Assert.Equal("acme", AppSettings.TeamName)
         Assert.Equal(12, AppSettingsRB.PurchaseOrdersPerChunk)
+    End Sub
+
+    <Fact>
+    Public Sub TheMainWindowActsOnTheSavedOptions()
+        Using frm = Open()
+            frm.cbNoAutoDl.Checked = True
+            frm.cbHideTotals.Checked = True
+            frm.btnSave.PerformClick()
+        End Using
+        Using grid As New frmMainGrid(Nothing, True)
+            grid.Show()
+            Application.DoEvents()
+            Assert.Equal(0, service.Calls("FindPurchaseOrders"))
+            grid.btnRefresh.PerformClick()
+            WaitFor(Function() grid.btnRefresh.Enabled)
+            Dim rows = CType(grid.Controls.Find("grdMain", True).Single(), Telerik.WinControls.UI.RadGridView)
+            Assert.Equal(4, rows.Rows.Count)
+            Assert.False(rows.Columns("GrandTotal").IsVisible)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub WithoutRequireLoginTheSavedLoginOpensTheMainWindowAtOnce()
+        AppSettings.RequireLogin = False
+        Using login As New frmEntryPoint()
+            login.Show()
+            WaitFor(Function() Application.OpenForms.OfType(Of frmMainGrid)().Any())
+            Assert.False(login.Visible)
+            Dim grid = Application.OpenForms.OfType(Of frmMainGrid)().Single()
+            WaitFor(Function() grid.btnRefresh.Enabled)
+            grid.Close()
+        End Using
     End Sub
 
     <Fact>
