@@ -16,7 +16,7 @@ Public Class MainGridTests
 
     Private Sub Connect(Optional seedFile As String = Nothing)
         service = New StandIn(seedFile)
-        service.UseForProgram()
+        service.PointProgramAtIt()
     End Sub
 
     Public Overrides Sub Dispose()

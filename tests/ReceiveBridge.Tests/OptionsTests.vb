@@ -14,7 +14,7 @@ Public Class OptionsTests
     Private ReadOnly answers As New ModalAnswers()
 
     Public Sub New()
-        service.UseForProgram()
+        service.PointProgramAtIt()
     End Sub
 
     Public Overrides Sub Dispose()
