@@ -278,6 +278,30 @@ Public Class OptionsTests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub TheFourDScaleIsActivatedSelectedReadTaredAndKept()
+        Using hub As New HubStandIn("ScaleHub", "--weight", "2.5")
+            Global.ReceiveBridge.My.MySettings.Default("Skustack_Scale_HubURL") = hub.Url & "/hubs/receiver"
+            Using frm = Open()
+                frm.tcPages.SelectedTab = frm.tpEnhancements
+                frm.cbActivate4DScale.Checked = True
+                WaitFor(Function() frm.lbl4DScaleStatus.Text = "Status: connected")
+                frm.btnSelect4DScale.PerformClick()
+                WaitFor(Function() frm.btnSelect4DScale.ContextMenuStrip IsNot Nothing)
+                frm.btnSelect4DScale.ContextMenuStrip.Items(0).PerformClick()
+                Assert.Equal("Selected scale: 4D-0001", frm.lblSelected4DScale.Text)
+                Click(frm.btnGetReadings4DScale)
+                Click(frm.btnTare4DScale)
+                Click(frm.btnGetReadings4DScale)
+                frm.btnSave.PerformClick()
+                Assert.NotNull(frm.currentHub)
+            End Using
+        End Using
+        Assert.Equal({"2.5 lb", "The scale has been tared.", "0 lb"}, answers.Messages)
+        Assert.True(AppSettingsRB.Activate4DScale)
+        Assert.Equal("4D-0001", AppSettingsRB.Selected4DScale)
+    End Sub
+
     ''' <summary>Every check box keeps its own setting: all of them turned over come back turned over.</summary>
     <Fact>
     Public Sub EveryCheckBoxComesBackAfterSaving()
