@@ -37,7 +37,7 @@ Public Class OptionsTests
             Application.DoEvents()
             Threading.Thread.Sleep(20)
         End While
-        Assert.True(condition(), "Timed out.")
+        Assert.True(condition(), "Timed out. " & String.Join(", ", Application.OpenForms.Cast(Of Form).Select(Function(f) f.GetType().Name & ":" & f.Modal & ":" & f.Visible)))
     End Sub
 
     Private Sub Click(button As Button, Optional messages As Integer = 1)
@@ -79,6 +79,38 @@ Public Class OptionsTests
         Assert.Equal({1, 1}, {AppSettings.LocationID, AppSettings.StationID})
         Assert.Equal("acme", AppSettings.TeamName)
         Assert.Equal(12, AppSettingsRB.PurchaseOrdersPerChunk)
+    End Sub
+
+    <Fact>
+    Public Sub TheMainWindowActsOnTheSavedOptions()
+        Using frm = Open()
+            frm.cbNoAutoDl.Checked = True
+            frm.cbHideTotals.Checked = True
+            frm.btnSave.PerformClick()
+        End Using
+        Using grid As New frmMainGrid(Nothing, True)
+            grid.Show()
+            Application.DoEvents()
+            Assert.Equal(0, service.Calls("FindPurchaseOrders"))
+            grid.btnRefresh.PerformClick()
+            WaitFor(Function() grid.btnRefresh.Enabled)
+            Dim rows = CType(grid.Controls.Find("grdMain", True).Single(), Telerik.WinControls.UI.RadGridView)
+            Assert.Equal(4, rows.Rows.Count)
+            Assert.False(rows.Columns("GrandTotal").IsVisible)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub WithoutRequireLoginTheSavedLoginOpensTheMainWindowAtOnce()
+        AppSettings.RequireLogin = False
+        Using login As New frmEntryPoint()
+            login.Show()
+            WaitFor(Function() Application.OpenForms.OfType(Of frmMainGrid)().Any())
+            Assert.False(login.Visible)
+            Dim grid = Application.OpenForms.OfType(Of frmMainGrid)().Single()
+            WaitFor(Function() grid.btnRefresh.Enabled)
+            grid.Close()
+        End Using
     End Sub
 
     <Fact>
@@ -244,6 +276,30 @@ Public Class OptionsTests
             WaitFor(Function() test.lblStatus.Text.Length > 0)
             Assert.Equal(New Skustack.Scale.Api.Client.SignalR.Contracts.ScaleNotConnectedException().Message, test.lblStatus.Text)
         End Using
+    End Sub
+
+    <Fact>
+    Public Sub TheFourDScaleIsActivatedSelectedReadTaredAndKept()
+        Using hub As New HubStandIn("ScaleHub", "--weight", "2.5")
+            Global.ReceiveBridge.My.MySettings.Default("Skustack_Scale_HubURL") = hub.Url & "/hubs/receiver"
+            Using frm = Open()
+                frm.tcPages.SelectedTab = frm.tpEnhancements
+                frm.cbActivate4DScale.Checked = True
+                WaitFor(Function() frm.lbl4DScaleStatus.Text = "Status: connected")
+                frm.btnSelect4DScale.PerformClick()
+                WaitFor(Function() frm.btnSelect4DScale.ContextMenuStrip IsNot Nothing)
+                frm.btnSelect4DScale.ContextMenuStrip.Items(0).PerformClick()
+                Assert.Equal("Selected scale: 4D-0001", frm.lblSelected4DScale.Text)
+                Click(frm.btnGetReadings4DScale)
+                Click(frm.btnTare4DScale)
+                Click(frm.btnGetReadings4DScale)
+                frm.btnSave.PerformClick()
+                Assert.NotNull(frm.currentHub)
+            End Using
+        End Using
+        Assert.Equal({"2.5 lb", "The scale has been tared.", "0 lb"}, answers.Messages)
+        Assert.True(AppSettingsRB.Activate4DScale)
+        Assert.Equal("4D-0001", AppSettingsRB.Selected4DScale)
     End Sub
 
     ''' <summary>Every check box keeps its own setting: all of them turned over come back turned over.</summary>
