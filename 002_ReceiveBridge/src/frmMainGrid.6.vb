@@ -300,13 +300,15 @@ Partial Public Class frmMainGrid
     ''' <summary>The visible columns of the mode's grid; both purchase order grids share theirs.</summary>
     Private Sub CustomizeInterfaceToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles CustomizeInterfaceToolStripMenuItem.Click
         Dim key = If(CurrentStateRB.Mode = RBMode.RMA, "GridRMA", "GridPO")
+        Dim hidden As List(Of String)
         Using frm As New frmCustomizeInterface(CurrentGrid(), GridSetting.LoadHiddenByKey(key))
             If frm.ShowDialog(Me) <> DialogResult.OK Then Return
-            GridSetting.SaveHiddenByKey(key, frm.HiddenColumns)
+            hidden = frm.HiddenColumns
+            GridSetting.SaveHiddenByKey(key, hidden)
         End Using
         For Each g In If(key = "GridRMA", {grdRMA}, {grdMain, grdReceived})
             For Each c As GridViewDataColumn In g.Columns
-                c.IsVisible = Not GridSetting.LoadHiddenByKey(key).Contains(c.UniqueName)
+                c.IsVisible = Not hidden.Contains(c.UniqueName)
             Next
         Next
     End Sub
@@ -445,10 +447,7 @@ Partial Public Class frmMainGrid
 
     ''' <summary>The first bin of the product in the purchase order's warehouse, if it has one.</summary>
     Private Shared Function FirstBin(po As POServices.PurchaseOrderInfo, sku As String) As String
-        Dim keys = po.WarehouseBins?.Keys
-        Dim i = If(keys Is Nothing, -1, Array.IndexOf(keys, sku))
-        If i < 0 Then Return Nothing
-        Return po.WarehouseBins.Values(i)?.FirstOrDefault()?.BinName
+        Return frmScanPO.Lookup(po.WarehouseBins?.Keys, po.WarehouseBins?.Values, sku, Nothing)?.FirstOrDefault()?.BinName
     End Function
 
     ''' <summary>The 4D scale menu shows while a scale is activated in the options.</summary>
