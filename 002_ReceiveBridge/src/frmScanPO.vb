@@ -241,7 +241,7 @@ Partial Public Class frmScanPO
     End Sub
 
     ''' <summary>The value of a key in one of the service's parallel key and value lists, or def.</summary>
-    Private Shared Function Lookup(Of T)(keys As String(), values As T(), key As String, def As T) As T
+    Friend Shared Function Lookup(Of T)(keys As String(), values As T(), key As String, def As T) As T
         Dim i As Integer = If(keys Is Nothing, -1, Array.FindIndex(keys, Function(k) String.Equals(k, key, StringComparison.OrdinalIgnoreCase)))
         Return If(i < 0 OrElse values Is Nothing OrElse i >= values.Length, def, values(i))
     End Function
