@@ -171,7 +171,7 @@ public static class ReceivingOperations
         return done.Select(r => E("PurchaseItemReceive", ReceiveElements(r))).ToList();
     }
 
-    static Serial ReadSerial(XElement e) => new()
+    internal static Serial ReadSerial(XElement e) => new()
     {
         Sku = e.Element(Api + "ProductID")?.Value ?? "", SerialNumber = e.Element(Api + "SerialNumber")?.Value ?? "",
         PurchaseId = Int(e, "PurchaseID"), PurchaseReceiveId = Int(e, "PurchaseReceiveID"),
@@ -197,9 +197,15 @@ public static class ReceivingOperations
     [SoapOperation("PurchaseItem_SerialNumbersNew_DeleteMultiple")]
     public static object? SerialsDeleteMultiple(SoapCall c)
     {
-        foreach (var d in (c.Arg("list")?.Elements() ?? []).Select(ReadSerial))
-            c.Store.Serials.RemoveAll(s => s.Sku == d.Sku && s.SerialNumber == d.SerialNumber && s.PurchaseReceiveId == d.PurchaseReceiveId);
+        DeleteSerials(c, "list");
         return true;
+    }
+
+    /// <summary>Drops the kept serials that the argument's serials name (product, number and receiving).</summary>
+    internal static void DeleteSerials(SoapCall c, string argument)
+    {
+        foreach (var d in (c.Arg(argument)?.Elements() ?? []).Select(ReadSerial))
+            c.Store.Serials.RemoveAll(s => s.Sku == d.Sku && s.SerialNumber == d.SerialNumber && s.PurchaseReceiveId == d.PurchaseReceiveId);
     }
 
     /// <summary>A receive session of the order; it takes the order's receivings that no session has yet.</summary>

@@ -20,16 +20,8 @@ public static class SerialOperations
     [SoapOperation("PurchaseItem_SerialNumbersNew_UpdateMultiple")]
     public static object? UpdateMultiple(SoapCall c)
     {
-        Serial Read(System.Xml.Linq.XElement e) => new()
-        {
-            Sku = e.Element(Api + "ProductID")?.Value ?? "",
-            SerialNumber = e.Element(Api + "SerialNumber")?.Value ?? "",
-            PurchaseId = int.Parse(e.Element(Api + "PurchaseID")?.Value ?? "0"),
-            PurchaseReceiveId = int.Parse(e.Element(Api + "PurchaseReceiveID")?.Value ?? "0"),
-        };
-        foreach (var d in (c.Arg("toDelete")?.Elements() ?? []).Select(Read))
-            c.Store.Serials.RemoveAll(s => s.Sku == d.Sku && s.SerialNumber == d.SerialNumber && s.PurchaseReceiveId == d.PurchaseReceiveId);
-        c.Store.Serials.AddRange((c.Arg("toReAdd")?.Elements() ?? []).Select(Read));
+        ReceivingOperations.DeleteSerials(c, "toDelete");
+        c.Store.Serials.AddRange((c.Arg("toReAdd")?.Elements() ?? []).Select(ReceivingOperations.ReadSerial));
         return true;
     }
 }
