@@ -110,12 +110,7 @@ Partial Public Class frmMainGrid
                 Next
                 VendorCache(key) = map
             End If
-            cmbFilterVendor.Items.Clear()
-            cmbFilterVendor.Items.Add(New ComboBoxItem(0, "All"))
-            For Each v In VendorCache(key)
-                cmbFilterVendor.Items.Add(New ComboBoxItem(v.Key, v.Value))
-            Next
-            cmbFilterVendor.SelectedIndex = 0
+            FillFilter(cmbFilterVendor, 0, VendorCache(key).Select(Function(v) New ComboBoxItem(v.Key, v.Value)))
         Catch ex As Exception
             Log.ToMain("ReloadVendors: {0}", ex.Message)
         End Try
@@ -125,18 +120,8 @@ Partial Public Class frmMainGrid
             Using service = WebHelper.GetPurchaseOrderService()
                 lists = service.GetCompanyBuyerVendorBasicLists()
             End Using
-            cmbBuyer.Items.Clear()
-            cmbBuyer.Items.Add(New ComboBoxItem(0, "All"))
-            For Each b In If(lists.Buyers, {})
-                cmbBuyer.Items.Add(New ComboBoxItem(b.BuyerID, b.BuyerName))
-            Next
-            cmbBuyer.SelectedIndex = 0
-            cmbFilterCompany.Items.Clear()
-            cmbFilterCompany.Items.Add(New ComboBoxItem(0, "All"))
-            For Each c In If(lists.CompanyList, {})
-                cmbFilterCompany.Items.Add(New ComboBoxItem(c.CompanyID, c.CompanyName))
-            Next
-            cmbFilterCompany.SelectedIndex = 0
+            FillFilter(cmbBuyer, 0, If(lists.Buyers, {}).Select(Function(b) New ComboBoxItem(b.BuyerID, b.BuyerName)))
+            FillFilter(cmbFilterCompany, 0, If(lists.CompanyList, {}).Select(Function(c) New ComboBoxItem(c.CompanyID, c.CompanyName)))
         Catch ex As Exception
             Log.ToMain("ReloadVendors (buyers, companies): {0}", ex.Message)
         End Try
@@ -144,12 +129,15 @@ Partial Public Class frmMainGrid
 
     ''' <summary>The PO type filter: "All" (-1) and each POTypeType.</summary>
     Private Sub LoadPOTypeCombo()
-        cmbFilterPOType.Items.Clear()
-        cmbFilterPOType.Items.Add(New ComboBoxItem(-1, "All"))
-        For Each t As POServices.POTypeType In [Enum].GetValues(GetType(POServices.POTypeType))
-            cmbFilterPOType.Items.Add(New ComboBoxItem(CInt(t), t.ToString()))
-        Next
-        cmbFilterPOType.SelectedIndex = 0
+        FillFilter(cmbFilterPOType, -1, [Enum].GetValues(GetType(POServices.POTypeType)).Cast(Of POServices.POTypeType).Select(Function(t) New ComboBoxItem(CInt(t), t.ToString())))
+    End Sub
+
+    ''' <summary>A filter list: "All" (the given ID, no filter) first and chosen, then the items.</summary>
+    Private Shared Sub FillFilter(combo As ComboBox, allID As Integer, items As IEnumerable(Of ComboBoxItem))
+        combo.Items.Clear()
+        combo.Items.Add(New ComboBoxItem(allID, "All"))
+        combo.Items.AddRange(items.ToArray())
+        combo.SelectedIndex = 0
     End Sub
 
     ''' <summary>
