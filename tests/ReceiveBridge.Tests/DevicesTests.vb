@@ -27,7 +27,7 @@ Public NotInheritable Class HubStandIn
             .UseShellExecute = False, .RedirectStandardOutput = True, .RedirectStandardError = True})
         process.BeginOutputReadLine()
         process.BeginErrorReadLine()
-        DevicesTests.WaitFor(Function()
+        WaitFor(Function()
                                  Try
                                      Using client As New TcpClient("127.0.0.1", New Uri(Url).Port)
                                          Return True
@@ -79,15 +79,6 @@ Public Class DevicesTests
         MyBase.Dispose()
     End Sub
 
-    ''' <summary>Pumps the UI's messages until the condition holds, or fails after a minute.</summary>
-    Public Shared Sub WaitFor(condition As Func(Of Boolean), failure As String)
-        Dim giveUp = DateTime.Now.AddSeconds(60)
-        Do Until condition()
-            Assert.True(DateTime.Now < giveUp, failure)
-            Application.DoEvents()
-            Threading.Thread.Sleep(50)
-        Loop
-    End Sub
 
     ''' <summary>A call to a stand-in off the UI thread, the UI's messages pumped meanwhile (the window answers the hub on it).</summary>
     Private Shared Function Pumped(Of T)(request As Func(Of T)) As T
@@ -267,16 +258,12 @@ Public Class DevicesTests
     <InlineData(True)>
     <InlineData(False)>
     Public Sub TheScannerTypeIsRecognizedFromTypedInput(sendsReturn As Boolean)
-        Using frm As New frmRecognizeBarcodeScanner()
+        ' The verdict is shown in a message box; it is answered as soon as it opens.
+        Using frm As New frmRecognizeBarcodeScanner(), d As New Dialogs(Dialogs.Click("OK"))
             frm.Show()
             Dim started = DateTime.Now
-            ' The verdict is shown in a message box; it is closed as soon as it opens.
-            Dim closeBox As New Timer With {.Interval = 100}
-            AddHandler closeBox.Tick, Sub() Application.OpenForms.Cast(Of Form)().FirstOrDefault(Function(f) f IsNot frm AndAlso f.Modal)?.Close()
-            closeBox.Start()
             frm.TextBox1.Text = "0123456789" & If(sendsReturn, vbLf, "")
             WaitFor(Function() frm.DialogResult = DialogResult.OK, "No verdict.")
-            closeBox.Dispose()
             Assert.Equal(Not sendsReturn, frm.AutoHit)
             Assert.Equal(Not sendsReturn, (DateTime.Now - started).TotalSeconds >= 1.5)
         End Using

@@ -13,32 +13,12 @@ Public Class MainGridActionTests
     Inherits RegistryScope
 
     Private service As StandIn
-    Private ReadOnly answers As New ModalAnswers()
 
     Public Overrides Sub Dispose()
-        answers.Dispose()
         frmScanPO.instance?.Dispose()
         frmScanRMA.instance?.Dispose()
         service?.Dispose()
         MyBase.Dispose()
-    End Sub
-
-    ''' <summary>Works a dialog the program opens, once its own message loop runs; message boxes it shows are answered.</summary>
-    Private Sub InDialog(work As Action(Of Form))
-        answers.OnWindow = Sub(dialog) dialog.BeginInvoke(work, dialog)
-    End Sub
-
-    Private Shared Function All(Of T As Control)(parent As Control) As List(Of T)
-        Dim found As New List(Of T)
-        For Each c As Control In parent.Controls
-            If TypeOf c Is T Then found.Add(CType(c, T))
-            found.AddRange(All(Of T)(c))
-        Next
-        Return found
-    End Function
-
-    Private Shared Sub Click(dialog As Form, text As String)
-        All(Of Button)(dialog).First(Function(b) b.Text.Replace("&", "") = text).PerformClick()
     End Sub
 
     ''' <summary>Starts the stand-in and opens the window on it, showing the RMAs when asked.</summary>
@@ -181,16 +161,18 @@ Public Class MainGridActionTests
         Using frm = Connected()
             Dim g = AtRow(frm, "grdMain", "1002")
             Dim shown = 0
-            InDialog(Sub(dialog)
-                         Dim receivings = All(Of DataGridView)(dialog).Single()
-                         shown = receivings.Rows.Count
-                         receivings.SelectAll()
-                         Click(dialog, "Delete")
-                         Click(dialog, "Close")
-                     End Sub)
-            frm.EditReceivingsToolStripMenuItem.PerformClick()
+            Dim delete As Action(Of Form) = Sub(dialog)
+                                                Dim receivings = Dialogs.Controls(dialog).OfType(Of DataGridView).Single()
+                                                shown = receivings.Rows.Count
+                                                receivings.SelectAll()
+                                                Dialogs.Click("Delete")(dialog)
+                                                Dialogs.Click("Close")(dialog)
+                                            End Sub
+            Using d As New Dialogs(delete, Dialogs.Click("Yes"))
+                frm.EditReceivingsToolStripMenuItem.PerformClick()
+                Assert.Equal({"Edit receivings of PO #1002", "Delete 2 receiving(s)?"}, d.Texts)
+            End Using
             Assert.Equal(2, shown)
-            Assert.Equal({"Delete 2 receiving(s)?"}, answers.Messages)
             Assert.Equal(2, service.Calls("PurchaseItemReceive_Delete"))
             Assert.Equal("NotReceived", RowOf(g, "1002").Cells("Receive").Value)
         End Using
@@ -201,15 +183,17 @@ Public Class MainGridActionTests
     Public Sub OnlyAValidChangedQuantityOfAReceivingIsSent()
         Using frm = Connected()
             Dim g = AtRow(frm, "grdMain", "1002")
-            InDialog(Sub(dialog)
-                         Dim qty = All(Of DataGridView)(dialog).Single().Rows(0).Cells("QtyReceived")
-                         qty.Value = "-3"
-                         Click(dialog, "Save")
-                         qty.Value = "420"
-                         Click(dialog, "Save")
-                     End Sub)
-            frm.EditReceivingsToolStripMenuItem.PerformClick()
-            Assert.Equal({"The quantity of receive #2 must be a whole number, 0 or more."}, answers.Messages)
+            Dim edit As Action(Of Form) = Sub(dialog)
+                                              Dim qty = Dialogs.Controls(dialog).OfType(Of DataGridView).Single().Rows(0).Cells("QtyReceived")
+                                              qty.Value = "-3"
+                                              Dialogs.Click("Save")(dialog)
+                                              qty.Value = "420"
+                                              Dialogs.Click("Save")(dialog)
+                                          End Sub
+            Using d As New Dialogs(edit, Dialogs.Click("OK"))
+                frm.EditReceivingsToolStripMenuItem.PerformClick()
+                Assert.Equal({"Edit receivings of PO #1002", "The quantity of receive #2 must be a whole number, 0 or more."}, d.Texts)
+            End Using
             Assert.Equal(1, service.Calls("PurchaseItemReceive_Update"))
             Using ps = WebHelper.GetPurchaseOrderService()
                 Assert.Equal({420, 80}, ps.PurchaseItemReceive_ListAllByPurchaseID(1002).Select(Function(r) r.QtyReceived))
@@ -222,16 +206,18 @@ Public Class MainGridActionTests
     Public Sub NotesGoToThePurchaseOrderOrTheRMA()
         Using frm = Connected()
             AtRow(frm, "grdMain", "1001")
-            answers.Input = "Pallet damaged"
-            frm.AddNotToolStripMenuItem.PerformClick()
+            Using d As New Dialogs(Dialogs.Fill("Pallet damaged"))
+                frm.AddNotToolStripMenuItem.PerformClick()
+            End Using
             Using web As New WebClient()
                 Assert.Contains("Pallet damaged", web.DownloadString(service.Url & "/web/PurchaseOrder/1001"))
             End Using
 
             MainGridTests.ShowMode(frm, frm.ModeRMA)
             Dim rmas = AtRow(frm, "grdRMA", "502")
-            answers.Input = "Box opened"
-            frm.AddNotToolStripMenuItem.PerformClick()
+            Using d As New Dialogs(Dialogs.Fill("Box opened"))
+                frm.AddNotToolStripMenuItem.PerformClick()
+            End Using
             Assert.Equal("Box opened", RowOf(rmas, "502").Cells("Notes").Value)
         End Using
     End Sub
@@ -239,12 +225,14 @@ Public Class MainGridActionTests
     <Fact>
     Public Sub CustomizeInterfaceHidesTheColumnsLeftUnticked()
         Using frm = Connected()
-            InDialog(Sub(dialog)
-                         Dim columns = All(Of CheckedListBox)(dialog).Single()
-                         columns.SetItemChecked(columns.Items.IndexOf("Vendor"), False)
-                         Click(dialog, "OK")
-                     End Sub)
-            frm.CustomizeInterfaceToolStripMenuItem.PerformClick()
+            Dim untick As Action(Of Form) = Sub(dialog)
+                                                Dim columns = Dialogs.Controls(dialog).OfType(Of CheckedListBox).Single()
+                                                columns.SetItemChecked(columns.Items.IndexOf("Vendor"), False)
+                                                Dialogs.Click("OK")(dialog)
+                                            End Sub
+            Using d As New Dialogs(untick)
+                frm.CustomizeInterfaceToolStripMenuItem.PerformClick()
+            End Using
             Assert.False(Grid(frm, "grdMain").Columns("Vendor").IsVisible)
             Assert.False(Grid(frm, "grdReceived").Columns("Vendor").IsVisible)
             Assert.Equal({"Vendor"}, AppSettingsRB.POHiddenColumns)
@@ -255,9 +243,10 @@ Public Class MainGridActionTests
     Public Sub RecognizeScannerKeepsThatTheScannerSendsNoEnter()
         AppSettingsRB.AutoHitEnter = False
         Using frm = Connected()
-            InDialog(Sub(dialog) All(Of TextBox)(dialog).Single().Text = "012345678905")
-            frm.RecognizeStripMenuItem.PerformClick()
-            Assert.Equal({"Scanner does *not* appear to automatically send a Return character (Enter)."}, answers.Messages)
+            Using d As New Dialogs(Sub(dialog) Dialogs.Controls(dialog).OfType(Of TextBox).Single().Text = "012345678905", Dialogs.Click("OK"))
+                frm.RecognizeStripMenuItem.PerformClick()
+                Assert.Equal({"Recognize scanner type", "Scanner does *not* appear to automatically send a Return character (Enter)."}, d.Texts)
+            End Using
             Assert.True(AppSettingsRB.AutoHitEnter)
         End Using
     End Sub
@@ -265,11 +254,13 @@ Public Class MainGridActionTests
     <Fact>
     Public Sub OptionsSavedWithRMAOnlyShowTheRMAs()
         Using frm = Connected()
-            InDialog(Sub(options)
-                         CType(options, frmOptions).cbRMAOnly.Checked = True
-                         CType(options, frmOptions).btnSave.PerformClick()
-                     End Sub)
-            frm.OptionsToolStripMenuItem.PerformClick()
+            Dim rmaOnly As Action(Of Form) = Sub(options)
+                                                 CType(options, frmOptions).cbRMAOnly.Checked = True
+                                                 CType(options, frmOptions).btnSave.PerformClick()
+                                             End Sub
+            Using d As New Dialogs(rmaOnly)
+                frm.OptionsToolStripMenuItem.PerformClick()
+            End Using
             MainGridTests.WaitForList(frm)
             Assert.Equal(RBMode.RMA, CurrentStateRB.Mode)
             Assert.False(frm.ModePO.Available)
@@ -322,8 +313,10 @@ Public Class MainGridActionTests
         AppSettingsRB.UseZPL = True
         Try
             Using frm = Connected()
-                frm.btnPrintLabels.PerformClick()
-                Assert.Equal({"Please tick the orders to print labels for."}, answers.Messages)
+                Using d As New Dialogs(Dialogs.Click("OK"))
+                    frm.btnPrintLabels.PerformClick()
+                    Assert.Equal({"Please tick the orders to print labels for."}, d.Texts)
+                End Using
 
                 RowOf(Grid(frm, "grdMain"), "1001").Cells(frmMainGrid.SELECT_COL_NAME).Value = True
                 frm.btnPrintLabels.PerformClick()
@@ -347,11 +340,11 @@ Public Class MainGridActionTests
             Using frm = Connected()
                 Assert.True(frm.FourDScaleToolStripMenuItem.Available)
                 frm.GetReadingsStripMenuItem.PerformClick()
-                DevicesTests.WaitFor(Function() frm.FourDScaleToolStripMenuItem.Text = "4D Scale: 2.5 lb", "No reading: " & frm.FourDScaleToolStripMenuItem.Text)
+                WaitFor(Function() frm.FourDScaleToolStripMenuItem.Text = "4D Scale: 2.5 lb", "No reading: " & frm.FourDScaleToolStripMenuItem.Text)
                 frm.TareStripMenuItem.PerformClick()
-                DevicesTests.WaitFor(Function() frm.CurrentStatusLabel.Text = "4D scale tared.", "Not tared.")
+                WaitFor(Function() frm.CurrentStatusLabel.Text = "4D scale tared.", "Not tared.")
                 frm.GetReadingsStripMenuItem.PerformClick()
-                DevicesTests.WaitFor(Function() frm.FourDScaleToolStripMenuItem.Text = "4D Scale: 0 lb", "Tare not read: " & frm.FourDScaleToolStripMenuItem.Text)
+                WaitFor(Function() frm.FourDScaleToolStripMenuItem.Text = "4D Scale: 0 lb", "Tare not read: " & frm.FourDScaleToolStripMenuItem.Text)
             End Using
         End Using
     End Sub
@@ -360,10 +353,10 @@ Public Class MainGridActionTests
     Public Sub AScaleThatCannotBeReachedGetsTheClientsAnswer()
         Global.ReceiveBridge.My.MySettings.Default("Skustack_Scale_HubURL") = "http://127.0.0.1:9/hubs/receiver"
         AppSettingsRB.Activate4DScale = True
-        Using frm = Connected()
+        Using frm = Connected(), d As New Dialogs(Dialogs.Click("OK"))
             frm.CalibrateToolStripMenuItem.PerformClick()
-            DevicesTests.WaitFor(Function() answers.Messages.Count > 0, "No answer.")
-            Assert.Equal(New Skustack.Scale.Api.Client.SignalR.Contracts.ScaleNotConnectedException().Message, answers.Messages.Single())
+            WaitFor(Function() d.Texts.Count > 0, "No answer.")
+            Assert.Equal(New Skustack.Scale.Api.Client.SignalR.Contracts.ScaleNotConnectedException().Message, d.Texts.Single())
         End Using
     End Sub
 
@@ -373,12 +366,7 @@ Public Class MainGridActionTests
         AppSettings.AutoLogOffMinutes = 1
         Using frm = Connected()
             frmMainGrid.IdleSince = DateTime.Now.AddMinutes(-2)
-            Dim giveUp = DateTime.Now.AddSeconds(20)
-            Do
-                Application.DoEvents()
-                Threading.Thread.Sleep(50)
-            Loop Until frm.IsDisposed OrElse DateTime.Now > giveUp
-            Assert.True(frm.IsDisposed)
+            WaitFor(Function() frm.IsDisposed, "The idle list was not logged off.", 20)
             Assert.True(frmMainGrid.isLogOutOnly)
         End Using
     End Sub

@@ -28,12 +28,7 @@ Public Class MainGridTests
 
     ''' <summary>Pumps the window's messages until the list has loaded and the controls are back on.</summary>
     Friend Shared Sub WaitForList(frm As frmMainGrid)
-        Dim giveUp = DateTime.Now.AddSeconds(120)
-        Do
-            Application.DoEvents()
-            Threading.Thread.Sleep(20)
-        Loop Until frm.btnRefresh.Enabled OrElse DateTime.Now > giveUp
-        Assert.True(frm.btnRefresh.Enabled, "The list did not finish loading.")
+        WaitFor(Function() frm.btnRefresh.Enabled, "The list did not finish loading.", 120)
     End Sub
 
     Friend Shared Function IDs(frm As frmMainGrid, gridName As String) As String()

@@ -11,14 +11,12 @@ Public Class OptionsTests
     Inherits RegistryScope
 
     Private ReadOnly service As New StandIn()
-    Private ReadOnly answers As New ModalAnswers()
 
     Public Sub New()
         service.UseForProgram()
     End Sub
 
     Public Overrides Sub Dispose()
-        answers.Dispose()
         service.Dispose()
         MyBase.Dispose()
     End Sub
@@ -30,20 +28,11 @@ Public Class OptionsTests
         Return frm
     End Function
 
-    ''' <summary>Pumps messages until the condition holds (the boxes are answered on a timer).</summary>
-    Private Shared Sub WaitFor(condition As Func(Of Boolean))
-        Dim giveUp = DateTime.Now.AddSeconds(30)
-        While Not condition() AndAlso DateTime.Now < giveUp
-            Application.DoEvents()
-            Threading.Thread.Sleep(20)
-        End While
-        Assert.True(condition(), "Timed out. " & String.Join(", ", Application.OpenForms.Cast(Of Form).Select(Function(f) f.GetType().Name & ":" & f.Modal & ":" & f.Visible)))
-    End Sub
-
-    Private Sub Click(button As Button, Optional messages As Integer = 1)
-        Dim before = answers.Messages.Count
+    ''' <summary>Clicks the button and waits for the box it opens.</summary>
+    Private Shared Sub Click(button As Button, boxes As Dialogs)
+        Dim before = boxes.Texts.Count
         button.PerformClick()
-        WaitFor(Function() answers.Messages.Count >= before + messages)
+        WaitFor(Function() boxes.Texts.Count > before, "Timed out.", 30)
     End Sub
 
     <Fact>
@@ -93,7 +82,7 @@ Public Class OptionsTests
             Application.DoEvents()
             Assert.Equal(0, service.Calls("FindPurchaseOrders"))
             grid.btnRefresh.PerformClick()
-            WaitFor(Function() grid.btnRefresh.Enabled)
+            WaitFor(Function() grid.btnRefresh.Enabled, "Timed out.", 30)
             Dim rows = CType(grid.Controls.Find("grdMain", True).Single(), Telerik.WinControls.UI.RadGridView)
             Assert.Equal(4, rows.Rows.Count)
             Assert.False(rows.Columns("GrandTotal").IsVisible)
@@ -105,10 +94,10 @@ Public Class OptionsTests
         AppSettings.RequireLogin = False
         Using login As New frmEntryPoint()
             login.Show()
-            WaitFor(Function() Application.OpenForms.OfType(Of frmMainGrid)().Any())
+            WaitFor(Function() Application.OpenForms.OfType(Of frmMainGrid)().Any(), "Timed out.", 30)
             Assert.False(login.Visible)
             Dim grid = Application.OpenForms.OfType(Of frmMainGrid)().Single()
-            WaitFor(Function() grid.btnRefresh.Enabled)
+            WaitFor(Function() grid.btnRefresh.Enabled, "Timed out.", 30)
             grid.Close()
         End Using
     End Sub
@@ -127,12 +116,14 @@ Public Class OptionsTests
 
     <Fact>
     Public Sub TestConnectionTellsAGoodLoginFromAWrongPassword()
-        Using frm = Open()
-            Click(frm.btnTest)
-            frm.tbPassword.Text = "wrong"
-            Click(frm.btnTest)
+        Using d As New Dialogs(Dialogs.Click("OK"), Dialogs.Click("OK"))
+            Using frm = Open()
+                Click(frm.btnTest, d)
+                frm.tbPassword.Text = "wrong"
+                Click(frm.btnTest, d)
+            End Using
+            Assert.Equal({"Connection test succeeded.", "Connection test failed: Invalid username or password."}, d.Texts)
         End Using
-        Assert.Equal({"Connection test succeeded.", "Connection test failed: Invalid username or password."}, answers.Messages)
         Assert.Equal("demo", AppSettings.Password)
     End Sub
 
@@ -148,8 +139,7 @@ Public Class OptionsTests
 
     <Fact>
     Public Sub SavedLoginsAreAddedUsedAndRemoved()
-        answers.Input = "demo"
-        Using frm = Open()
+        Using d As New Dialogs(Dialogs.Fill("demo")), frm = Open()
             frm.tcPages.SelectedTab = frm.tpAdmin
             frm.btnLoginAdd.PerformClick()
             frm.tbUsername.Text = "other"
@@ -172,15 +162,13 @@ Public Class OptionsTests
 
     <Fact>
     Public Sub TheAdminTabOpensOnlyWithThePasswordAndThenCopiesTheCredentials()
-        Using frm = Open()
-            answers.Input = "wrong"
+        Using d As New Dialogs(Dialogs.Fill("wrong"), Dialogs.Click("OK"), Dialogs.Fill("demo")), frm = Open()
             frm.tcPages.SelectedTab = frm.tpAdmin
-            WaitFor(Function() answers.Messages.Count = 1)
-            Assert.Equal("Wrong password.", answers.Messages(0))
+            WaitFor(Function() d.Texts.Count = 2, "Timed out.", 30)
+            Assert.Equal("Wrong password.", d.Texts(1))
             Assert.Same(frm.tbWeb, frm.tcPages.SelectedTab)
             Assert.False(frm.btnCopy.Enabled)
 
-            answers.Input = "demo"
             frm.tcPages.SelectedTab = frm.tpAdmin
             Assert.Same(frm.tpAdmin, frm.tcPages.SelectedTab)
             Assert.True(frm.btnCopy.Enabled)
@@ -191,13 +179,15 @@ Public Class OptionsTests
 
     <Fact>
     Public Sub AnEmptyUsernameIsNotSaved()
-        Using frm = Open()
-            frm.tbUsername.Text = ""
-            Click(frm.btnSave)
-            Assert.True(frm.failedValidation)
-            Assert.NotEqual(DialogResult.OK, frm.DialogResult)
+        Using d As New Dialogs(Dialogs.Click("OK"))
+            Using frm = Open()
+                frm.tbUsername.Text = ""
+                Click(frm.btnSave, d)
+                Assert.True(frm.failedValidation)
+                Assert.NotEqual(DialogResult.OK, frm.DialogResult)
+            End Using
+            Assert.Equal("Please enter your username and password.", d.Texts.Single())
         End Using
-        Assert.Equal("Please enter your username and password.", answers.Messages.Single())
         Assert.Equal("demo", AppSettings.Username)
     End Sub
 
@@ -205,10 +195,9 @@ Public Class OptionsTests
     Public Sub RestoreShowsTheDefaultsWhichOnlySaveStores()
         AppSettingsRB.Barcodes = False
         AppSettingsRB.ShowVendorID = True
-        answers.Input = "demo"
-        Using frm = Open()
+        Using d As New Dialogs(Dialogs.Fill("demo"), Dialogs.Click("Yes")), frm = Open()
             frm.tcPages.SelectedTab = frm.tpAdmin
-            Click(frm.btnRestore)
+            Click(frm.btnRestore, d)
             Assert.True(frm.cbBarcodes.Checked)
             Assert.False(frm.cbVendorID.Checked)
             Assert.Equal("demo", frm.tbUsername.Text)
@@ -236,12 +225,11 @@ Public Class OptionsTests
 
     <Fact>
     Public Sub RecognizingAScannerThatSendsNoEnterTicksAutoHit()
-        answers.OnWindow = Sub(w) w.Controls.OfType(Of TextBox)().Single().Text = "012345678905"
-        Using frm = Open()
+        Using d As New Dialogs(Sub(w) Dialogs.Controls(w).OfType(Of TextBox).Single().Text = "012345678905", Dialogs.Click("OK")), frm = Open()
             frm.cbAutoHit.Checked = False
             frm.tcPages.SelectedTab = frm.TabPage1
-            Click(frm.Button1)
-            Assert.Equal("Scanner does *not* appear to automatically send a Return character (Enter).", answers.Messages.Single())
+            Click(frm.Button1, d)
+            Assert.Equal({"Recognize scanner type", "Scanner does *not* appear to automatically send a Return character (Enter)."}, d.Texts)
             Assert.True(frm.cbAutoHit.Checked)
         End Using
     End Sub
@@ -252,14 +240,16 @@ Public Class OptionsTests
         Directory.CreateDirectory(Path.Combine(spool, "Zebra"))
         Environment.SetEnvironmentVariable("RB_PRINTER_SPOOL", spool)
         Try
-            Using frm = Open()
-                frm.cmbPrinter.SelectedItem = "Zebra"
-                frm.cbIsLabelPrinterThermal.Checked = True
-                frm.cbZPL.Checked = True
-                frm.tcPages.SelectedTab = frm.TabPage2
-                Click(frm.Button2)
+            Using d As New Dialogs(Dialogs.Click("OK"))
+                Using frm = Open()
+                    frm.cmbPrinter.SelectedItem = "Zebra"
+                    frm.cbIsLabelPrinterThermal.Checked = True
+                    frm.cbZPL.Checked = True
+                    frm.tcPages.SelectedTab = frm.TabPage2
+                    Click(frm.Button2, d)
+                End Using
+                Assert.Equal("A test label was sent to Zebra.", d.Texts.Single())
             End Using
-            Assert.Equal("A test label was sent to Zebra.", answers.Messages.Single())
             Assert.StartsWith("^XA", File.ReadAllText(Directory.GetFiles(Path.Combine(spool, "Zebra"), "*.prn").Single()))
         Finally
             Environment.SetEnvironmentVariable("RB_PRINTER_SPOOL", Nothing)
@@ -273,31 +263,33 @@ Public Class OptionsTests
             frm.tcPages.SelectedTab = frm.TabPage1
             frm.btnScale.PerformClick()
             Dim test = Application.OpenForms.OfType(Of frmTesting)().Single()
-            WaitFor(Function() test.lblStatus.Text.Length > 0)
+            WaitFor(Function() test.lblStatus.Text.Length > 0, "Timed out.", 30)
             Assert.Equal(New Skustack.Scale.Api.Client.SignalR.Contracts.ScaleNotConnectedException().Message, test.lblStatus.Text)
         End Using
     End Sub
 
     <Fact>
     Public Sub TheFourDScaleIsActivatedSelectedReadTaredAndKept()
-        Using hub As New HubStandIn("ScaleHub", "--weight", "2.5")
-            Global.ReceiveBridge.My.MySettings.Default("Skustack_Scale_HubURL") = hub.Url & "/hubs/receiver"
-            Using frm = Open()
-                frm.tcPages.SelectedTab = frm.tpEnhancements
-                frm.cbActivate4DScale.Checked = True
-                WaitFor(Function() frm.lbl4DScaleStatus.Text = "Status: connected")
-                frm.btnSelect4DScale.PerformClick()
-                WaitFor(Function() frm.btnSelect4DScale.ContextMenuStrip IsNot Nothing)
-                frm.btnSelect4DScale.ContextMenuStrip.Items(0).PerformClick()
-                Assert.Equal("Selected scale: 4D-0001", frm.lblSelected4DScale.Text)
-                Click(frm.btnGetReadings4DScale)
-                Click(frm.btnTare4DScale)
-                Click(frm.btnGetReadings4DScale)
-                frm.btnSave.PerformClick()
-                Assert.NotNull(frm.currentHub)
+        Using d As New Dialogs(Dialogs.Click("OK"), Dialogs.Click("OK"), Dialogs.Click("OK"))
+            Using hub As New HubStandIn("ScaleHub", "--weight", "2.5")
+                Global.ReceiveBridge.My.MySettings.Default("Skustack_Scale_HubURL") = hub.Url & "/hubs/receiver"
+                Using frm = Open()
+                    frm.tcPages.SelectedTab = frm.tpEnhancements
+                    frm.cbActivate4DScale.Checked = True
+                    WaitFor(Function() frm.lbl4DScaleStatus.Text = "Status: connected", "Timed out.", 30)
+                    frm.btnSelect4DScale.PerformClick()
+                    WaitFor(Function() frm.btnSelect4DScale.ContextMenuStrip IsNot Nothing, "Timed out.", 30)
+                    frm.btnSelect4DScale.ContextMenuStrip.Items(0).PerformClick()
+                    Assert.Equal("Selected scale: 4D-0001", frm.lblSelected4DScale.Text)
+                    Click(frm.btnGetReadings4DScale, d)
+                    Click(frm.btnTare4DScale, d)
+                    Click(frm.btnGetReadings4DScale, d)
+                    frm.btnSave.PerformClick()
+                    Assert.NotNull(frm.currentHub)
+                End Using
             End Using
+            Assert.Equal({"2.5 lb", "The scale has been tared.", "0 lb"}, d.Texts)
         End Using
-        Assert.Equal({"2.5 lb", "The scale has been tared.", "0 lb"}, answers.Messages)
         Assert.True(AppSettingsRB.Activate4DScale)
         Assert.Equal("4D-0001", AppSettingsRB.Selected4DScale)
     End Sub
@@ -308,7 +300,7 @@ Public Class OptionsTests
         Dim boxes As Dictionary(Of String, Boolean)
         Dim restrictWH = frmMainGrid.RestrictWH
         Using frm = Open()
-            Dim all = AllCheckBoxes(frm).Where(Function(c) c IsNot frm.cbActivate4DScale).ToList()
+            Dim all = Dialogs.Controls(frm).OfType(Of CheckBox).Where(Function(c) c IsNot frm.cbActivate4DScale).ToList()
             For Each box In all
                 box.Checked = Not box.Checked
             Next
@@ -316,14 +308,11 @@ Public Class OptionsTests
             frm.btnSave.PerformClick()
         End Using
         Using frm = Open()
-            Assert.Equal(boxes, AllCheckBoxes(frm).Where(Function(c) boxes.ContainsKey(c.Name)).ToDictionary(Function(c) c.Name, Function(c) c.Checked))
+            Assert.Equal(boxes, Dialogs.Controls(frm).OfType(Of CheckBox).Where(Function(c) boxes.ContainsKey(c.Name)).ToDictionary(Function(c) c.Name, Function(c) c.Checked))
         End Using
         frmMainGrid.RestrictWH = restrictWH
     End Sub
 
-    Private Shared Function AllCheckBoxes(parent As Control) As IEnumerable(Of CheckBox)
-        Return parent.Controls.Cast(Of Control).SelectMany(Function(c) If(TypeOf c Is CheckBox, {CType(c, CheckBox)}, AllCheckBoxes(c)))
-    End Function
 
     <Fact>
     Public Sub WithoutStoredValuesTheOptionsShowTheirDefaults()
@@ -331,7 +320,8 @@ Public Class OptionsTests
         AppSettings.Username = "demo"
         AppSettings.Password = "demo"
         Using frm = Open()
-            Dim checkedByDefault = AllCheckBoxes(frm).Where(Function(c) c.Checked).Select(Function(c) c.Name).OrderBy(Function(n) n)
+            Dim checkedByDefault = Dialogs.Controls(frm).OfType(Of CheckBox).Where(
+Function(c) c.Checked).Select(Function(c) c.Name).OrderBy(Function(n) n)
             Assert.Equal({"cbAutoHit", "cbBarcodes", "cbInvCalcSKU", "cbLinkPO", "cbLogout", "cbPOChunks", "cbRestrictWH", "cbSaveAsAliases", "cbWarnOverr"}, checkedByDefault)
             Assert.Equal(40D, frm.nudPOChunks.Value)
         End Using

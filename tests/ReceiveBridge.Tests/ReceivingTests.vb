@@ -29,7 +29,7 @@ Public Class ReceivingTests
     Public Sub AScannedVendorInvoiceNumberIsFoundWhenTypingPauses()
         Using frm = OpenPO(Nothing)
             frm.tbPO.Text = "BN-778"
-            Assert.True(PumpUntil(Function() frm.currentPurchase IsNot Nothing, 10))
+            WaitFor(Function() frm.currentPurchase IsNot Nothing, "The purchase order was not found.", 10)
             Assert.Equal(1002, frm.currentPurchase.Purchase.ID)
         End Using
     End Sub
@@ -191,7 +191,7 @@ Public Class ReceivingTests
     Public Sub SavedQuantitiesComeBackOnRefreshAndInTheMainGrid()
         Using grid As New frmMainGrid(Nothing, True)
             grid.Show()
-            Assert.True(PumpUntil(Function() grid.btnRefresh.Enabled))
+            WaitFor(Function() grid.btnRefresh.Enabled, "The list did not finish loading.", 30)
             Using frm = OpenPO("1003")
                 Using d As New Dialogs(Dialogs.Serial("SN-0401"))
                     Scan(frm, "SCN-200")
@@ -208,7 +208,7 @@ Public Class ReceivingTests
                 Assert.Equal(1003, ps.PurchaseItem_SerialNumbersNew_LookUp("SCN-200", {"SN-0401"}).Single().PurchaseID)
             End Using
             Assert.Equal(1, service.Calls("ReceiveSession_AddNew"))
-            Assert.True(PumpUntil(Function() grid.btnRefresh.Enabled))
+            WaitFor(Function() grid.btnRefresh.Enabled, "The list did not finish loading.", 30)
             Dim row = CType(grid.Controls.Find("grdMain", True).Single(), RadGridView).Rows.First(Function(r) CStr(r.Cells("ID").Value) = "1003")
             Assert.Equal("PartiallyReceived", row.Cells("Receive").Value)
         End Using

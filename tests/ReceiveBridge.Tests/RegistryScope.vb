@@ -1,11 +1,15 @@
 Imports Microsoft.Win32
 Imports ShipBridge
 
-''' <summary>Keeps the program's registry settings as they were before a test, and puts them back after it.</summary>
+''' <summary>
+''' Keeps the program's registry settings as they were before a test, and puts them back after it.
+''' A box that no answer of the test takes is closed within seconds, so that the test fails rather than waits.
+''' </summary>
 Public Class RegistryScope
     Implements IDisposable
 
     Private ReadOnly saved As Dictionary(Of String, String)
+    Private ReadOnly guard As New Dialogs(5)
 
     Public Sub New()
         RegistryManager.ProductName = "Receivebridge"
@@ -14,6 +18,7 @@ Public Class RegistryScope
     End Sub
 
     Public Overridable Sub Dispose() Implements IDisposable.Dispose
+        guard.Dispose()
         Using key = Registry.CurrentUser.CreateSubKey(RegistryManager.KeyPath)
             For Each name In key.GetValueNames()
                 If Not saved.ContainsKey(name) Then key.DeleteValue(name, False)
@@ -22,5 +27,6 @@ Public Class RegistryScope
                 key.SetValue(pair.Key, pair.Value)
             Next
         End Using
+        Assert.Empty(guard.Texts)
     End Sub
 End Class
