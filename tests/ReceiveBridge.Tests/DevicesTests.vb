@@ -65,20 +65,12 @@ End Class
 Public Class DevicesTests
     Inherits RegistryScope
 
-    Private ReadOnly spool As String = Path.Combine(Path.GetTempPath(), "rb-spool-" & Guid.NewGuid().ToString("N"))
-
-    Public Sub New()
-        Directory.CreateDirectory(Path.Combine(spool, "Zebra"))
-        Directory.CreateDirectory(Path.Combine(spool, "Laser"))
-        Environment.SetEnvironmentVariable("RB_PRINTER_SPOOL", spool)
-    End Sub
+    Private ReadOnly printers As New SpoolPrinters("Zebra", "Laser")
 
     Public Overrides Sub Dispose()
-        Environment.SetEnvironmentVariable("RB_PRINTER_SPOOL", Nothing)
-        Directory.Delete(spool, True)
+        printers.Dispose()
         MyBase.Dispose()
     End Sub
-
 
     ''' <summary>A call to a stand-in off the UI thread, the UI's messages pumped meanwhile (the window answers the hub on it).</summary>
     Private Shared Function Pumped(Of T)(request As Func(Of T)) As T
@@ -87,9 +79,7 @@ Public Class DevicesTests
         Return running.Result
     End Function
 
-    Private Function Jobs(printer As String) As String()
-        Return Directory.GetFiles(Path.Combine(spool, printer)).OrderBy(Function(f) f).ToArray()
-    End Function
+
 
     Private Shared Function Thermal(zpl As Boolean, stock3x1 As Boolean) As LabelSettings
         Return New LabelSettings With {.PrinterName = "Zebra", .IsThermal = True, .UseZPL = zpl, .Stock3x1 = stock3x1}
@@ -106,7 +96,7 @@ Public Class DevicesTests
 
         Assert.True(LabelPrinter.PrintLabels({New ProductLabel("WIDGET-1", "Blue widget", "A-01-02", copies:=3)}))
 
-        Dim job = File.ReadAllText(Jobs("Zebra").Single())
+        Dim job = File.ReadAllText(printers.Jobs("Zebra").Single())
         Assert.StartsWith("^XA", job)
         Assert.Contains("^FH\^FDBlue widget^FS", job)
         Assert.Contains("^BCN,70,N,N,N^FH\^FDWIDGET-1^FS", job)
@@ -158,7 +148,7 @@ Public Class DevicesTests
 
                 Pumped(Function() hub.Post("/admin/print?printer=Zebra", "^XA^FDfrom support^FS^XZ", "text/plain"))
                 WaitFor(Function() hub.Get("/admin/received?method=PrintJobCompleted").Contains("""isSuccessful"":true"), "The print job was not done.")
-                Assert.Equal("^XA^FDfrom support^FS^XZ", File.ReadAllText(Jobs("Zebra").Single()))
+                Assert.Equal("^XA^FDfrom support^FS^XZ", File.ReadAllText(printers.Jobs("Zebra").Single()))
 
                 Pumped(Function() hub.Post("/admin/logout"))
                 WaitFor(Function() frm.IsDisposed, "The forced logout did not close the main window.")
@@ -218,7 +208,7 @@ Public Class DevicesTests
     Public Sub LaserLabelsAreDrawnOnAsManyPagesAsTheyTake()
         Dim settings As New LabelSettings With {.PrinterName = "Laser", .IsThermal = False, .Stock3x1 = True}
         LabelPrinter.Print({New ProductLabel("SKU-1", "First", copies:=20), New ProductLabel("SKU-2", "Second")}, settings)
-        Dim pages = Jobs("Laser")
+        Dim pages = printers.Jobs("Laser")
         Assert.Equal({"job-0001-page-1.png", "job-0001-page-2.png"}, pages.Select(Function(p) Path.GetFileName(p)))
         Using page As New Bitmap(pages(1))
             ' The second page holds one label at its top left; the rest of the page stays white.
@@ -234,7 +224,7 @@ Public Class DevicesTests
         Assert.Contains("No label printer is selected", noPrinter.Message)
         Dim unknown = Assert.Throws(Of PrinterException)(Sub() LabelPrinter.Print(label, New LabelSettings With {.PrinterName = "Gone", .IsThermal = True}))
         Assert.Contains("""Gone"" is not installed", unknown.Message)
-        Assert.Empty(Jobs("Zebra"))
+        Assert.Empty(printers.Jobs("Zebra"))
         Assert.Contains("Zebra", LabelPrinter.GetInstalledPrinters())
     End Sub
 

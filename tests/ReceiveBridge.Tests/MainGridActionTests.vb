@@ -305,13 +305,10 @@ Public Class MainGridActionTests
 
     <Fact>
     Public Sub PrintLabelsPrintsTheProductsOfTheTickedOrders()
-        Dim spool = Path.Combine(Path.GetTempPath(), "rb-maingrid-" & Guid.NewGuid().ToString("N"))
-        Directory.CreateDirectory(Path.Combine(spool, "Zebra"))
-        Environment.SetEnvironmentVariable("RB_PRINTER_SPOOL", spool)
         AppSettingsRB.PrinterLabels = "Zebra"
         AppSettingsRB.IsLabelPrinterThermal = True
         AppSettingsRB.UseZPL = True
-        Try
+        Using printers As New SpoolPrinters("Zebra")
             Using frm = Connected()
                 Using d As New Dialogs(Dialogs.Click("OK"))
                     frm.btnPrintLabels.PerformClick()
@@ -320,16 +317,14 @@ Public Class MainGridActionTests
 
                 RowOf(Grid(frm, "grdMain"), "1001").Cells(frmMainGrid.SELECT_COL_NAME).Value = True
                 frm.btnPrintLabels.PerformClick()
-                Dim job = File.ReadAllText(Directory.GetFiles(Path.Combine(spool, "Zebra"), "*.prn").Single())
+                Dim job = File.ReadAllText(printers.Jobs("Zebra", "*.prn").Single())
                 Assert.Contains("WID-100", job)
                 Assert.Contains("^PQ20", job)
                 Assert.Contains("WID-200", job)
                 Assert.Equal("Printed: 1", frm.PrintedSoFar.Text)
             End Using
-        Finally
-            Environment.SetEnvironmentVariable("RB_PRINTER_SPOOL", Nothing)
-            Directory.Delete(spool, True)
-        End Try
+        End Using
+
     End Sub
 
     <Fact>

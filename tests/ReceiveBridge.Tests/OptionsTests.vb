@@ -236,10 +236,7 @@ Public Class OptionsTests
 
     <Fact>
     Public Sub TheLabelTestPrintsOnTheChosenPrinter()
-        Dim spool = Path.Combine(Path.GetTempPath(), "rb-options-" & Guid.NewGuid().ToString("N"))
-        Directory.CreateDirectory(Path.Combine(spool, "Zebra"))
-        Environment.SetEnvironmentVariable("RB_PRINTER_SPOOL", spool)
-        Try
+        Using printers As New SpoolPrinters("Zebra")
             Using d As New Dialogs(Dialogs.Click("OK"))
                 Using frm = Open()
                     frm.cmbPrinter.SelectedItem = "Zebra"
@@ -250,11 +247,9 @@ Public Class OptionsTests
                 End Using
                 Assert.Equal("A test label was sent to Zebra.", d.Texts.Single())
             End Using
-            Assert.StartsWith("^XA", File.ReadAllText(Directory.GetFiles(Path.Combine(spool, "Zebra"), "*.prn").Single()))
-        Finally
-            Environment.SetEnvironmentVariable("RB_PRINTER_SPOOL", Nothing)
-            Directory.Delete(spool, True)
-        End Try
+            Assert.StartsWith("^XA", File.ReadAllText(printers.Jobs("Zebra", "*.prn").Single()))
+        End Using
+
     End Sub
 
     <Fact>

@@ -1,4 +1,3 @@
-Imports System.IO
 Imports ReceiveBridge
 Imports ShipBridge
 
@@ -11,6 +10,7 @@ Public MustInherit Class ReceivingScope
 
     Protected service As StandIn
     Private ReadOnly windows As New List(Of Form)
+    Private printers As SpoolPrinters
 
     Protected Sub New()
         service = New StandIn()
@@ -27,7 +27,7 @@ Public MustInherit Class ReceivingScope
             w.Dispose()
         Next
         service.Dispose()
-        Environment.SetEnvironmentVariable("RB_PRINTER_SPOOL", Nothing)
+        printers?.Dispose()
         MyBase.Dispose()
     End Sub
 
@@ -65,13 +65,12 @@ Public MustInherit Class ReceivingScope
     End Sub
 
     ''' <summary>A label printer of the printer stand-in (a folder), chosen in the options; its folder.</summary>
-    Protected Shared Function SpoolPrinter() As String
-        Dim spool = Path.Combine(Path.GetTempPath(), "rb-spool-" & Guid.NewGuid().ToString("N"))
-        Directory.CreateDirectory(Path.Combine(spool, "Zebra"))
-        Environment.SetEnvironmentVariable("RB_PRINTER_SPOOL", spool)
+    Protected Function SpoolPrinter() As String
+        printers = New SpoolPrinters("Zebra")
         AppSettingsRB.PrinterLabels = "Zebra"
-        Return Path.Combine(spool, "Zebra")
+        Return printers.Folder("Zebra")
     End Function
+
 
     ''' <summary>The purchase order as the stand-in keeps it.</summary>
     Protected Shared Function Stored(id As Integer) As POServices.PurchaseOrderInfo

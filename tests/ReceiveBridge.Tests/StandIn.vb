@@ -75,3 +75,35 @@ Public NotInheritable Class StandIn
         process.Dispose()
     End Sub
 End Class
+
+''' <summary>
+''' The printer stand-in (stubs/PrinterSpool) for a test: a spool folder with a folder for each
+''' printer named, which RB_PRINTER_SPOOL points at until Dispose removes it.
+''' </summary>
+Public NotInheritable Class SpoolPrinters
+    Implements IDisposable
+
+    Private ReadOnly root As String = Path.Combine(Path.GetTempPath(), "rb-spool-" & Guid.NewGuid().ToString("N"))
+
+    Public Sub New(ParamArray printers As String())
+        For Each printer In printers
+            Directory.CreateDirectory(Folder(printer))
+        Next
+        Environment.SetEnvironmentVariable("RB_PRINTER_SPOOL", root)
+    End Sub
+
+    ''' <summary>The printer's folder, which keeps the jobs it is sent.</summary>
+    Public Function Folder(printer As String) As String
+        Return Path.Combine(root, printer)
+    End Function
+
+    ''' <summary>The printer's jobs that fit the pattern, in order.</summary>
+    Public Function Jobs(printer As String, Optional pattern As String = "*") As String()
+        Return Directory.GetFiles(Folder(printer), pattern).OrderBy(Function(f) f).ToArray()
+    End Function
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        Environment.SetEnvironmentVariable("RB_PRINTER_SPOOL", Nothing)
+        Directory.Delete(root, True)
+    End Sub
+End Class
