@@ -17,26 +17,30 @@ Public NotInheritable Class HubStandIn
     Public ReadOnly Property Url As String
 
     Public Sub New(project As String, ParamArray args As String())
-        Dim listener As New TcpListener(IPAddress.Loopback, 0)
-        listener.Start()
-        Url = "http://127.0.0.1:" & CType(listener.LocalEndpoint, IPEndPoint).Port
-        listener.Stop()
-        Dim dll = Directory.GetFiles(Path.Combine(StandIn.RepositoryRoot(), "stubs", project, "bin"), project & ".dll", SearchOption.AllDirectories).
-            OrderByDescending(Function(f) File.GetLastWriteTimeUtc(f)).First()
-        process = Process.Start(New ProcessStartInfo("dotnet", $"""{dll}"" --urls {Url} {String.Join(" ", args)}") With {
+        Url = "http://127.0.0.1:" & FreePort()
+        process = Process.Start(New ProcessStartInfo("dotnet", $"""{StandIn.Dll(project)}"" --urls {Url} {String.Join(" ", args)}") With {
             .UseShellExecute = False, .RedirectStandardOutput = True, .RedirectStandardError = True})
         process.BeginOutputReadLine()
         process.BeginErrorReadLine()
         WaitFor(Function()
-                                 Try
-                                     Using client As New TcpClient("127.0.0.1", New Uri(Url).Port)
-                                         Return True
-                                     End Using
-                                 Catch ex As SocketException
-                                     Return False
-                                 End Try
-                             End Function, "The stand-in did not start.")
+                    Try
+                        Using client As New TcpClient("127.0.0.1", New Uri(Url).Port)
+                            Return True
+                        End Using
+                    Catch ex As SocketException
+                        Return False
+                    End Try
+                End Function, "The stand-in did not start.")
     End Sub
+
+    ''' <summary>A port of 127.0.0.1 that nothing listens on.</summary>
+    Public Shared Function FreePort() As Integer
+        Dim listener As New TcpListener(IPAddress.Loopback, 0)
+        listener.Start()
+        Dim port = CType(listener.LocalEndpoint, IPEndPoint).Port
+        listener.Stop()
+        Return port
+    End Function
 
     Public Function Post(pathAndQuery As String, Optional body As String = "", Optional contentType As String = "application/json") As String
         Using client As New WebClient()
@@ -78,8 +82,6 @@ Public Class DevicesTests
         WaitFor(Function() running.IsCompleted, "The stand-in did not answer.")
         Return running.Result
     End Function
-
-
 
     Private Shared Function Thermal(zpl As Boolean, stock3x1 As Boolean) As LabelSettings
         Return New LabelSettings With {.PrinterName = "Zebra", .IsThermal = True, .UseZPL = zpl, .Stock3x1 = stock3x1}
@@ -233,11 +235,8 @@ Public Class DevicesTests
         AppSettingsRB.Activate4DScale = False
         Assert.Null(AppSettingsRB.Get4DScaleHub())
 
-        Dim listener As New TcpListener(IPAddress.Loopback, 0)
-        listener.Start()
-        Dim closedPort = CType(listener.LocalEndpoint, IPEndPoint).Port
-        listener.Stop()
-        Dim hub As New Skustack.Scale.Api.Client.SignalR.Concrete.ReceiverHubClient($"http://127.0.0.1:{closedPort}/hubs/receiver")
+        Dim hub As New Skustack.Scale.Api.Client.SignalR.Concrete.ReceiverHubClient($"http://127.0.0.1:{HubStandIn.FreePort()}/hubs/receiver")
+
         Dim failure = Assert.Throws(Of AggregateException)(Sub() hub.GetReadingsAsync().Wait())
         Assert.IsType(Of ScaleNotConnectedException)(failure.InnerException)
         Assert.False(hub.IsConnected)

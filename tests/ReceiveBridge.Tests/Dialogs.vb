@@ -1,7 +1,6 @@
 Imports System.Reflection
 Imports ReceiveBridge
 
-
 ''' <summary>
 ''' Answers the modal boxes that a job opens, in order: the box on top is handed to the next
 ''' answer, again when it comes back on top. Texts keeps each box's message (a message box's text,

@@ -324,7 +324,6 @@ Public Class MainGridActionTests
                 Assert.Equal("Printed: 1", frm.PrintedSoFar.Text)
             End Using
         End Using
-
     End Sub
 
     <Fact>

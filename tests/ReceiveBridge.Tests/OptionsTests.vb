@@ -249,7 +249,6 @@ Public Class OptionsTests
             End Using
             Assert.StartsWith("^XA", File.ReadAllText(printers.Jobs("Zebra", "*.prn").Single()))
         End Using
-
     End Sub
 
     <Fact>
@@ -307,7 +306,6 @@ Public Class OptionsTests
         End Using
         frmMainGrid.RestrictWH = restrictWH
     End Sub
-
 
     <Fact>
     Public Sub WithoutStoredValuesTheOptionsShowTheirDefaults()

@@ -71,7 +71,6 @@ Public MustInherit Class ReceivingScope
         Return printers.Folder("Zebra")
     End Function
 
-
     ''' <summary>The purchase order as the stand-in keeps it.</summary>
     Protected Shared Function Stored(id As Integer) As POServices.PurchaseOrderInfo
         Using ps = WebHelper.GetPurchaseOrderService()
@@ -82,6 +81,4 @@ Public MustInherit Class ReceivingScope
     Protected Shared Function Received(id As Integer, sku As String) As Integer
         Return Stored(id).Items.Where(Function(i) i.ProductID = sku).Sum(Function(i) i.QtyReceived)
     End Function
-
-
 End Class

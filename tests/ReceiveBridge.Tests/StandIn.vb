@@ -14,9 +14,7 @@ Public NotInheritable Class StandIn
     Public ReadOnly Property Url As String
 
     Public Sub New(Optional seedFile As String = Nothing)
-        Dim dll = Directory.GetFiles(Path.Combine(RepositoryRoot(), "stubs", "SoapStandIn", "bin"), "SoapStandIn.dll", SearchOption.AllDirectories).
-            OrderByDescending(Function(f) File.GetLastWriteTimeUtc(f)).First()
-        Dim args = $"""{dll}"" --port 0"
+        Dim args = $"""{Dll("SoapStandIn")}"" --port 0"
         If seedFile IsNot Nothing Then args &= $" --seed ""{seedFile}"""
         process = Process.Start(New ProcessStartInfo("dotnet", args) With {.UseShellExecute = False, .RedirectStandardOutput = True, .RedirectStandardError = True})
         Dim ready As New Threading.ManualResetEventSlim()
@@ -50,7 +48,14 @@ Public NotInheritable Class StandIn
         Return root.FullName
     End Function
 
+    ''' <summary>The newest build of the stand-in stubs/project.</summary>
+    Public Shared Function Dll(project As String) As String
+        Return Directory.GetFiles(Path.Combine(RepositoryRoot(), "stubs", project, "bin"), project & ".dll", SearchOption.AllDirectories).
+            OrderByDescending(Function(f) File.GetLastWriteTimeUtc(f)).First()
+    End Function
+
     Public Function Calls(operation As String) As Integer
+
         SyncLock _calls
             Return _calls.Where(Function(c) c = operation).Count()
         End SyncLock
