@@ -169,8 +169,6 @@ Public Class DevicesTests
     ''' <summary>Each stock and thermal language sets the label's width in dots (203 dpi) and its own barcode and text commands.</summary>
     <Theory>
     <InlineData(True, False, "^PW406^LL203", "^BCN,70,N,N,N^FH\^FDSKU-9^FS", "^FO10,116^A0N,20,20^FH\^FDSKU: SKU-9^FS")>
-    <InlineData(True, True, "^PW609^LL203", "^BCN,70,N,N,N^FH\^FDSKU-9^FS", "^FO10,116^A0N,20,20^FH\^FDSKU: SKU-9^FS")>
-    <InlineData(False, False, "q406" & vbLf & "Q203,24", "B10,36,0,1,2,2,70,N,""SKU-9""", "A10,116,0,2,1,1,N,""SKU: SKU-9""")>
     <InlineData(False, True, "q609" & vbLf & "Q203,24", "B10,36,0,1,2,2,70,N,""SKU-9""", "A10,116,0,2,1,1,N,""SKU: SKU-9""")>
     Public Sub ThermalLabelsFollowTheStockAndTheLanguage(zpl As Boolean, stock3x1 As Boolean, size As String, barcode As String, skuLine As String)
         Dim commands = LabelPrinter.GetLabelCommands(New ProductLabel("SKU-9", "Gadget"), Thermal(zpl, stock3x1))

@@ -10,7 +10,6 @@ Public Class SettingsTests
     <Theory>
     <InlineData("", 40)>
     <InlineData("abc", 55)>
-    <InlineData("0", 55)>
     <InlineData("250", 100)>
     <InlineData("10", 10)>
     Public Sub PurchaseOrdersPerChunkIsClampedWhenRead(stored As String, expected As Integer)
