@@ -209,6 +209,7 @@ Partial Public Class frmScanPO
     Private Sub ShowItems()
         lvItems.BeginUpdate()
         lvItems.Items.Clear()
+        Dim warehouse = WarehouseName(ReceiveWarehouseID())
         For Each item In If(currentPurchase.Items, {})
             Dim cells(lvItems.Columns.Count - 1) As String
             Dim sku As String = item.ProductID
@@ -226,7 +227,7 @@ Partial Public Class frmScanPO
             cells(chCrossDock.Index) = If(crossDock?.OrderedQty, 0).ToString()
             cells(chCrossDockFBA.Index) = If(crossDock?.FBAQty, 0).ToString()
             cells(chQOH.Index) = Lookup(currentPurchase.ProductQuantityOnHand?.Keys, currentPurchase.ProductQuantityOnHand?.Values, sku, 0).ToString()
-            cells(chWarehouse.Index) = WarehouseName(ReceiveWarehouseID())
+            cells(chWarehouse.Index) = warehouse
             cells(chNotes.Index) = item.Notes
             cells(chLocalNotes.Index) = currentPurchase.ProductLocationNotes?.GetByKey(sku, True)
             cells(chFBAQty.Index) = cells(chCrossDockFBA.Index)
