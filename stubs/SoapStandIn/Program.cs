@@ -17,6 +17,7 @@ var port = Arg("--port", Environment.GetEnvironmentVariable("SOAPSTANDIN_PORT") 
 var seed = Arg("--seed", Path.Combine(AppContext.BaseDirectory, "seed.json"));
 var store = Store.Load(seed);
 var operations = Operations.Discover();
+var calls = new System.Collections.Concurrent.ConcurrentDictionary<string, int>();
 
 var builder = WebApplication.CreateSlimBuilder();
 builder.Logging.SetMinimumLevel(LogLevel.Warning);
@@ -32,6 +33,7 @@ app.MapPost("/{**path}", async (HttpContext ctx) =>
         var call = new SoapCall(envelope, store, $"{ctx.Request.Scheme}://{ctx.Request.Host}");
         op = call.Operation;
         Console.WriteLine($"call {op}");
+        calls.AddOrUpdate(op, 1, (_, n) => n + 1);
         if (!operations.TryGetValue(op, out var handler))
             throw new SoapFault($"Operation '{op}' is not served by the stand-in.");
         object? result;
@@ -52,6 +54,8 @@ app.MapPost("/{**path}", async (HttpContext ctx) =>
     }
 });
 app.MapGet("/web/{type}/{id}", (string type, string id) => Results.Text(MainGridOperations.WebPage(store, type, id), "text/html"));
+// How many calls of an operation came in; each is counted before it is answered.
+app.MapGet("/calls/{op}", (string op) => calls.GetValueOrDefault(op));
 
 await app.StartAsync();
 var address = app.Services.GetRequiredService<IServer>().Features.Get<IServerAddressesFeature>()!.Addresses.First();

@@ -234,7 +234,6 @@ Public Class DevicesTests
         Assert.Null(AppSettingsRB.Get4DScaleHub())
 
         Dim hub As New Skustack.Scale.Api.Client.SignalR.Concrete.ReceiverHubClient($"http://127.0.0.1:{HubStandIn.FreePort()}/hubs/receiver")
-
         Dim failure = Assert.Throws(Of AggregateException)(Sub() hub.GetReadingsAsync().Wait())
         Assert.IsType(Of ScaleNotConnectedException)(failure.InnerException)
         Assert.False(hub.IsConnected)

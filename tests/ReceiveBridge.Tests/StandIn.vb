@@ -3,13 +3,12 @@ Imports System.IO
 
 ''' <summary>
 ''' Starts the SOAP stand-in (stubs/SoapStandIn) on a free port of 127.0.0.1 and stops it on
-''' Dispose. Calls lists the operations it answered, in order.
+''' Dispose. Calls counts the calls of an operation it was sent.
 ''' </summary>
 Public NotInheritable Class StandIn
     Implements IDisposable
 
     Private ReadOnly process As Process
-    Private ReadOnly _calls As New List(Of String)
 
     Public ReadOnly Property Url As String
 
@@ -25,10 +24,6 @@ Public NotInheritable Class StandIn
                 If e.Data.StartsWith("SoapStandIn listening on ") Then
                     address = e.Data.Substring("SoapStandIn listening on ".Length)
                     ready.Set()
-                ElseIf e.Data.StartsWith("call ") Then
-                    SyncLock _calls
-                        _calls.Add(e.Data.Substring(5))
-                    End SyncLock
                 End If
             End Sub
         process.BeginOutputReadLine()
@@ -54,11 +49,14 @@ Public NotInheritable Class StandIn
             OrderByDescending(Function(f) File.GetLastWriteTimeUtc(f)).First()
     End Function
 
+    ''' <summary>
+    ''' How many calls of the operation the stand-in has had, asked of the stand-in itself: its
+    ''' printed lines are read on another thread and may not all be in yet.
+    ''' </summary>
     Public Function Calls(operation As String) As Integer
-
-        SyncLock _calls
-            Return _calls.Where(Function(c) c = operation).Count()
-        End SyncLock
+        Using web As New Net.WebClient()
+            Return CInt(web.DownloadString(Url & "/calls/" & operation))
+        End Using
     End Function
 
     ''' <summary>Points the program's settings at this stand-in and logs in as demo.</summary>
