@@ -28,11 +28,20 @@ Partial Public Class frmMainGrid
         SwitchMode(RBMode.RMA)
     End Sub
 
+    ''' <summary>The status bar's counts of each mode's list, shown again with that mode.</summary>
+    Private ReadOnly countsOfMode As New Dictionary(Of RBMode, String())
+
     ''' <summary>
     ''' Shows the grid, filters and scan button of a mode, and lists the mode's records on the first
     ''' visit that asks for it (isFirstTimePO, isFirstTimePOReceived, isFirstTimeRMA).
     ''' </summary>
     Private Sub SwitchMode(mode As RBMode)
+        ' The status bar shows the counts of the mode shown: the mode before keeps its own.
+        countsOfMode(CurrentStateRB.Mode) = {CurrentStatusLabel.Text, TotalNumberOfOrders.Text}
+        Dim counts As String() = Nothing
+        If Not countsOfMode.TryGetValue(mode, counts) Then counts = {"", ""}
+        CurrentStatusLabel.Text = counts(0)
+        TotalNumberOfOrders.Text = counts(1)
         CurrentStateRB.Mode = mode
         UpdateSaveButton()
 

@@ -24,6 +24,8 @@ Partial Public Class frmMainGrid
         hub4DScale = AppSettingsRB.Get4DScaleHub()
         previousHub?.DisconnectAsync()
         Show4DScaleMenu()
+        ' The idle time is shared with the window before: this one counts from its own start.
+        IdleSince = DateTime.Now
         StartLogOffTimer()
         MyBase.OnLoad(e)
     End Sub

@@ -318,9 +318,12 @@ Public Class MainGridActionTests
                 RowOf(Grid(frm, "grdMain"), "1001").Cells(frmMainGrid.SELECT_COL_NAME).Value = True
                 frm.btnPrintLabels.PerformClick()
                 Dim job = File.ReadAllText(printers.Jobs("Zebra", "*.prn").Single())
-                Assert.Contains("WID-100", job)
+                Assert.StartsWith("^XA", job)
+                Assert.Contains("^FH\^FDBlue widget^FS", job)
+                Assert.Contains("^BCN,70,N,N,N^FH\^FDWID-100^FS", job)
+                Assert.Contains("^FDLoc: A-01^FS", job)
                 Assert.Contains("^PQ20", job)
-                Assert.Contains("WID-200", job)
+                Assert.Contains("^FDFNSKU: X00WID2001^FS", job)
                 Assert.Equal("Printed: 1", frm.PrintedSoFar.Text)
             End Using
         End Using

@@ -62,6 +62,10 @@ Public Class MainGridTests
             ShowMode(frm, frm.ModeRMA)
             Assert.Equal({"501", "502", "503"}, IDs(frm, "grdRMA"))
             Assert.Equal(0, service.Calls("RMA_GetOrderIDs"))
+
+            ' The status bar shows the counts of the mode shown.
+            frm.ModePO.PerformClick()
+            Assert.Equal({"Loaded 4 of 4 orders", "Showing 4 of 4"}, {frm.CurrentStatusLabel.Text, frm.TotalNumberOfOrders.Text})
         End Using
     End Sub
 
