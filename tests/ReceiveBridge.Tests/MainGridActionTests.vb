@@ -308,6 +308,8 @@ Public Class MainGridActionTests
         AppSettingsRB.PrinterLabels = "Zebra"
         AppSettingsRB.IsLabelPrinterThermal = True
         AppSettingsRB.UseZPL = True
+        AppSettingsRB.LabelStock3x1 = False
+        AppSettingsRB.LblFNSKU = True
         Using printers As New SpoolPrinters("Zebra")
             Using frm = Connected()
                 Using d As New Dialogs(Dialogs.Click("OK"))
@@ -357,11 +359,20 @@ Public Class MainGridActionTests
         End Using
     End Sub
 
-    ''' <summary>After the minutes of Options' auto log-off with the list idle, the window logs out.</summary>
+    ''' <summary>
+    ''' After the minutes of Options' auto log-off with the list idle, the window logs out; a new
+    ''' window counts them from its own start, not from the idle time of the window before.
+    ''' </summary>
     <Fact>
     Public Sub AnIdleListLogsOffAfterTheAutoLogOffMinutes()
         AppSettings.AutoLogOffMinutes = 1
+        AppSettings.DownloadOnDemand = True
+        frmMainGrid.IsIdle = True
+        frmMainGrid.IdleSince = DateTime.Now.AddMinutes(-2)
         Using frm = Connected()
+            Dim giveUp = DateTime.Now.AddSeconds(7)
+            WaitFor(Function() frm.IsDisposed OrElse DateTime.Now > giveUp, "")
+            Assert.False(frm.IsDisposed, "The new window was logged off at once.")
             frmMainGrid.IdleSince = DateTime.Now.AddMinutes(-2)
             WaitFor(Function() frm.IsDisposed, "The idle list was not logged off.", 20)
             Assert.True(frmMainGrid.isLogOutOnly)

@@ -69,10 +69,10 @@ public static class PurchaseOrderOperations
         _ => "",
     };
 
-    /// <summary>The purchase orders of the IDs, in their order; an unknown ID gives a nil item.</summary>
+    /// <summary>The purchase orders of the IDs, in their order, with the bins of each order's warehouse; an unknown ID gives a nil item.</summary>
     [SoapOperation("GetPurchaseOrderInfos")]
     public static object? GetPurchaseOrderInfos(SoapCall c) =>
-        Array("x", "PurchaseOrderInfo", c.Ints("ids").Select(id => c.Store.PurchaseOrders.FirstOrDefault(p => p.Id == id)).Select(p => p is null ? null : (object)Info(c.Store, p))).Elements().ToList();
+        Array("x", "PurchaseOrderInfo", c.Ints("ids").Select(id => c.Store.PurchaseOrders.FirstOrDefault(p => p.Id == id)).Select(p => p is null ? null : (object)ReceivingOperations.OrderInfo(c.Store, p, p.WarehouseId))).Elements().ToList();
 
     public static System.Xml.Linq.XElement?[] Info(Store store, PurchaseOrder p) =>
     [

@@ -47,12 +47,12 @@ public static class ReceivingOperations
 
     /// <summary>A purchase order with what receiving shows of its products, bins in the warehouse, serials, receivings and notes; none for an unknown ID.</summary>
     [SoapOperation("GetPurchaseOrderInfo")]
-    public static object? GetPurchaseOrderInfo(SoapCall c)
+    public static object? GetPurchaseOrderInfo(SoapCall c) =>
+        c.Store.PurchaseOrders.FirstOrDefault(x => x.Id == c.Int("PurchaseID")) is { } p ? OrderInfo(c.Store, p, c.Int("WarehouseID")) : null;
+
+    /// <summary>What GetPurchaseOrderInfo and GetPurchaseOrderInfos send of a purchase order; the bins of the warehouse given, or of all with 0.</summary>
+    public static XElement?[] OrderInfo(Store s, PurchaseOrder p, int warehouse)
     {
-        var p = c.Store.PurchaseOrders.FirstOrDefault(x => x.Id == c.Int("PurchaseID"));
-        if (p is null) return null;
-        var s = c.Store;
-        var warehouse = c.Int("WarehouseID");
         var products = p.Items.Select(i => i.Sku).Distinct(StringComparer.OrdinalIgnoreCase).Select(s.ProductOf).ToList();
         int Backordered(Product x) => s.Backorders.Where(b => b.Sku == x.Sku).Sum(b => b.Qty);
         var bins = products.Select(x => s.Bins.Where(b => x.Bins.Contains(b.Name) && (warehouse <= 0 || b.WarehouseId == warehouse)).ToList()).ToList();
@@ -61,6 +61,7 @@ public static class ReceivingOperations
             Dictionary("ProductEANs", "string", "string", products.Where(x => x.Ean != null).Select(x => KV(x.Sku, x.Ean))),
             Dictionary("ProductAliases", "string", "string", products.SelectMany(x => x.Aliases.Select(a => KV(x.Sku, a)))),
             Dictionary("ProductShadowOfs", "string", "string", products.Where(x => x.ShadowOf != null).Select(x => KV(x.Sku, x.ShadowOf))),
+            Dictionary("FBASKUs", "string", "string", products.Where(x => x.Fnsku != null).Select(x => KV(x.Sku, x.Fnsku))),
             Dictionary("ProductLocationNotes", "string", "string", products.Where(x => x.LocationNotes != null).Select(x => KV(x.Sku, x.LocationNotes))),
             Dictionary("ProductRequireSerialNumber", "string", "boolean", products.Select(x => KV(x.Sku, x.RequireSerial))),
             Dictionary("UseDefaultSerialNumberLength", "string", "boolean", products.Select(x => KV(x.Sku, x.SerialLength == 0))),

@@ -19,6 +19,7 @@ public class Product
     public int SerialLength { get; set; }
     public int Qoh { get; set; }
     public int FbaQty { get; set; }
+    public string? Fnsku { get; set; }
     public decimal Weight { get; set; }
     public decimal ShipWeight { get; set; }
     public decimal Height { get; set; }
