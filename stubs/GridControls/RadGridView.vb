@@ -52,6 +52,8 @@ Namespace Telerik.WinControls.UI
             View.AllowUserToAddRows = False
             View.AllowUserToDeleteRows = False
             View.RowHeadersVisible = False
+            ' The main grid puts its check-all box at (18, 28): the header is tall enough to hold it above the first row.
+            View.ColumnHeadersHeight = 48
             View.SelectionMode = DataGridViewSelectionMode.FullRowSelect
             View.BackgroundColor = SystemColors.Window
             Controls.Add(View)
