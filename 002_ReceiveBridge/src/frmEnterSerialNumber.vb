@@ -15,6 +15,7 @@ Public Class frmEnterSerialNumber
     ''' </summary>
     Public Sub New(purchase As POServices.PurchaseOrderInfo, sku As String, dontAllEmpty As Boolean, isPO As Boolean, addedSoFar As Integer, barcodeLength As Integer)
         MySKU = sku.Trim()
+        Me.dontAllEmpty = dontAllEmpty
         Me.IsPO = isPO
         currentPurchase = purchase
         InitializeComponent()

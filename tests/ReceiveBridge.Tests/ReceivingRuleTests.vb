@@ -104,6 +104,22 @@ Public Class ReceivingRuleTests
         End Using
     End Sub
 
+    ''' <summary>An empty serial number is refused, also for a product without a length rule.</summary>
+    <Fact>
+    Public Sub AnEmptySerialNumberIsRefused()
+        AppSettingsRB.Serials = True
+        ' The dialog drops a click within half a second of opening.
+        Dim okLater As Action(Of Form) = Sub(f)
+                                             Threading.Thread.Sleep(600)
+                                             Dialogs.Click("OK")(f)
+                                         End Sub
+        Using frm = OpenPO("1001"), d As New Dialogs(okLater, Dialogs.Click("OK"), Dialogs.Serial("S-0001"))
+            Scan(frm, "WID-100")
+            Assert.Equal("Please enter or scan a serial number.", d.Texts(1))
+            Assert.Equal("S-0001", Cell(frm, "WID-100", frm.chSerials))
+        End Using
+    End Sub
+
     <Fact>
     Public Sub SavingWaitsForEverySerialNumber()
         Using frm = OpenPO("1003"), d As New Dialogs(Dialogs.Click("OK"))
