@@ -393,7 +393,7 @@ Partial Public Class frmOptions
                 Process.Start(currentHub.AccountUrl)
             End If
         Catch ex As Exception
-            MessageBox.Show(ex.Message, Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Warning)
+            MessageBox.Show(If(sender Is btnGoToAccount4DScale, "Could not open " & currentHub.AccountUrl, ex.Message), Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Warning)
         End Try
         Show4DScale()
         If message IsNot Nothing Then MessageBox.Show(message, Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Information)

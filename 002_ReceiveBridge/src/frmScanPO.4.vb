@@ -323,6 +323,8 @@ Partial Public Class frmScanPO
             Dim lines = orders.Select(Function(o) String.Format("Order {0}: {1} x {2}", o.OrderID, o.Qty, o.ProductID))
             Dim printed = LabelPrinter.PrintPicklist("Picklist " & id, String.Join(vbCrLf, lines))
             MainGrid()?.UpdatePrintedSuccessfully(printed)
+            ' The panel covers Close PO Window: once its picklist is printed it goes.
+            pnlPickList.Visible = Not printed
         Catch ex As Exception
             MessageBox.Show("Could not print the picklist: " & SoapWebHelper.CleanUpSoapError(ex), Text, MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
         End Try

@@ -69,6 +69,8 @@ Partial Public Class frmScanPO
     ''' <summary>The purchase order shown, with its products; Nothing until one is found.</summary>
     Friend currentPurchase As PurchaseOrderInfo
     Private myUserID As Integer
+    ''' <summary>The login the receive lock was taken with: a log out clears the password before this window closes.</summary>
+    Private lockUserName, lockPassword As String
     Private LastTextBox As TextBox
     Private notesAcknowledged As Boolean
     Private ReadOnly columnWidths As New Dictionary(Of ColumnHeader, Integer)
@@ -151,7 +153,10 @@ Partial Public Class frmScanPO
         If currentPurchase IsNot Nothing AndAlso currentPurchase.Purchase.ID <> id Then
             ReleaseLock()
             notesAcknowledged = False
+            pnlPickList.Visible = False
         End If
+        lockUserName = AppSettings.Username
+        lockPassword = AppSettings.Password
         currentPurchase = service.GetPurchaseOrderInfo(id, Math.Max(frmMainGrid.GetCurrentWarehouseID(), 0))
         pendingSerials.Clear()
         warnedOverReceiving.Clear()
@@ -271,12 +276,14 @@ Partial Public Class frmScanPO
 
     Private Sub llPO_LinkClicked(sender As Object, e As LinkLabelLinkClickedEventArgs) Handles llPO.LinkClicked
         If currentPurchase Is Nothing OrElse Not AppSettingsRB.LinkPO Then Return
+        Dim url As String = Nothing
         Try
             Using New WaitCursor(Me)
-                Process.Start(WebHelper.GetWebService().GetWebUrl(UrlType.PurchaseOrder, currentPurchase.Purchase.ID.ToString()))
+                url = WebHelper.GetWebService().GetWebUrl(UrlType.PurchaseOrder, currentPurchase.Purchase.ID.ToString())
+                Process.Start(url)
             End Using
         Catch ex As Exception
-            MessageBox.Show("Could not generate or open PO link!", Text, MessageBoxButtons.OK, MessageBoxIcon.Warning)
+            MessageBox.Show("Could not generate or open PO link!" & vbCrLf & url, Text, MessageBoxButtons.OK, MessageBoxIcon.Warning)
         End Try
     End Sub
 
@@ -307,8 +314,15 @@ Partial Public Class frmScanPO
         If GroupBox1.Enabled Then tbSKU.Select() Else tbPO.Select()
     End Sub
 
+    ''' <summary>Enter hits Find in the PO number box and Mark in the scan box, as a scanner's Enter does.</summary>
+    Private Sub tbPO_Enter(sender As Object, e As EventArgs) Handles tbPO.Enter
+        AcceptButton = btnFind
+    End Sub
+
+    ''' <summary>A button of the group gives the cursor to the scan box, but for Mark: Mono moves the focus to the button that Enter clicks.</summary>
     Private Sub GroupBox1_Enter(sender As Object, e As EventArgs) Handles GroupBox1.Enter
-        If ActiveControl Is Nothing OrElse TypeOf ActiveControl Is Button Then tbSKU.Select()
+        AcceptButton = btnMark
+        If ActiveControl Is Nothing OrElse (TypeOf ActiveControl Is Button AndAlso ActiveControl IsNot btnMark) Then tbSKU.Select()
     End Sub
 
     Private Function ConfirmDiscardUnsaved() As Boolean
@@ -324,7 +338,7 @@ Partial Public Class frmScanPO
     Private Sub ReleaseLock()
         If currentPurchase Is Nothing Then Return
         Try
-            Using service = WebHelper.GetPurchaseOrderService()
+            Using service = WebHelper.GetPurchaseOrderService(lockUserName, lockPassword)
                 service.ReceiveLock_Release(currentPurchase.Purchase.ID)
             End Using
         Catch ex As Exception

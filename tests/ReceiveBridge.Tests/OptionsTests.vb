@@ -264,8 +264,10 @@ Public Class OptionsTests
 
     <Fact>
     Public Sub TheFourDScaleIsActivatedSelectedReadTaredAndKept()
-        Using d As New Dialogs(Dialogs.Click("OK"), Dialogs.Click("OK"), Dialogs.Click("OK"))
+        Dim account As String = Nothing
+        Using d As New Dialogs(Dialogs.Click("OK"), Dialogs.Click("OK"), Dialogs.Click("OK"), Dialogs.Click("OK"))
             Using hub As New HubStandIn("ScaleHub", "--weight", "2.5")
+                account = hub.Url & "/account"
                 Global.ReceiveBridge.My.MySettings.Default("Skustack_Scale_HubURL") = hub.Url & "/hubs/receiver"
                 Using frm = Open()
                     frm.tcPages.SelectedTab = frm.tpEnhancements
@@ -278,11 +280,13 @@ Public Class OptionsTests
                     Click(frm.btnGetReadings4DScale, d)
                     Click(frm.btnTare4DScale, d)
                     Click(frm.btnGetReadings4DScale, d)
+                    ' Nothing opens a web page here: the message names the address.
+                    Click(frm.btnGoToAccount4DScale, d)
                     frm.btnSave.PerformClick()
                     Assert.NotNull(frm.currentHub)
                 End Using
             End Using
-            Assert.Equal({"2.5 lb", "The scale has been tared.", "0 lb"}, d.Texts)
+            Assert.Equal({"2.5 lb", "The scale has been tared.", "0 lb", "Could not open " & account}, d.Texts)
         End Using
         Assert.True(AppSettingsRB.Activate4DScale)
         Assert.Equal("4D-0001", AppSettingsRB.Selected4DScale)

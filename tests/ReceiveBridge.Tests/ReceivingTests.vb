@@ -45,6 +45,20 @@ Public Class ReceivingTests
         End Using
     End Sub
 
+    ''' <summary>A scanner that sends Return: Enter hits Find in the PO box and Mark in the scan box.</summary>
+    <Fact>
+    Public Sub EnterFindsInThePOBoxAndMarksInTheScanBox()
+        AppSettingsRB.AutoHitEnter = False
+        Using frm = OpenPO(Nothing)
+            For Each typed In {(frm.tbPO, "1001"), (frm.tbSKU, "WID-100")}
+                typed.Item1.Select()
+                typed.Item1.Text = typed.Item2
+                GetType(Control).GetMethod("ProcessDialogKey", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(typed.Item1, {Keys.Enter})
+            Next
+            Assert.Equal(1, ToBe(frm, "WID-100"))
+        End Using
+    End Sub
+
     <Fact>
     Public Sub RefreshShowsWhatWasReceivedMeanwhile()
         Using frm = OpenPO("1002")
@@ -60,10 +74,12 @@ Public Class ReceivingTests
 
     <Fact>
     Public Sub TheLinkAsksTheServiceForThePurchaseOrdersPage()
-        Using d As New Dialogs(), frm = OpenPO("1001")
+        Using d As New Dialogs(Dialogs.Click("OK")), frm = OpenPO("1001")
             GetType(LinkLabel).GetMethod("OnLinkClicked", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).
                 Invoke(frm.llPO, {New LinkLabelLinkClickedEventArgs(frm.llPO.Links(0))})
             Assert.Equal(1, service.Calls("GetWebUrl"))
+            ' Nothing opens a web page here: the message names the address.
+            Assert.Equal({"Could not generate or open PO link!" & vbCrLf & service.Url & "/web/PurchaseOrder/1001"}, d.Texts)
         End Using
     End Sub
 
@@ -277,12 +293,14 @@ Public Class ReceivingTests
             frm.CreatePicklistToolStripMenuItem.PerformClick()
             Assert.True(frm.pnlPickList.Visible)
             Assert.Equal("701", frm.tbPicklist.Text)
-            frm.btnPrint.PerformClick()
-            Assert.False(frm.lblNoInvoices.Visible)
-            Assert.Single(Directory.GetFiles(printer, "job-0001-page-*.png"))
             frm.tbPicklist.Text = "999"
             frm.btnPrint.PerformClick()
             Assert.True(frm.lblNoInvoices.Visible)
+            frm.tbPicklist.Text = "701"
+            frm.btnPrint.PerformClick()
+            Assert.Single(Directory.GetFiles(printer, "job-0001-page-*.png"))
+            ' Printed, the panel no longer covers Close PO Window.
+            Assert.False(frm.pnlPickList.Visible)
         End Using
     End Sub
 
@@ -345,16 +363,19 @@ Public Class ReceivingTests
         End Using
     End Sub
 
+    ''' <summary>Log out (or exit) closes the window without asking, and it gives the lock back with the login it took it with.</summary>
     <Fact>
-    Public Sub ForceCloseClosesWithoutAsking()
+    Public Sub LoggingOutClosesWithoutAskingAndGivesTheLockBack()
         Dim frm = OpenPO("1001")
         Scan(frm, "WID-100")
-        frm.forceClose = True
         Using d As New Dialogs()
-            frm.Close()
+            frmMainGrid.LogOut(True)
             Assert.Empty(d.Texts)
         End Using
-        Assert.Equal(1, service.Calls("ReceiveLock_Release"))
+        Assert.False(frm.Visible)
+        Using clerk As New POServices.POServices() With {.AuthHeaderValue = New POServices.AuthHeader With {.UserName = "clerk", .Password = "clerk"}}
+            Assert.Equal(8, clerk.ReceiveLock_Acquire(1001, 30).LockedBy)
+        End Using
     End Sub
 
     <Fact>
