@@ -118,12 +118,10 @@ Public Class DevicesTests
         End Using
     End Sub
 
-    Private Shared Function OpenMainWindowOnTheHub(service As StandIn, hub As HubStandIn, configHome As String) As frmMainGrid
+    Private Function OpenMainWindowOnTheHub(service As StandIn, hub As HubStandIn) As frmMainGrid
         service.UseForProgram()
         AppSettings.TeamName = "team1"
-        Environment.SetEnvironmentVariable("XDG_CONFIG_HOME", configHome)
-        Directory.CreateDirectory(Path.Combine(configHome, "Receivebridge"))
-        File.WriteAllText(Path.Combine(configHome, "Receivebridge", "RTSSettings.xml"), $"<RTSSettings><ServerURL>{hub.Url}</ServerURL></RTSSettings>")
+        UseHub(hub.Url)
         Dim frm As New frmMainGrid(Nothing, True)
         frm.Show()
         WaitFor(Function() hub.Get("/admin/installations").Contains("team1"), "The main window did not register with the hub.")
@@ -133,33 +131,26 @@ Public Class DevicesTests
     ''' <summary>The hub's support user asks for the settings, pushes two and logs the user out.</summary>
     <Fact>
     Public Sub TheMainWindowAnswersTheSupportHub()
-        Dim configHome = Path.Combine(Path.GetTempPath(), "rb-rtc-" & Guid.NewGuid().ToString("N"))
-        Dim oldConfigHome = Environment.GetEnvironmentVariable("XDG_CONFIG_HOME")
         AppSettingsRB.LabelStock3x1 = True
-        Try
-            Using service As New StandIn(), hub As New HubStandIn("RtcSenderHub"), frm = OpenMainWindowOnTheHub(service, hub, configHome)
-                Dim settings = Pumped(Function() hub.Post("/admin/settings/request"))
-                Assert.Contains("""LabelStock3x1"":""1""", settings)
-                Assert.Contains("""Username"":""demo""", settings)
-                Assert.DoesNotContain("Password", settings)
+        Using service As New StandIn(), hub As New HubStandIn("RtcSenderHub"), frm = OpenMainWindowOnTheHub(service, hub)
+            Dim settings = Pumped(Function() hub.Post("/admin/settings/request"))
+            Assert.Contains("""LabelStock3x1"":""1""", settings)
+            Assert.Contains("""Username"":""demo""", settings)
+            Assert.DoesNotContain("Password", settings)
 
-                Pumped(Function() hub.Post("/admin/settings/push?force=true", "{""LabelStock3x1"":""0"",""UseZPL"":""1""}"))
-                WaitFor(Function() hub.Get("/admin/received?method=SettingsApplied").Contains("UseZPL"), "The pushed settings were not applied.")
-                Assert.False(AppSettingsRB.LabelStock3x1)
-                Assert.True(AppSettingsRB.UseZPL)
+            Pumped(Function() hub.Post("/admin/settings/push?force=true", "{""LabelStock3x1"":""0"",""UseZPL"":""1""}"))
+            WaitFor(Function() hub.Get("/admin/received?method=SettingsApplied").Contains("UseZPL"), "The pushed settings were not applied.")
+            Assert.False(AppSettingsRB.LabelStock3x1)
+            Assert.True(AppSettingsRB.UseZPL)
 
-                Pumped(Function() hub.Post("/admin/print?printer=Zebra", "^XA^FDfrom support^FS^XZ", "text/plain"))
-                WaitFor(Function() hub.Get("/admin/received?method=PrintJobCompleted").Contains("""isSuccessful"":true"), "The print job was not done.")
-                Assert.Equal("^XA^FDfrom support^FS^XZ", File.ReadAllText(printers.Jobs("Zebra").Single()))
+            Pumped(Function() hub.Post("/admin/print?printer=Zebra", "^XA^FDfrom support^FS^XZ", "text/plain"))
+            WaitFor(Function() hub.Get("/admin/received?method=PrintJobCompleted").Contains("""isSuccessful"":true"), "The print job was not done.")
+            Assert.Equal("^XA^FDfrom support^FS^XZ", File.ReadAllText(printers.Jobs("Zebra").Single()))
 
-                Pumped(Function() hub.Post("/admin/logout"))
-                WaitFor(Function() frm.IsDisposed, "The forced logout did not close the main window.")
-                Assert.True(frmMainGrid.isLogOutOnly)
-            End Using
-        Finally
-            Environment.SetEnvironmentVariable("XDG_CONFIG_HOME", oldConfigHome)
-            Directory.Delete(configHome, True)
-        End Try
+            Pumped(Function() hub.Post("/admin/logout"))
+            WaitFor(Function() frm.IsDisposed, "The forced logout did not close the main window.")
+            Assert.True(frmMainGrid.isLogOutOnly)
+        End Using
     End Sub
 
 #End Region
