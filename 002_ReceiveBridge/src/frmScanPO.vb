@@ -87,12 +87,6 @@ Partial Public Class frmScanPO
         t.Start()
     End Sub
 
-    ''' <summary>Opens a purchase order by its number or vendor invoice number, as Find does.</summary>
-    Friend Sub FindPurchaseOrder(number As String)
-        tbPO.Text = number
-        btnFind.PerformClick()
-    End Sub
-
     ''' <summary>
     ''' Finds the purchase order by its number, or else by its vendor invoice number, and shows it
     ''' once its receive lock is taken.

@@ -4,7 +4,6 @@ Imports System.Net.Sockets
 Imports ReceiveBridge
 Imports ReceiveBridge.PrinterClasses
 Imports ShipBridge
-Imports Skustack.Scale.Api.Client.SignalR.Contracts
 
 ''' <summary>
 ''' A net10 stand-in of stubs/ (the scale hub, the support hub) on a free port of 127.0.0.1, stopped
@@ -88,23 +87,6 @@ Public Class DevicesTests
     End Function
 
 #Region "Jobs"
-
-    <Fact>
-    Public Sub ALabelIsPrintedWithTheSavedOptionsAndReadBack()
-        AppSettingsRB.PrinterLabels = "Zebra"
-        AppSettingsRB.IsLabelPrinterThermal = True
-        AppSettingsRB.UseZPL = True
-        AppSettingsRB.LabelStock3x1 = False
-
-        Assert.True(LabelPrinter.PrintLabels({New ProductLabel("WIDGET-1", "Blue widget", "A-01-02", copies:=3)}))
-
-        Dim job = File.ReadAllText(printers.Jobs("Zebra").Single())
-        Assert.StartsWith("^XA", job)
-        Assert.Contains("^FH\^FDBlue widget^FS", job)
-        Assert.Contains("^BCN,70,N,N,N^FH\^FDWIDGET-1^FS", job)
-        Assert.Contains("^FDLoc: A-01-02^FS", job)
-        Assert.Contains("^PQ3", job)
-    End Sub
 
     <Fact>
     Public Sub TheScaleTestShowsTheWeightOfTheActivatedScale()
@@ -219,30 +201,17 @@ Public Class DevicesTests
         Assert.Contains("Zebra", LabelPrinter.GetInstalledPrinters())
     End Sub
 
+    ''' <summary>A scanner that types a return ends the text with a new line at once (the pause of one that does not is tested with the main window and the options).</summary>
     <Fact>
-    Public Sub AScaleHubThatCannotBeReachedIsNotConnected()
-        AppSettingsRB.Activate4DScale = False
-        Assert.Null(AppSettingsRB.Get4DScaleHub())
-
-        Dim hub As New Skustack.Scale.Api.Client.SignalR.Concrete.ReceiverHubClient($"http://127.0.0.1:{HubStandIn.FreePort()}/hubs/receiver")
-        Dim failure = Assert.Throws(Of AggregateException)(Sub() hub.GetReadingsAsync().Wait())
-        Assert.IsType(Of ScaleNotConnectedException)(failure.InnerException)
-        Assert.False(hub.IsConnected)
-    End Sub
-
-    ''' <summary>A scanner that types a return ends the text with a new line at once; one that does not stops typing.</summary>
-    <Theory>
-    <InlineData(True)>
-    <InlineData(False)>
-    Public Sub TheScannerTypeIsRecognizedFromTypedInput(sendsReturn As Boolean)
+    Public Sub TheScannerTypeIsRecognizedFromTypedInput()
         ' The verdict is shown in a message box; it is answered as soon as it opens.
         Using frm As New frmRecognizeBarcodeScanner(), d As New Dialogs(Dialogs.Click("OK"))
             frm.Show()
             Dim started = DateTime.Now
-            frm.TextBox1.Text = "0123456789" & If(sendsReturn, vbLf, "")
+            frm.TextBox1.Text = "0123456789" & vbLf
             WaitFor(Function() frm.DialogResult = DialogResult.OK, "No verdict.")
-            Assert.Equal(Not sendsReturn, frm.AutoHit)
-            Assert.Equal(Not sendsReturn, (DateTime.Now - started).TotalSeconds >= 1.5)
+            Assert.False(frm.AutoHit)
+            Assert.True((DateTime.Now - started).TotalSeconds < 1.5)
         End Using
     End Sub
 

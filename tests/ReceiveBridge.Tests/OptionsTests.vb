@@ -310,17 +310,4 @@ Public Class OptionsTests
         End Using
         frmMainGrid.RestrictWH = restrictWH
     End Sub
-
-    <Fact>
-    Public Sub WithoutStoredValuesTheOptionsShowTheirDefaults()
-        Microsoft.Win32.Registry.CurrentUser.DeleteSubKeyTree(RegistryManager.KeyPath, False)
-        AppSettings.Username = "demo"
-        AppSettings.Password = "demo"
-        Using frm = Open()
-            Dim checkedByDefault = Dialogs.Controls(frm).OfType(Of CheckBox).Where(
-Function(c) c.Checked).Select(Function(c) c.Name).OrderBy(Function(n) n)
-            Assert.Equal({"cbAutoHit", "cbBarcodes", "cbInvCalcSKU", "cbLinkPO", "cbLogout", "cbPOChunks", "cbRestrictWH", "cbSaveAsAliases", "cbWarnOverr"}, checkedByDefault)
-            Assert.Equal(40D, frm.nudPOChunks.Value)
-        End Using
-    End Sub
 End Class

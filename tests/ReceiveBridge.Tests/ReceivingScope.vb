@@ -36,7 +36,10 @@ Public MustInherit Class ReceivingScope
         Dim frm As New frmScanPO()
         windows.Add(frm)
         frm.Show()
-        If number IsNot Nothing Then frm.FindPurchaseOrder(number)
+        If number IsNot Nothing Then
+            frm.tbPO.Text = number
+            frm.btnFind.PerformClick()
+        End If
         Return frm
     End Function
 
