@@ -6,44 +6,20 @@ Imports ShipBridge.ExtensibilityCSharp
 ''' the units received through the service. The main grid closes the open one on log out.
 ''' </summary>
 Public Class frmScanRMA
-    Inherits System.Windows.Forms.Form
-
     Friend Shared instance As frmScanRMA
     Friend forceClose As Boolean
-
-    Friend WithEvents tbRMA As New TextBox With {.Location = New Point(110, 12), .Width = 120}
-    Friend WithEvents btnFind As New Button With {.Text = "Find", .Location = New Point(240, 10), .Width = 90}
-    Friend lblInfo As New Label With {.Location = New Point(340, 14), .AutoSize = True}
-    Friend lvItems As New ListViewEx With {.Location = New Point(12, 44), .Size = New Size(760, 300), .View = View.Details, .FullRowSelect = True,
-                                           .Anchor = AnchorStyles.Top Or AnchorStyles.Left Or AnchorStyles.Right Or AnchorStyles.Bottom}
-    Friend WithEvents tbSKU As New TextBox With {.Location = New Point(130, 356), .Width = 150, .Anchor = AnchorStyles.Bottom Or AnchorStyles.Left}
-    Friend WithEvents btnMark As New Button With {.Text = "Mark as Received", .Location = New Point(290, 354), .Width = 130, .Anchor = AnchorStyles.Bottom Or AnchorStyles.Left}
-    Friend WithEvents btnSave As New Button With {.Text = "Save Receive Data", .Location = New Point(12, 390), .Width = 150, .Anchor = AnchorStyles.Bottom Or AnchorStyles.Left}
-    Friend WithEvents btnClose As New Button With {.Text = "Close RMA Window", .Location = New Point(622, 390), .Width = 150, .Anchor = AnchorStyles.Bottom Or AnchorStyles.Right}
-    Friend lblStatus As New Label With {.Location = New Point(430, 358), .AutoSize = True, .Anchor = AnchorStyles.Bottom Or AnchorStyles.Left}
 
     ''' <summary>The RMA shown and its items, as the service gives them for receiving.</summary>
     Friend rmaID As Integer
     Friend items As RMAItemSummary() = {}
 
     Public Sub New()
-        Text = "Scan RMA"
-        ClientSize = New Size(784, 424)
-        StartPosition = FormStartPosition.CenterScreen
-        Font = New Font("Tahoma", 9)
-        For Each header In {"SKU", "UPC", "Product Name", "Return Reason", "Qty Returned", "Qty Received", "Qty to be Received"}
-            lvItems.Columns.Add(header, If(header = "Product Name", 200, 95))
-        Next
-        Controls.AddRange({New Label With {.Text = "RMA Number:", .Location = New Point(12, 15), .AutoSize = True}, tbRMA, btnFind, lblInfo, lvItems,
-                           New Label With {.Text = "Product SKU/UPC:", .Location = New Point(12, 359), .AutoSize = True, .Anchor = AnchorStyles.Bottom Or AnchorStyles.Left},
-                           tbSKU, btnMark, lblStatus, btnSave, btnClose})
-        AcceptButton = btnFind
+        InitializeComponent()
         instance = Me
     End Sub
 
-    Protected Overrides Sub Dispose(disposing As Boolean)
+    Private Sub frmScanRMA_Disposed(sender As Object, e As EventArgs) Handles Me.Disposed
         If instance Is Me Then instance = Nothing
-        MyBase.Dispose(disposing)
     End Sub
 
     ''' <summary>Enter hits Find in the RMA number box and Mark in the product box, as a scanner's Enter does.</summary>
