@@ -3,37 +3,14 @@
 ''' or which can be deleted. The dialog ends with OK when the service took a change.
 ''' </summary>
 Public Class frmEditReceivings
-    Inherits System.Windows.Forms.Form
-
-    Friend WithEvents dgvReceivings As New DataGridView With {.Dock = DockStyle.Fill, .AllowUserToAddRows = False, .AllowUserToDeleteRows = False,
-        .RowHeadersVisible = False, .SelectionMode = DataGridViewSelectionMode.FullRowSelect, .AutoSizeColumnsMode = DataGridViewAutoSizeColumnsMode.Fill}
-    Friend WithEvents btnDelete As New Button With {.Text = "Delete"}
-    Friend WithEvents btnSave As New Button With {.Text = "Save"}
-    Friend WithEvents btnClose As New Button With {.Text = "Close"}
-
     Private ReadOnly purchaseID As Integer
     Private receivings As POServices.PurchaseItemReceive()
     Private changed As Boolean
 
     Public Sub New(purchaseID As Integer)
+        InitializeComponent()
         Me.purchaseID = purchaseID
         Text = "Edit receivings of PO #" & purchaseID
-        StartPosition = FormStartPosition.CenterParent
-        ClientSize = New Size(560, 320)
-        Dim buttons As New FlowLayoutPanel With {.Dock = DockStyle.Bottom, .Height = 34, .FlowDirection = FlowDirection.RightToLeft}
-        buttons.Controls.AddRange({btnClose, btnSave, btnDelete})
-        Controls.Add(dgvReceivings)
-        Controls.Add(buttons)
-        CancelButton = btnClose
-
-        dgvReceivings.Columns.Add("Id", "Receive #")
-        dgvReceivings.Columns.Add("ProductID", "SKU")
-        dgvReceivings.Columns.Add("ReceivedOn", "Received On")
-        dgvReceivings.Columns.Add("Bin", "Bin")
-        dgvReceivings.Columns.Add("QtyReceived", "Qty Received")
-        For Each c As DataGridViewColumn In dgvReceivings.Columns
-            c.ReadOnly = c.Name <> "QtyReceived"
-        Next
         LoadReceivings()
     End Sub
 
