@@ -5,28 +5,10 @@ Imports Telerik.WinControls.UI
 ''' shows. HiddenColumns holds the keys left unticked.
 ''' </summary>
 Public Class frmCustomizeInterface
-    Inherits System.Windows.Forms.Form
-
-    Friend WithEvents clbColumns As New CheckedListBox With {.Dock = DockStyle.Fill, .CheckOnClick = True, .IntegralHeight = False}
-    Friend WithEvents btnOK As New Button With {.Text = "OK", .DialogResult = DialogResult.OK}
-    Friend WithEvents btnCancel As New Button With {.Text = "Cancel", .DialogResult = DialogResult.Cancel}
-
     Private ReadOnly keys As New List(Of String)
 
     Public Sub New(grid As RadGridView, hidden As List(Of String))
-        Text = "Customize Interface"
-        FormBorderStyle = FormBorderStyle.FixedDialog
-        MaximizeBox = False
-        MinimizeBox = False
-        StartPosition = FormStartPosition.CenterParent
-        ClientSize = New Size(260, 380)
-        Dim buttons As New FlowLayoutPanel With {.Dock = DockStyle.Bottom, .Height = 34, .FlowDirection = FlowDirection.RightToLeft}
-        buttons.Controls.AddRange({btnCancel, btnOK})
-        Controls.Add(clbColumns)
-        Controls.Add(buttons)
-        AcceptButton = btnOK
-        CancelButton = btnCancel
-
+        InitializeComponent()
         For Each c As GridViewDataColumn In grid.Columns
             If Not c.AllowHide Then Continue For
             keys.Add(c.UniqueName)
