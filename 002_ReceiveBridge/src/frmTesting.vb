@@ -7,27 +7,12 @@ Imports Skustack.Scale.Api.Client.SignalR.Contracts
 ''' says the scale is not connected.
 ''' </summary>
 Public Class frmTesting
-    Inherits System.Windows.Forms.Form
-
     Private ReadOnly hub As IReceiverHubClient
     Private reading As Boolean
-    Friend WithEvents lblReading As New Label With {.Dock = DockStyle.Top, .Height = 60, .TextAlign = ContentAlignment.MiddleCenter, .Font = New Font(FontFamily.GenericSansSerif, 20, FontStyle.Bold)}
-    Friend WithEvents lblStatus As New Label With {.Dock = DockStyle.Top, .Height = 40, .TextAlign = ContentAlignment.MiddleCenter}
-    Friend WithEvents btnTare As New Button With {.Text = "Tare", .Location = New Point(120, 110), .Size = New Size(75, 25)}
-    Friend WithEvents btnClose As New Button With {.Text = "Close", .Location = New Point(205, 110), .Size = New Size(75, 25), .DialogResult = DialogResult.Cancel}
-    Friend WithEvents tmrRead As New Timer With {.Interval = 1000}
 
     Public Sub New(hub As IReceiverHubClient)
+        InitializeComponent()
         Me.hub = hub
-        Text = "Scale Test"
-        ClientSize = New Size(400, 150)
-        FormBorderStyle = FormBorderStyle.FixedDialog
-        MaximizeBox = False
-        MinimizeBox = False
-        StartPosition = FormStartPosition.CenterParent
-        CancelButton = btnClose
-        Controls.AddRange({btnTare, btnClose, lblStatus, lblReading})
-        lblReading.Text = "---"
     End Sub
 
     Private Sub frmTesting_Shown(sender As Object, e As EventArgs) Handles Me.Shown
