@@ -1066,12 +1066,6 @@ namespace EvnoLia.RealTimeConnect.Client.WinForms
             {
                 await LogStatusAsync(string.Format(_TEXT_REQUESTED_FILES, filters.CorrelationId)).ConfigureAwait(false);
 
-                if (!string.IsNullOrEmpty(filters.MarkerId) && filters.MarkerId != _markerId)
-                {
-                    await LogStatusAsync(string.Format(_TEXT_REQUESTED_FILES_MARKER_ERROR, filters.MarkerId)).ConfigureAwait(false);
-                    return;
-                }
-
                 if (FilesRequested != null)
                 {
                     await FilesRequested(filters).ConfigureAwait(false);

@@ -21,12 +21,12 @@ object User(HttpRequest request) => new { userName = request.Query["user"].First
 object Receiver(HttpRequest request) => new { displayName = "Stand-in receiver", fingerprintId = "stand-in" };
 
 // Requests go to the installation with ?markerId=ID, or to the one that registered last.
-async Task<IResult> ToInstallation(HttpRequest request, Func<ISingleClientProxy, Installation, Task<object?>> send)
+async Task<IResult> ToInstallation(HttpRequest request, Func<ISingleClientProxy, Task<object?>> send)
 {
     var installation = state.Find(request.Query["markerId"].FirstOrDefault());
     if (installation == null)
         return Results.NotFound("No installation is registered.");
-    return Results.Ok(await send(hub.Clients.Client(installation.ConnectionId), installation));
+    return Results.Ok(await send(hub.Clients.Client(installation.ConnectionId)));
 }
 
 async Task<object?> Send(ISingleClientProxy client, string method, params object?[] args)
@@ -72,9 +72,9 @@ admin.MapPost("/receivers/leave", async (string name) =>
     return Results.Ok(receiver);
 });
 
-admin.MapPost("/settings/push", (HttpRequest request, JsonElement settings, bool? force) => ToInstallation(request, (client, _) =>
+admin.MapPost("/settings/push", (HttpRequest request, JsonElement settings, bool? force) => ToInstallation(request, client =>
     Send(client, "SettingsPushed", new { correlationId = Guid.NewGuid(), requestedBy = User(request), settings, forceApply = force ?? false })));
-admin.MapPost("/settings/request", (HttpRequest request) => ToInstallation(request, async (client, _) =>
+admin.MapPost("/settings/request", (HttpRequest request) => ToInstallation(request, async client =>
     await client.InvokeAsync<JsonElement>("SettingsRequested", Receiver(request), User(request), CancellationToken.None)));
 admin.MapPost("/settings/files", async (HttpRequest request, string team, string name) =>
 {
@@ -85,25 +85,25 @@ admin.MapPost("/settings/files", async (HttpRequest request, string team, string
     return new { file.Id, file.Name, file.TeamName };
 });
 
-admin.MapPost("/files/request", (HttpRequest request, string? forMarkerId) => ToInstallation(request, (client, installation) =>
-    Send(client, "FilesRequested", new { correlationId = Guid.NewGuid(), markerId = forMarkerId ?? installation.MarkerId })));
+admin.MapPost("/files/request", (HttpRequest request) => ToInstallation(request, client =>
+    Send(client, "FilesRequested", new { correlationId = Guid.NewGuid() })));
 
-admin.MapPost("/ship/{orderId:int}", (HttpRequest request, int orderId) => ToInstallation(request, (client, _) =>
+admin.MapPost("/ship/{orderId:int}", (HttpRequest request, int orderId) => ToInstallation(request, client =>
     Send(client, "ShipOrderByIdRequested", new { correlationId = Guid.NewGuid(), orderId }, Receiver(request), User(request))));
-admin.MapPost("/unship/{orderId:int}", (HttpRequest request, int orderId) => ToInstallation(request, async (client, _) =>
+admin.MapPost("/unship/{orderId:int}", (HttpRequest request, int orderId) => ToInstallation(request, async client =>
     await client.InvokeAsync<JsonElement>("UnshipOrderByIdRequested", new { correlationId = Guid.NewGuid(), orderId }, Receiver(request), User(request), CancellationToken.None)));
-admin.MapPost("/ship-batch", (HttpRequest request, int[] orderIds) => ToInstallation(request, (client, _) =>
+admin.MapPost("/ship-batch", (HttpRequest request, int[] orderIds) => ToInstallation(request, client =>
     Send(client, "ShipOrdersInBatchRequested", new { correlationId = Guid.NewGuid(), batchId = Guid.NewGuid(), orderIds }, Receiver(request), User(request))));
-admin.MapPost("/unship-batch", (HttpRequest request, int[] orderIds) => ToInstallation(request, (client, _) =>
+admin.MapPost("/unship-batch", (HttpRequest request, int[] orderIds) => ToInstallation(request, client =>
     Send(client, "UnshipOrdersInBatchRequested", new { correlationId = Guid.NewGuid(), batchId = Guid.NewGuid(), orderIds }, Receiver(request), User(request))));
 
-admin.MapPost("/logout", (HttpRequest request) => ToInstallation(request, (client, _) =>
+admin.MapPost("/logout", (HttpRequest request) => ToInstallation(request, client =>
     Send(client, "ClientLogoutRequested", Receiver(request), User(request))));
-admin.MapPost("/clear-cache/{cacheType:int}", (HttpRequest request, int cacheType) => ToInstallation(request, (client, _) =>
+admin.MapPost("/clear-cache/{cacheType:int}", (HttpRequest request, int cacheType) => ToInstallation(request, client =>
     Send(client, "ClearCacheRequested", cacheType, Receiver(request), User(request))));
-admin.MapPost("/printers", (HttpRequest request) => ToInstallation(request, async (client, _) =>
+admin.MapPost("/printers", (HttpRequest request) => ToInstallation(request, async client =>
     await client.InvokeAsync<JsonElement>("ListAvailablePrinters", Receiver(request), User(request), CancellationToken.None)));
-admin.MapPost("/print", (HttpRequest request, string printer) => ToInstallation(request, async (client, _) =>
+admin.MapPost("/print", (HttpRequest request, string printer) => ToInstallation(request, async client =>
 {
     using var content = new MemoryStream();
     await request.Body.CopyToAsync(content);

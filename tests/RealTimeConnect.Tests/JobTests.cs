@@ -80,13 +80,6 @@ namespace RealTimeConnect.Tests
         }
 
         [Fact]
-        public void FilesRequestedForAnotherMarker_IsRefused()
-        {
-            Hub.Post("/admin/files/request?forMarkerId=other-installation");
-            Wait.Until(() => _host.Logged("Files were requested for different MarkerId: other-installation"));
-        }
-
-        [Fact]
         public void ShipOrderById_HostReportsSuccess()
         {
             var request = Hub.Post("/admin/ship/41");

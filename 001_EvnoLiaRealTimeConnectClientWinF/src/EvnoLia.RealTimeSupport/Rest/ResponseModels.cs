@@ -45,7 +45,6 @@ namespace EvnoLia.RealTimeSupport.Rest.ResponseModels
     public class CollectableFilesFilters
     {
         public Guid CorrelationId { get; set; }
-        public string? MarkerId { get; set; }
     }
 
     public class PrintJob
