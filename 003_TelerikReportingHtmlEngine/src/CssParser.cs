@@ -186,10 +186,11 @@ namespace Telerik.Reporting.HtmlEngine
                 return Unit.Empty;
             }
 
-            // Matches a whole value of a number (optional decimals) and any letters after it, so
-            // a colour such as "#ff0000" is not read as a length. A bare number is taken as
-            // pixels, e.g. "12" becomes "12px". Otherwise the full original text is handed to Unit.
-            Regex sizeValueRegex = new Regex("^(\\d+\\.?(?:\\d+)?)(\\w*)$");
+            // Matches a whole value of a number (optional sign and decimals, or a leading dot) and
+            // any letters after it, so a colour such as "#ff0000" is not read as a length. A bare
+            // number is taken as pixels, e.g. "12" becomes "12px". Otherwise the full original
+            // text is handed to Unit.
+            Regex sizeValueRegex = new Regex("^([-+]?(?:\\d+\\.?(?:\\d+)?|\\.\\d+))(\\w*)$");
             Match match = sizeValueRegex.Match(value);
 
             if (match.Success)

@@ -94,8 +94,8 @@ public class HtmlEngineTests
     public void StyleAttributeSetsBordersPaddingFontAndAlignment()
     {
         HtmlNode root = HtmlParser.Parse(
-            "<div style=\"border: 2px dashed #ff0000; padding: 1px 3px; text-align: right; font-size: 12pt; font-weight: bold\">x</div>" +
-            "<p style=\"border-left-style: dotted; padding-top: 4pt; font-size: large; text-indent: 5mm\">y</p>", BaseStyle());
+            "<div style=\"border: 2px dashed #ff0000; padding: 1px 3px; text-align: right; font-size: 12pt; font-weight: bold; text-indent: -10px\">x</div>" +
+            "<p style=\"border-left-style: dotted; padding-top: 4pt; padding-right: .5in; font-size: large; text-indent: 5mm\">y</p>", BaseStyle());
 
         Style div = Find(root, "DIV").Style;
         Assert.Equal(BorderType.Dashed, div.BorderStyle.Top);
@@ -107,11 +107,13 @@ public class HtmlEngineTests
         Assert.Equal(HorizontalAlign.Right, div.TextAlign);
         Assert.Equal(Unit.Point(12), div.Font.Size);
         Assert.True(div.Font.Bold);
+        Assert.Equal(new Unit("-10px", null), div.TextIndent);
 
         Style p = Find(root, "P").Style;
         Assert.Equal(BorderType.Dotted, p.BorderStyle.Left);
         Assert.Equal(BorderType.None, p.BorderStyle.Right);
         Assert.Equal(Unit.Point(4), p.Padding.Top);
+        Assert.Equal(new Unit(".5in", null), p.Padding.Right);
         Assert.Equal(Unit.Zero, p.Padding.Bottom);
         Assert.Equal(Unit.Point(12), p.Font.Size);
         Assert.Equal(new Unit("5mm", null), p.TextIndent);
