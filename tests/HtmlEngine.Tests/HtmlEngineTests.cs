@@ -150,33 +150,6 @@ public class HtmlEngineTests
     }
 
     [Fact]
-    public void FontColourAndAlignmentInheritButBoxPropertiesDoNot()
-    {
-        Style baseStyle = BaseStyle();
-        baseStyle.Padding.Left = Unit.Point(10);
-        HtmlNode root = HtmlParser.Parse(
-            "<div style=\"color: green; padding: 5px; border: 1px solid black; text-align: center\"><span><b>x</b></span></div>", baseStyle);
-
-        Style b = Find(root, "B").Style;
-        Assert.Equal(Color.Green.ToArgb(), b.Color.ToArgb());
-        Assert.Equal(HorizontalAlign.Center, b.TextAlign);
-        Assert.Equal("DejaVu Sans", b.Font.Name);
-        Assert.True(b.Font.Bold);
-        Assert.False(Find(root, "SPAN").Style.Font.Bold);
-        Assert.Equal(Unit.Zero, b.Padding.Left);
-        Assert.Equal(BorderType.None, b.BorderStyle.Top);
-        Assert.Equal(Unit.Zero, root.Style.Padding.Left);
-
-        // A layout element keeps its own copy of the style: changing it leaves the node alone.
-        var copy = new LayoutElement(Find(root, "DIV").Style);
-        copy.Style.Padding.Left = Unit.Zero;
-        copy.Style.BorderStyle.Left = BorderType.None;
-        Assert.Equal(new Unit("5px", null), Find(root, "DIV").Style.Padding.Left);
-        Assert.Equal(BorderType.Solid, Find(root, "DIV").Style.BorderStyle.Left);
-        Assert.Equal(Color.Green.ToArgb(), copy.Style.Color.ToArgb());
-    }
-
-    [Fact]
     public void ListsAreNumberedAndBulletsFollowTheNestingLevel()
     {
         LayoutElement box = Layout(

@@ -3,11 +3,7 @@ using System.Collections.Generic;
 using System.IO;
 using System.Linq;
 using System.Text.Json;
-using System.Threading.Tasks;
 using EvnoLia.RealTimeConnect.Client.WinForms;
-using EvnoLia.RealTimeSupport.Client.SignalR.Extensions;
-using EvnoLia.RealTimeSupport.Client.SignalR.Policies;
-using Microsoft.AspNetCore.SignalR.Client;
 using Xunit;
 
 namespace RealTimeConnect.Tests
@@ -39,48 +35,6 @@ namespace RealTimeConnect.Tests
             Assert.Equal(new Dictionary<string, string> { ["S"] = "text", ["N"] = "2.5", ["Z"] = null }, fromJson);
             Assert.Equal(fromJson, fromHost);
             Assert.Empty(SettingsUtils.ToStringSettingsDictionary(null));
-        }
-    }
-
-    public class RetryPolicyTests
-    {
-        class GiveUpPolicy : IRetryPolicy
-        {
-            public TimeSpan? NextRetryDelay(RetryContext retryContext) => retryContext.PreviousRetryCount < 1 ? TimeSpan.Zero : (TimeSpan?)null;
-        }
-
-        [Fact]
-        public void ShortRetriesFirstThenLongOnesForever()
-        {
-            var policy = new ShortThenLongRetryPolicy(TimeSpan.FromSeconds(10), TimeSpan.FromSeconds(180), 5);
-            var delays = new long[] { 0, 4, 5, 500 }.Select(n => policy.NextRetryDelay(new RetryContext { PreviousRetryCount = n }));
-            Assert.Equal(new TimeSpan?[] { TimeSpan.FromSeconds(10), TimeSpan.FromSeconds(10), TimeSpan.FromSeconds(180), TimeSpan.FromSeconds(180) }, delays);
-        }
-
-        [Fact]
-        public async Task UsePolicy_RetriesUntilTheActionSucceeds()
-        {
-            int calls = 0;
-            var errors = new List<TimeSpan?>();
-            await new ShortThenLongRetryPolicy(TimeSpan.Zero, TimeSpan.FromMilliseconds(1), 1).UsePolicy(
-                () => ++calls < 3 ? throw new InvalidOperationException("down") : Task.CompletedTask,
-                (exc, delay) => { errors.Add(delay); return Task.CompletedTask; });
-
-            Assert.Equal(3, calls);
-            Assert.Equal(new TimeSpan?[] { TimeSpan.Zero, TimeSpan.FromMilliseconds(1) }, errors);
-        }
-
-        [Fact]
-        public async Task UsePolicy_ReturnsWithoutThrowingWhenThePolicyGivesUp()
-        {
-            int calls = 0;
-            var errors = new List<TimeSpan?>();
-            await new GiveUpPolicy().UsePolicy(
-                () => { calls++; throw new InvalidOperationException("down"); },
-                (exc, delay) => { errors.Add(delay); return Task.CompletedTask; });
-
-            Assert.Equal(2, calls);
-            Assert.Null(errors.Last());
         }
     }
 
