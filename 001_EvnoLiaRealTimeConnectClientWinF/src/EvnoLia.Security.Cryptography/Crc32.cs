@@ -1,37 +1,5 @@
 using System.Text;
 
-namespace EvnoLia.Security.Cryptography
-{
-    /// <summary>
-    /// CRC-32 (IEEE 802.3, reflected polynomial 0xEDB88320).
-    /// </summary>
-    public static class Crc32
-    {
-        static readonly uint[] _table = CreateTable();
-
-        static uint[] CreateTable()
-        {
-            var table = new uint[256];
-            for (uint i = 0; i < 256; i++)
-            {
-                uint value = i;
-                for (int bit = 0; bit < 8; bit++)
-                    value = (value & 1) != 0 ? 0xEDB88320u ^ (value >> 1) : value >> 1;
-                table[i] = value;
-            }
-            return table;
-        }
-
-        public static uint Compute(byte[] data)
-        {
-            uint crc = 0xFFFFFFFFu;
-            foreach (var b in data)
-                crc = _table[(crc ^ b) & 0xFF] ^ (crc >> 8);
-            return ~crc;
-        }
-    }
-}
-
 namespace EvnoLia.Security.Cryptography.Extensions
 {
     public static class CrcExtensions
@@ -41,7 +9,7 @@ namespace EvnoLia.Security.Cryptography.Extensions
         /// </summary>
         public static string ToFormattedCrc(this string value)
         {
-            var hex = Crc32.Compute(Encoding.UTF8.GetBytes(value)).ToString("X8");
+            var hex = System.IO.Hashing.Crc32.HashToUInt32(Encoding.UTF8.GetBytes(value)).ToString("X8");
             return hex.Substring(0, 4) + "-" + hex.Substring(4);
         }
     }
