@@ -8,9 +8,10 @@ using Telerik.Reporting.HtmlEngine;
 namespace Telerik.Reporting.ImageRendering
 {
     /// <summary>
-    /// Draws on the Graphics of the page image, whose unit is the millimetre. Text and images are
-    /// drawn in pixels: libgdiplus draws no text into a rectangle in other units, and places
-    /// images as if the unit were the pixel.
+    /// Draws on the Graphics of the page image, whose unit is the millimetre. Text, images, lines
+    /// and paths are drawn in pixels (lines and paths scaled with their pens): libgdiplus draws no
+    /// text into a rectangle in other units, places images as if the unit were the pixel, and
+    /// draws pens too thin.
     /// </summary>
     internal class CanvasGdi : CanvasBase
     {
@@ -58,13 +59,21 @@ namespace Telerik.Reporting.ImageRendering
 
         public override void DrawPath(Pen pen, Brush brush, GraphicsPath path)
         {
-            this.Graphics.FillPath(brush, path);
-            this.Graphics.DrawPath(pen, path);
+            this.InPixels(k =>
+            {
+                this.Graphics.ScaleTransform(k, k);
+                this.Graphics.FillPath(brush, path);
+                this.Graphics.DrawPath(pen, path);
+            });
         }
 
         public override void DrawLine(Pen pen, float x1, float y1, float x2, float y2)
         {
-            this.Graphics.DrawLine(pen, x1, y1, x2, y2);
+            this.InPixels(k =>
+            {
+                this.Graphics.ScaleTransform(k, k);
+                this.Graphics.DrawLine(pen, x1, y1, x2, y2);
+            });
         }
 
         protected override void FillRectangle(Brush brush, RectangleF rect)

@@ -8,6 +8,7 @@ using System.Text;
 using ReportHost;
 using Telerik.Reporting;
 using Telerik.Reporting.Drawing;
+using Telerik.Reporting.Drawing.Shapes;
 using Rendering = Telerik.Reporting.ImageRendering;
 using Telerik.Reporting.Processing;
 using Xunit;
@@ -190,6 +191,29 @@ public class ImageRenderingTests : IDisposable
         box.Style.BorderStyle.Default = type;
         box.Style.BorderWidth.Default = new Unit(3, UnitType.Mm);
         box.Style.BorderColor.Default = Color.Red;
+    }
+
+    [Fact]
+    public void LinesAreAsWideAsTheirPens()
+    {
+        ProcessingReport report = NewReport();
+        DetailSection detail = report.AddSection(new DetailSection(), 100);
+        detail.Add(new Shape(new LineShape()), 0, 0, 100, 10).Style.LineWidth = new Unit(2, UnitType.Mm);
+        AddBox(detail, 50, BorderType.Dashed);
+
+        Bitmap page = this.Pages(report).Single();
+
+        // 2 mm is about 7.6 px at 96 dpi, the box's 3 mm top edge about 11.3 px.
+        Assert.InRange(Thickness(page, 30, 10, 40, 10), 7, 9);
+        Assert.InRange(Thickness(page, 10 + 55, 20, 20, 10), 11, 13);
+    }
+
+    // The most ink pixels in one column of the rectangle: the width of a horizontal line.
+    static int Thickness(Bitmap page, float leftMm, float topMm, float widthMm, float heightMm)
+    {
+        int top = (int)(topMm * PxPerMm);
+        return Enumerable.Range((int)(leftMm * PxPerMm), (int)(widthMm * PxPerMm))
+            .Max(x => Enumerable.Range(top, (int)(heightMm * PxPerMm)).Count(y => IsInk(page.GetPixel(x, y))));
     }
 
     [Fact]
