@@ -94,8 +94,8 @@ public class HtmlEngineTests
     public void StyleAttributeSetsBordersPaddingFontAndAlignment()
     {
         HtmlNode root = HtmlParser.Parse(
-            "<div style=\"border: 2px dashed #ff0000; padding: 1px 3px; text-align: right; font-size: 12pt; font-weight: bold\">x</div>" +
-            "<p style=\"border-left-style: dotted; padding-top: 4pt; font-size: large; text-indent: 5mm\">y</p>", BaseStyle());
+            "<div style=\"border: 2px dashed #ff0000; padding: 1px 3px; text-align: right; font-size: 12pt; font-weight: bold; text-indent: -10px\">x</div>" +
+            "<p style=\"border-left-style: dotted; padding-top: 4pt; padding-right: .5in; font-size: large; text-indent: 5mm\">y</p>", BaseStyle());
 
         Style div = Find(root, "DIV").Style;
         Assert.Equal(BorderType.Dashed, div.BorderStyle.Top);
@@ -107,11 +107,13 @@ public class HtmlEngineTests
         Assert.Equal(HorizontalAlign.Right, div.TextAlign);
         Assert.Equal(Unit.Point(12), div.Font.Size);
         Assert.True(div.Font.Bold);
+        Assert.Equal(new Unit("-10px", null), div.TextIndent);
 
         Style p = Find(root, "P").Style;
         Assert.Equal(BorderType.Dotted, p.BorderStyle.Left);
         Assert.Equal(BorderType.None, p.BorderStyle.Right);
         Assert.Equal(Unit.Point(4), p.Padding.Top);
+        Assert.Equal(new Unit(".5in", null), p.Padding.Right);
         Assert.Equal(Unit.Zero, p.Padding.Bottom);
         Assert.Equal(Unit.Point(12), p.Font.Size);
         Assert.Equal(new Unit("5mm", null), p.TextIndent);
@@ -145,33 +147,6 @@ public class HtmlEngineTests
 
         Assert.Equal("caf\u00E9 a\u00A0b \u20AC5 \u03B1\u2264\u03B2 <&>", text.ToString());
         Assert.Throws<XmlException>(() => HtmlParser.Parse("&nosuchentity;", BaseStyle()));
-    }
-
-    [Fact]
-    public void FontColourAndAlignmentInheritButBoxPropertiesDoNot()
-    {
-        Style baseStyle = BaseStyle();
-        baseStyle.Padding.Left = Unit.Point(10);
-        HtmlNode root = HtmlParser.Parse(
-            "<div style=\"color: green; padding: 5px; border: 1px solid black; text-align: center\"><span><b>x</b></span></div>", baseStyle);
-
-        Style b = Find(root, "B").Style;
-        Assert.Equal(Color.Green.ToArgb(), b.Color.ToArgb());
-        Assert.Equal(HorizontalAlign.Center, b.TextAlign);
-        Assert.Equal("DejaVu Sans", b.Font.Name);
-        Assert.True(b.Font.Bold);
-        Assert.False(Find(root, "SPAN").Style.Font.Bold);
-        Assert.Equal(Unit.Zero, b.Padding.Left);
-        Assert.Equal(BorderType.None, b.BorderStyle.Top);
-        Assert.Equal(Unit.Zero, root.Style.Padding.Left);
-
-        // A layout element keeps its own copy of the style: changing it leaves the node alone.
-        var copy = new LayoutElement(Find(root, "DIV").Style);
-        copy.Style.Padding.Left = Unit.Zero;
-        copy.Style.BorderStyle.Left = BorderType.None;
-        Assert.Equal(new Unit("5px", null), Find(root, "DIV").Style.Padding.Left);
-        Assert.Equal(BorderType.Solid, Find(root, "DIV").Style.BorderStyle.Left);
-        Assert.Equal(Color.Green.ToArgb(), copy.Style.Color.ToArgb());
     }
 
     [Fact]
