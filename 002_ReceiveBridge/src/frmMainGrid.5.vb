@@ -44,6 +44,7 @@ Partial Public Class frmMainGrid
         TotalNumberOfOrders.Text = counts(1)
         CurrentStateRB.Mode = mode
         UpdateSaveButton()
+        UpdateFilterLabel()
 
         Dim isPO As Boolean = mode <> RBMode.RMA
         For Each p As Panel In {pnlFilterVendor, pnlFilterBuyer, pnlFitlerCompany, pnlPONum, pnlVendorNo, pnlFilterDate, pnlFilterProductNameKeywords, pnlFilterPOType}
@@ -111,6 +112,7 @@ Partial Public Class frmMainGrid
         Dim key As String = AppSettings.WebServiceURLCached & "|" & AppSettings.Username
         Try
             If Not VendorCache.ContainsKey(key) Then
+                If ws Is Nothing Then ws = WebHelper.GetWebService()
                 Dim vendors = ws.ListAllPOVendors()
                 vendors.Sort(AddressOf SortPOs)
                 Dim map As New Dictionary(Of Integer, String)

@@ -310,6 +310,8 @@ Partial Public Class frmMainGrid
         End Using
         For Each g In If(key = "GridRMA", {grdRMA}, {grdMain, grdReceived})
             For Each c As GridViewDataColumn In g.Columns
+                ' Grand Total and Balance of the PO list stay as Hide PO totals has them, as each list sets them.
+                If g Is grdMain AndAlso {"GrandTotal", "Balance"}.Contains(c.UniqueName) Then Continue For
                 c.IsVisible = Not hidden.Contains(c.UniqueName)
             Next
         Next

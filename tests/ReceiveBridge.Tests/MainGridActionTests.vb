@@ -92,12 +92,16 @@ Public Class MainGridActionTests
     End Sub
 
     <Fact>
-    Public Sub TheCustomerNameHidesTheLoadedRowsOfOtherCustomers()
+    Public Sub TheCustomerNameHidesTheLoadedRowsOfOtherCustomersAndStaysWithItsMode()
         Using frm = Connected(True)
             frm.tbFilterCustomerName.Text = "dan"
             Dim shown = Grid(frm, "grdRMA").Rows.Where(Function(r) r.IsVisible).Select(Function(r) CStr(r.Cells("ID").Value))
             Assert.Equal({"502"}, shown)
             Assert.Equal("Showing 1 of 3", frm.TotalNumberOfOrders.Text)
+            Assert.StartsWith("Filter: ", frm.CurrentFilterLabel.Text)
+
+            frm.ModePO.PerformClick()
+            Assert.Equal("", frm.CurrentFilterLabel.Text)
         End Using
     End Sub
 
@@ -223,7 +227,8 @@ Public Class MainGridActionTests
     End Sub
 
     <Fact>
-    Public Sub CustomizeInterfaceHidesTheColumnsLeftUnticked()
+    Public Sub CustomizeInterfaceHidesTheColumnsLeftUntickedAndLeavesTheTotalsToHidePOTotals()
+        AppSettingsRB.HideTotals = True
         Using frm = Connected()
             Dim untick As Action(Of Form) = Sub(dialog)
                                                 Dim columns = Dialogs.Controls(dialog).OfType(Of CheckedListBox).Single()
@@ -236,6 +241,8 @@ Public Class MainGridActionTests
             Assert.False(Grid(frm, "grdMain").Columns("Vendor").IsVisible)
             Assert.False(Grid(frm, "grdReceived").Columns("Vendor").IsVisible)
             Assert.Equal({"Vendor"}, AppSettingsRB.POHiddenColumns)
+            Assert.False(Grid(frm, "grdMain").Columns("GrandTotal").IsVisible)
+            Assert.False(Grid(frm, "grdMain").Columns("Balance").IsVisible)
         End Using
     End Sub
 
@@ -265,6 +272,23 @@ Public Class MainGridActionTests
             Assert.Equal(RBMode.RMA, CurrentStateRB.Mode)
             Assert.False(frm.ModePO.Available)
             Assert.Equal({"501", "502", "503"}, MainGridTests.IDs(frm, "grdRMA"))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub OptionsSavedWithAnotherLoginListItsVendors()
+        Using frm = Connected()
+            Dim clerk As Action(Of Form) = Sub(options)
+                                               CType(options, frmOptions).tbUsername.Text = "clerk"
+                                               CType(options, frmOptions).tbPassword.Text = "clerk"
+                                               CType(options, frmOptions).btnSave.PerformClick()
+                                           End Sub
+            Dim before = service.Calls("ListAllPOVendors")
+            Using d As New Dialogs(clerk)
+                frm.OptionsToolStripMenuItem.PerformClick()
+            End Using
+            MainGridTests.WaitForList(frm)
+            Assert.Equal(before + 1, service.Calls("ListAllPOVendors"))
         End Using
     End Sub
 
