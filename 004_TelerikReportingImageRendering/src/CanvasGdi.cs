@@ -9,9 +9,9 @@ namespace Telerik.Reporting.ImageRendering
 {
     /// <summary>
     /// Draws on the Graphics of the page image, whose unit is the millimetre. Text, images, lines
-    /// and paths are drawn in pixels (lines and paths scaled with their pens): libgdiplus draws no
-    /// text into a rectangle in other units, places images as if the unit were the pixel, and
-    /// draws pens too thin.
+    /// and paths are drawn in pixels (text with its font in pixels, lines and paths scaled with
+    /// their pens): libgdiplus draws no text into a rectangle in other units, draws a font in
+    /// points at 96 dpi, places images as if the unit were the pixel, and draws pens too thin.
     /// </summary>
     internal class CanvasGdi : CanvasBase
     {
@@ -49,7 +49,13 @@ namespace Telerik.Reporting.ImageRendering
 
         public override void DrawString(string text, Font font, Brush brush, RectangleF rect, StringFormat format)
         {
-            this.InPixels(k => this.Graphics.DrawString(text, font, brush, Scale(rect, k), format));
+            this.InPixels(k =>
+            {
+                using (Font pixelFont = TextRenderer.InPixels(font, this.Graphics.DpiY))
+                {
+                    this.Graphics.DrawString(text, pixelFont, brush, Scale(rect, k), format);
+                }
+            });
         }
 
         public override void DrawStringMultiline(string text, Font font, Brush brush, RectangleF rect, StringFormat format)

@@ -6,7 +6,8 @@ namespace Telerik.Reporting.ImageRendering
 {
     /// <summary>
     /// Measures and draws the text of text items. Lengths are in millimetres; the measuring itself
-    /// runs in pixels, as libgdiplus measures no text in other units.
+    /// runs in pixels with the font in pixels, as libgdiplus measures no text in other units and
+    /// measures a font in points at 96 dpi.
     /// </summary>
     internal static class TextRenderer
     {
@@ -40,11 +41,12 @@ namespace Telerik.Reporting.ImageRendering
             g.PageUnit = GraphicsUnit.Pixel;
             try
             {
+                using (Font pixelFont = InPixels(font, g.DpiY))
                 using (StringFormat measureFormat = new StringFormat(format))
                 {
                     measureFormat.FormatFlags |= StringFormatFlags.LineLimit;
                     int lines;
-                    SizeF size = g.MeasureString(text, font, new SizeF(bounds.Width * k, bounds.Height * k), measureFormat, out charactersFitted, out lines);
+                    SizeF size = g.MeasureString(text, pixelFont, new SizeF(bounds.Width * k, bounds.Height * k), measureFormat, out charactersFitted, out lines);
                     return new RectangleRF(bounds.X, bounds.Y, bounds.Width, size.Height / k);
                 }
             }
@@ -52,6 +54,14 @@ namespace Telerik.Reporting.ImageRendering
             {
                 g.PageUnit = unit;
             }
+        }
+
+        /// <summary>
+        /// The font sized in pixels at dpi, which the caller owns.
+        /// </summary>
+        public static Font InPixels(Font font, float dpi)
+        {
+            return new Font(font.FontFamily, font.SizeInPoints * dpi / 72, font.Style, GraphicsUnit.Pixel);
         }
 
         /// <summary>

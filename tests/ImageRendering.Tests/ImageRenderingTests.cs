@@ -275,6 +275,37 @@ public class ImageRenderingTests : IDisposable
     }
 
     [Fact]
+    public void TextIsScaledWithTheResolution()
+    {
+        ProcessingReport report = NewReport();
+        DetailSection detail = report.AddSection(new DetailSection(), 40);
+        detail.Add(new ProcessingTextBox("Orders received this week"), 0, 0, 150, 10).Style.Font.Size = Unit.Point(14);
+        detail.Add(new HtmlTextBox("<p>Orders are <b>shipped</b> within <i>two days</i> of the order.</p>"), 0, 20, 150, 10);
+
+        // The ink width of each line at 150 dpi is its width at 96 dpi times 150 / 96.
+        int[][] widths = new[] { 96, 150 }.Select(dpi =>
+        {
+            string file = this.Render("IMAGE", report, new Hashtable { { "OutputFormat", "PNG" }, { "DpiX", dpi }, { "DpiY", dpi } }).Single();
+            using (var page = new Bitmap(file))
+            {
+                float pxPerMm = dpi / 25.4f;
+                return new[] { 10, 30 }.Select(topMm => InkWidth(page, (int)(topMm * pxPerMm), (int)(10 * pxPerMm))).ToArray();
+            }
+        }).ToArray();
+
+        for (int line = 0; line < 2; line++)
+        {
+            Assert.InRange(widths[1][line] * 96f / 150 / widths[0][line], 0.96, 1.04);
+        }
+    }
+
+    static int InkWidth(Bitmap page, int top, int height)
+    {
+        int[] columns = Enumerable.Range(0, page.Width).Where(x => Enumerable.Range(top, height).Any(y => IsInk(page.GetPixel(x, y)))).ToArray();
+        return columns.Last() - columns.First() + 1;
+    }
+
+    [Fact]
     public void LongTextIsSplitAtWholeLinesAcrossPages()
     {
         ProcessingReport report = NewReport();

@@ -17,7 +17,7 @@ namespace Telerik.Reporting.Drawing
 
     public struct Unit
     {
-        static readonly Regex pattern = new Regex(@"^\s*(-?\d*\.?\d+)\s*(px|pt|pc|in|mm|cm)\s*$", RegexOptions.IgnoreCase);
+        static readonly Regex pattern = new Regex(@"^\s*([-+]?\d*\.?\d+)\s*(px|pt|pc|in|mm|cm)\s*$", RegexOptions.IgnoreCase);
 
         // Empty, the default value, means "no length" and compares unequal to every length.
         public static readonly Unit Empty = new Unit();
