@@ -54,7 +54,6 @@ namespace EvnoLia.RealTimeConnect.Client.WinForms
         const string _TEXT_RECEIVER_JOINED = "Receiver {0} with FingerprintId {1} subscribed.";
         const string _TEXT_RECEIVER_LEFT = "Receiver {0} with FingerprintId {1} unsubscribed.";
         const string _TEXT_REQUESTED_FILES = "Files were requested. CorrelationId: {0}";
-        const string _TEXT_REQUESTED_FILES_MARKER_ERROR = "Files were requested for different MarkerId: {0}";
         const string _TEXT_NO_FILES_ERROR = "No files were collected.";
         const string _TEXT_NO_FILENAME_ERROR = "File name is empty.";
         const string _TEXT_SENDING_REQUESTED_FILES = "Sending requested files...";

@@ -51,7 +51,7 @@ namespace Telerik.Reporting.ImageRendering
         {
             this.InPixels(k =>
             {
-                using (Font pixelFont = TextRenderer.InPixels(font, this.Graphics.DpiY))
+                using (Font pixelFont = TextRenderer.FontInPixels(font, this.Graphics.DpiY))
                 {
                     this.Graphics.DrawString(text, pixelFont, brush, Scale(rect, k), format);
                 }

@@ -41,7 +41,7 @@ namespace Telerik.Reporting.ImageRendering
             g.PageUnit = GraphicsUnit.Pixel;
             try
             {
-                using (Font pixelFont = InPixels(font, g.DpiY))
+                using (Font pixelFont = FontInPixels(font, g.DpiY))
                 using (StringFormat measureFormat = new StringFormat(format))
                 {
                     measureFormat.FormatFlags |= StringFormatFlags.LineLimit;
@@ -59,7 +59,7 @@ namespace Telerik.Reporting.ImageRendering
         /// <summary>
         /// The font sized in pixels at dpi, which the caller owns.
         /// </summary>
-        public static Font InPixels(Font font, float dpi)
+        public static Font FontInPixels(Font font, float dpi)
         {
             return new Font(font.FontFamily, font.SizeInPoints * dpi / 72, font.Style, GraphicsUnit.Pixel);
         }
