@@ -76,7 +76,7 @@ namespace EvnoLia.RealTimeConnect.Client.WinForms
         void SetSettingsDiffColumns()
         {
             this.grdDiff.Columns.Clear();
-            grdDiff.Columns.AddRange(colNewValue, colOldValue, colSettingName, colSelect);
+            grdDiff.Columns.AddRange(colSelect, colSettingName, colOldValue, colNewValue);
         }
 
         IDictionary<string, string> ReadSettings()
