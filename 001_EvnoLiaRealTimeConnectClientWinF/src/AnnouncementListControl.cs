@@ -139,7 +139,7 @@ public class AnnouncementListControl : UserControl
 				pnlList.SuspendLayout();
 				try
 				{
-					pnlList.Controls.Clear();
+					ClearCards();
 					foreach (Announcement announcement in list)
 					{
 						AnnouncementCard announcementCard = new AnnouncementCard(announcement, _read.Contains(announcement.Id), _dismissed.Contains(announcement.Id), _settings);
@@ -165,7 +165,7 @@ public class AnnouncementListControl : UserControl
 				finally
 				{
 					pnlList.ResumeLayout(performLayout: true);
-					pnlList.VerticalScroll.Value = value;
+					pnlList.VerticalScroll.Value = Math.Max(pnlList.VerticalScroll.Minimum, Math.Min(value, pnlList.VerticalScroll.Maximum));
 					SetCounters();
 				}
 			}, null);
@@ -189,7 +189,7 @@ public class AnnouncementListControl : UserControl
 	private async void btnRefresh_Click(object sender, EventArgs e)
 	{
 		using Disabler disabler = new Disabler(pnlMain);
-		pnlList.Controls.Clear();
+		ClearCards();
 		pnlList.Refresh();
 		await _rtcClient.RefreshAnnouncementsAsync();
 	}
@@ -197,6 +197,16 @@ public class AnnouncementListControl : UserControl
 	private void btnHide_Click(object sender, EventArgs e)
 	{
 		Hide();
+	}
+
+	private void ClearCards()
+	{
+		Control[] cards = pnlList.Controls.Cast<Control>().ToArray();
+		pnlList.Controls.Clear();
+		foreach (Control card in cards)
+		{
+			card.Dispose();
+		}
 	}
 
 	private void splitter1_MouseDown(object sender, MouseEventArgs e)
