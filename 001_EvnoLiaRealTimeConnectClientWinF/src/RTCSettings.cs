@@ -111,6 +111,7 @@ namespace EvnoLia.RealTimeConnect.Client.WinForms
             {
                 lock (_settingsLock)
                 {
+                    Directory.CreateDirectory(Path.GetDirectoryName(_xmlFilePath));
                     doc.Save(_xmlFilePath);
                 }
             }
