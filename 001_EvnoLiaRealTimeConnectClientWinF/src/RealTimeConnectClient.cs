@@ -531,7 +531,7 @@ namespace EvnoLia.RealTimeConnect.Client.WinForms
         }
 
         /// <summary>
-        /// Only a Connected hub is disposed. The refresh timer is stopped first so no refresh
+        /// Only a Connected hub is stopped. The refresh timer is stopped first so no refresh
         /// starts against a connection being torn down.
         /// </summary>
         public async Task DisconnectAsync()
@@ -544,7 +544,7 @@ namespace EvnoLia.RealTimeConnect.Client.WinForms
                     _announcementTimer?.Stop();
                     await LogStatusAsync(_TEXT_DISCONNECTING).ConfigureAwait(false);
 
-                    await connection.DisposeAsync().ConfigureAwait(false);
+                    await connection.StopAsync().ConfigureAwait(false);
 
                     await LogStatusAsync(_TEXT_DISCONNECTED).ConfigureAwait(false);
                     if (ConnectedChanged != null)
@@ -784,7 +784,7 @@ namespace EvnoLia.RealTimeConnect.Client.WinForms
                         {
                             parent.Controls!.Add(ctrl);
                             //Frame the control in the dock control
-                            ctrl.Left = parent.Right - parent.Padding.Right - ctrl.Width;
+                            ctrl.Left = parent.ClientSize.Width - parent.Padding.Right - ctrl.Width;
                             ctrl.Top = 0;
                             ctrl.Height = parent.ClientSize.Height;
                             ctrl.Anchor = AnchorStyles.Top | AnchorStyles.Bottom | AnchorStyles.Right;
