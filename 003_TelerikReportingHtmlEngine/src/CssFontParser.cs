@@ -207,7 +207,7 @@ namespace Telerik.Reporting.HtmlEngine
 		{
 			// A quoted run, which may contain spaces, becomes a Font item, and any bare word
 			// becomes an Any item.
-			string pattern = string.Format(@"(?:{0}(?<font>[^{0}]*){0}|(?<any>\w+))\s*", quote);
+			string pattern = string.Format(@"(?:{0}(?<font>[^{0}]*){0}|(?<any>[^\s{0}]+))\s*", quote);
 
 			MatchCollection values1 = Regex.Matches(multiValue, pattern);
 			foreach (Match m in values1)
