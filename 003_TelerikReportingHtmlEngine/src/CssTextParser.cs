@@ -18,6 +18,8 @@ namespace Telerik.Reporting.HtmlEngine
                     ApplyColor(value, style);
                     break;
                 case "text":
+                    if (names.Length < 2)
+                        break;
                     switch (names[1])
                     {
                         case "align":
