@@ -186,7 +186,7 @@ namespace Telerik.Reporting.HtmlEngine
 
         private static bool IsSupportedElement(string name)
         {
-            switch (name.ToUpper())
+            switch (name.ToUpperInvariant())
             {
                 case "BODY":
                 case "P":
@@ -226,6 +226,7 @@ namespace Telerik.Reporting.HtmlEngine
                 node = CreateElement(tagName);
                 parent.ChildNodes.Add(node);
                 this.ParseAttributes(node, reader);
+                reader.MoveToElement();
             }
 
             // Only a non-empty supported element becomes the new parent; its end tag pops it
@@ -250,7 +251,7 @@ namespace Telerik.Reporting.HtmlEngine
                     string value = reader.Value;
                     // Attribute names are matched case-insensitively, and unrecognised attributes
                     // are ignored.
-                    string name = reader.Name.ToLower();
+                    string name = reader.Name.ToLowerInvariant();
 
                     switch (name)
                     {
@@ -293,7 +294,7 @@ namespace Telerik.Reporting.HtmlEngine
         {
             HtmlNode result = null;
 
-            name = name.ToUpper();
+            name = name.ToUpperInvariant();
             switch (name)
             {
                 case "HTML":
