@@ -81,6 +81,8 @@ namespace Telerik.Reporting.HtmlEngine
 
                 this.LayoutElement.Style.BorderStyle.Left = BorderType.None;
                 this.LayoutElement.Style.Padding.Left = Unit.Zero;
+                this.LayoutElement.Measurements.BorderLeft = 0;
+                this.LayoutElement.Measurements.PaddingLeft = 0;
                 this.LayoutElement.IsStartElement = false; //the rest of the element is in the next line
                 // The new fragment starts out holding only its remaining horizontal padding.
                 this.LayoutElement.Measurements.Width = this.LayoutElement.Measurements.PadLeft + this.LayoutElement.Measurements.PadRight;
