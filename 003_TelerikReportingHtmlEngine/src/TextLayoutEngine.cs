@@ -144,6 +144,13 @@ namespace Telerik.Reporting.HtmlEngine
                                              out charFits, out lines);
             Debug.Assert(lines == 1);
 
+            // On a fresh line at least one character is placed, so the text always advances.
+            if (layoutOnTheSameLine && charFits == 0)
+            {
+                charFits = 1;
+                textSize = g.MeasureString(text.Substring(0, 1), font, int.MaxValue, stringFormat);
+            }
+
             #region Workaround truncated character at line end when the 2nd letter forces overflow of MeasureString.
             // If one character is reported to fit on a line already in use but is wider than the
             // measured size, move it to the next line instead of cutting it.
