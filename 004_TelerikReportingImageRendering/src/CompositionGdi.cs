@@ -30,6 +30,8 @@ namespace Telerik.Reporting.ImageRendering
 
             bitmapFirstPage = null;
             bitmapCurrentPage = null;
+            if (metafile != null)
+                metafile.Dispose();
             metafile = null;
         }
 
@@ -179,6 +181,12 @@ namespace Telerik.Reporting.ImageRendering
             if (metafileBounds == RectangleF.Empty)
             {
                 metafileBounds = CalcMetafileSize((float) Context.PageWidth, (float) Context.PageHeight);
+            }
+
+            if (metafile != null)
+            {
+                metafile.Dispose();
+                metafile = null;
             }
 
             IntPtr hdc = IntPtr.Zero;
@@ -333,7 +341,7 @@ namespace Telerik.Reporting.ImageRendering
         {
             // Matching ignores case, and any unknown value falls back to LZW; a null setting
             // throws here.
-            switch (compression.ToUpper())
+            switch (compression.ToUpperInvariant())
             {
                 case "NONE":
                     return EncoderValue.CompressionNone;
