@@ -1,6 +1,7 @@
 using System;
 using System.Collections.Generic;
 using System.Drawing;
+using System.Globalization;
 using System.Linq;
 using System.Text;
 using System.Xml;
@@ -71,9 +72,20 @@ public class HtmlEngineTests
     [Fact]
     public void LaysOutParagraphsListAndStyledText()
     {
-        LayoutElement box = Layout(
-            "<p>First <b>bold</b> and <i>italic</i></p><p style=\"color: red\">Second</p>" +
-            "<ul><li>one</li><li>two</li></ul>", 400);
+        // Tags are read alike in every culture: Turkish upper-cases i to a dotted capital.
+        CultureInfo culture = CultureInfo.CurrentCulture;
+        CultureInfo.CurrentCulture = new CultureInfo("tr-TR");
+        LayoutElement box;
+        try
+        {
+            box = Layout(
+                "<p>First <b>bold</b> and <i>italic</i></p><p style=\"color: red\">Second</p>" +
+                "<ul><li>one</li><li>two</li></ul>", 400);
+        }
+        finally
+        {
+            CultureInfo.CurrentCulture = culture;
+        }
 
         List<TextLayoutElement> runs = Runs(box);
         Assert.Equal(new[] { "First ", "bold", " and ", "italic", "Second", "one", "two" }, runs.Select(r => r.Text).ToArray());
@@ -95,7 +107,8 @@ public class HtmlEngineTests
     {
         HtmlNode root = HtmlParser.Parse(
             "<div style=\"border: 2px dashed #ff0000; padding: 1px 3px; text-align: right; font-size: 12pt; font-weight: bold; text-indent: -10px\">x</div>" +
-            "<p style=\"border-left-style: dotted; padding-top: 4pt; padding-right: .5in; font-size: large; text-indent: 5mm\">y</p>", BaseStyle());
+            "<p style=\"border-left-style: dotted; padding-top: 4pt; padding-right: .5in; font-size: large; text-indent: 5mm\">y</p>" +
+            "<span style=\"font: italic 10.5pt 'DejaVu Serif'\">z</span>", BaseStyle());
 
         Style div = Find(root, "DIV").Style;
         Assert.Equal(BorderType.Dashed, div.BorderStyle.Top);
@@ -117,14 +130,18 @@ public class HtmlEngineTests
         Assert.Equal(Unit.Zero, p.Padding.Bottom);
         Assert.Equal(Unit.Point(12), p.Font.Size);
         Assert.Equal(new Unit("5mm", null), p.TextIndent);
+
+        Style span = Find(root, "SPAN").Style;
+        Assert.Equal(Unit.Point(10.5), span.Font.Size);
+        Assert.True(span.Font.Italic);
     }
 
     [Fact]
     public void UnreadableValuesAreLeftOutAndUnknownTagsAreTransparent()
     {
         HtmlNode root = HtmlParser.Parse(
-            "<span style=\"color: nosuchcolour; font-size: 14pt; text-align: justify; margin: 3px; a:b:c\"><blink>x</blink></span>" +
-            "<font size=\"9\" color=\"blue\">y</font>", BaseStyle());
+            "<span style=\"color: nosuchcolour; font-size: 14pt; text-align: justify; text: left; margin: 3px; a:b:c\"><blink>x</blink></span>" +
+            "<font size=\"9\" color=\"blue\">y</font><span style=\"color: red\"/>z", BaseStyle());
 
         Style span = Find(root, "SPAN").Style;
         Assert.Equal(Color.Black.ToArgb(), span.Color.ToArgb());
@@ -136,6 +153,10 @@ public class HtmlEngineTests
         Style font = Find(root, "FONT").Style;
         Assert.Equal(Unit.Point(30), font.Font.Size);
         Assert.Equal(Color.Blue.ToArgb(), font.Color.ToArgb());
+
+        // An empty tag with attributes holds nothing: the text after it stays outside.
+        Assert.Empty(root.ChildNodes.Last(n => n.TagName == "SPAN").ChildNodes);
+        Assert.Equal("z", ((HtmlTextNode)root.ChildNodes.Last()).Text);
     }
 
     [Fact]
@@ -184,6 +205,10 @@ public class HtmlEngineTests
         LayoutElement cut = Layout("<p>" + words + "</p>", 120, 40, false);
         Assert.True(Lines(cut).Count < lines.Count);
         Assert.True(Runs(cut).Last().AbsoluteBottom <= 40);
+
+        // A span broken over lines keeps its left padding on its first line only.
+        List<TextLayoutElement> padded = Runs(Layout("<span style=\"padding-left: 20px\">" + words + "</span>", 120));
+        Assert.Equal(20, padded[0].AbsoluteLeft - padded[1].AbsoluteLeft, 1);
     }
 
     [Fact]
