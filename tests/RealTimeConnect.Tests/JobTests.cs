@@ -28,13 +28,21 @@ namespace RealTimeConnect.Tests
         static string Id(JsonElement e) => e.GetProperty("correlationId").GetString();
 
         /// <summary>
-        /// Waits for an open form of type T (a dialog the client shows on its own thread), then
-        /// clicks its button on that form's thread.
+        /// Waits for an open form of type T (a dialog the client shows on its own thread).
         /// </summary>
-        static void Click<T>(string button) where T : Form
+        static T Shown<T>() where T : Form
         {
             T form = null;
             Wait.Until(() => (form = Application.OpenForms.OfType<T>().FirstOrDefault()) != null && form.IsHandleCreated && form.Visible);
+            return form;
+        }
+
+        /// <summary>
+        /// Clicks the button of the form of type T on that form's thread.
+        /// </summary>
+        static void Click<T>(string button) where T : Form
+        {
+            T form = Shown<T>();
             form.Invoke(new Action(() => ((Button)form.Controls.Find(button, true).Single()).PerformClick()));
         }
 
@@ -68,6 +76,11 @@ namespace RealTimeConnect.Tests
 
             Assert.Equal(HubConnectionState.Disconnected, client.ConnectionState);
             Hub.WaitReceived("Disconnected", d => d.ValueKind == JsonValueKind.Null);
+
+            // The same client connects again at once.
+            Assert.True(client.ConnectAsync().Wait(15000));
+            Assert.Equal(HubConnectionState.Connected, client.ConnectionState);
+            await client.DisconnectAsync();
         }
 
         [Fact]
@@ -126,6 +139,10 @@ namespace RealTimeConnect.Tests
         public void SettingsPushed_UserAcceptsThemInTheDialog()
         {
             var push = Hub.Post("/admin/settings/push", "{\"Printer\":\"Laser\",\"Scale\":\"COM3\"}");
+            var dialog = Shown<AcceptSettingsDialog>();
+            var grid = (DataGridView)dialog.Controls.Find("grdDiff", true).Single();
+            Assert.Equal(new[] { "Select", "Setting Name", "Current Value", "New Value" },
+                (string[])dialog.Invoke(new Func<string[]>(() => grid.Columns.Cast<DataGridViewColumn>().OrderBy(c => c.DisplayIndex).Select(c => c.HeaderText).ToArray())));
             Click<AcceptSettingsDialog>("btnAccept");
             var applied = Hub.WaitReceived("SettingsApplied", a => Id(a) == Id(push));
             Assert.Equal("Laser", applied.GetProperty("settings").GetProperty("Printer").GetString());
