@@ -113,9 +113,9 @@ public class AnnouncementListControl : UserControl
 		// when called from a card handler continuing off the UI thread.
 		_syncContext.Send(delegate
 		{
-			lblCountTotal.Text = string.Format("{0} total", notDismissedCount);
-			btnCountNew.Text = string.Format("{0} new", newCount);
-			lblDismissed.Text = $"{_dismissed.Count()} dismissed";
+			lblCountTotal.Text = string.Format(_FMT_TOTAL, notDismissedCount);
+			btnCountNew.Text = string.Format(_FMT_NEW, newCount);
+			lblDismissed.Text = string.Format(_FMT_DISMISSED, _dismissed.Count());
 			lblDismissed.Visible = (btnShowAll.Visible = _dismissed.Count() > 0);
 			pnlList.Focus();
 		}, null);

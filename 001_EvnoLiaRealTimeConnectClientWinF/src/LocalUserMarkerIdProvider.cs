@@ -21,7 +21,7 @@ public class LocalUserMarkerIdProvider
 		{
 			Directory.CreateDirectory(productPath);
 		}
-		_filePath = Path.Combine(productPath, ".marker-id");
+		_filePath = Path.Combine(productPath, _FILE_NAME);
 	}
 
 	private string GetProductPath(string productName)

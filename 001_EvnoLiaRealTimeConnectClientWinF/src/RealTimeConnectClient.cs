@@ -137,7 +137,7 @@ namespace EvnoLia.RealTimeConnect.Client.WinForms
         {
             // The hub client gets this same policy instance in CreateSenderHub. Initial StartAsync
             // retries and the hub's own handling therefore share one delay scheme.
-            _retryPolicy = new ShortThenLongRetryPolicy(TimeSpan.FromSeconds(10), TimeSpan.FromSeconds(180), 5);
+            _retryPolicy = new ShortThenLongRetryPolicy(TimeSpan.FromSeconds(Constants.SHORT_RETRY_INTERVAL_SEC), TimeSpan.FromSeconds(Constants.LONG_RETRY_INTERVAL_SEC), Constants.SHORT_RETRIES);
             // Captured here so SetAnnouncements and the blink timer can marshal onto the thread
             // that built the client. Construct on the UI thread: timer callbacks run on pool
             // threads, and menu items may only be touched from the UI thread.
@@ -1408,14 +1408,14 @@ namespace EvnoLia.RealTimeConnect.Client.WinForms
             {
                 // 900000 ms = 15 × 60 × 1000, so announcements are also pulled every 15 minutes
                 // besides the push updates.
-                _announcementTimer = new System.Timers.Timer(900000); //15 minutes
+                _announcementTimer = new System.Timers.Timer(Constants.ANNOUNCEMENT_TIMER_INTERVAL); //15 minutes
                 _announcementTimer.AutoReset = true;
                 _announcementTimer.Elapsed += _announcementTimer_Elapsed;
             }
             if(_blinkTimer == null)
             {
                 // Toggles every 250 ms, so one full blink cycle takes 500 ms.
-                _blinkTimer = new System.Timers.Timer(250);
+                _blinkTimer = new System.Timers.Timer(Constants.BLINK_INTERVAL);
                 _blinkTimer.AutoReset = true;
                 _blinkTimer.Elapsed += _blinkTimer_Elapsed;
             }
