@@ -109,27 +109,27 @@ internal static class AnnouncementHelper
 	public static void DrawCountBadge(Graphics g, byte value, Color backColor, Color textColor)
 	{
 		// Badge width grows 7 px per digit plus 5: 1 digit gives 12, 2 digits 19, "99+" gives 26.
-		int num = ((value > 99) ? 3 : ((value > 9) ? 2 : 1)) * 7 + 5;
-		int x = (int)g.VisibleClipBounds.Width - num - 1;
+		int badgeWidth = ((value > 99) ? 3 : ((value > 9) ? 2 : 1)) * 7 + 5;
+		int x = (int)g.VisibleClipBounds.Width - badgeWidth - 1;
 		using (SolidBrush brush = new SolidBrush(backColor))
 		{
 			Rectangle rect = new Rectangle(x, -1, 13, 13);
 			g.FillEllipse(brush, rect);
 			// Wider than one 13 px circle: a second circle at the right edge and a filled bar
 			// between them make a pill shape. For 2 digits the bar is 19 - 12 = 7 px wide.
-			if (num > 12)
+			if (badgeWidth > 12)
 			{
 				rect = new Rectangle((int)g.VisibleClipBounds.Width - 12 - 1, -1, 13, 13);
 				g.FillEllipse(brush, rect);
-				g.FillRectangle(brush, x + 6, 0, num - 12, 12);
+				g.FillRectangle(brush, x + 6, 0, badgeWidth - 12, 12);
 			}
 		}
 		Font font = new Font(FontFamily.GenericSansSerif, 12f, FontStyle.Bold, GraphicsUnit.Pixel);
 		// A byte can reach 255, so anything above 99 is shown as "99+" to fit the three-digit
 		// width.
-		string s = ((value > 99) ? "99+" : value.ToString());
-		using SolidBrush brush2 = new SolidBrush(textColor);
-		g.DrawString(s, font, brush2, x + 1, -2f);
+		string text = ((value > 99) ? "99+" : value.ToString());
+		using SolidBrush textBrush = new SolidBrush(textColor);
+		g.DrawString(text, font, textBrush, x + 1, -2f);
 	}
 
 	public static Image AddCountBadge(Image image, byte value)

@@ -34,7 +34,7 @@ public class AnnouncementListControl : UserControl
 
 	private bool _loading;
 
-	private bool _splitterCLicked;
+	private bool _splitterClicked;
 
 	private IContainer components;
 
@@ -66,9 +66,9 @@ public class AnnouncementListControl : UserControl
 
 	private ToolStripButton btnCountNew;
 
-	public AnnouncementListControl(IRealTimeConnectClient rtcCLient)
+	public AnnouncementListControl(IRealTimeConnectClient rtcClient)
 	{
-		_rtcClient = rtcCLient;
+		_rtcClient = rtcClient;
 		InitializeComponent();
 		LoadSettings();
 		LoadAnnouncements();
@@ -132,7 +132,7 @@ public class AnnouncementListControl : UserControl
 			{
 				// The scroll position is taken before clearing the cards and restored after
 				// layout, so a reload keeps the reader's place.
-				int value = pnlList.VerticalScroll.Value;
+				int scrollValue = pnlList.VerticalScroll.Value;
 				using WaitCursor waitCursor = new WaitCursor(this);
 				using Disabler disabler = new Disabler(pnlMain);
 				IEnumerable<Announcement> list = FilterList(_active);
@@ -165,7 +165,7 @@ public class AnnouncementListControl : UserControl
 				finally
 				{
 					pnlList.ResumeLayout(performLayout: true);
-					pnlList.VerticalScroll.Value = Math.Max(pnlList.VerticalScroll.Minimum, Math.Min(value, pnlList.VerticalScroll.Maximum));
+					pnlList.VerticalScroll.Value = Math.Max(pnlList.VerticalScroll.Minimum, Math.Min(scrollValue, pnlList.VerticalScroll.Maximum));
 					SetCounters();
 				}
 			}, null);
@@ -217,7 +217,7 @@ public class AnnouncementListControl : UserControl
 			// is shown again on mouse up.
 			pnlBorder.Visible = false;
 			pnlBorder.SuspendLayout();
-			_splitterCLicked = true;
+			_splitterClicked = true;
 		}
 	}
 
@@ -228,13 +228,13 @@ public class AnnouncementListControl : UserControl
 			pnlBorder.ResumeLayout(performLayout: true);
 			pnlBorder.Visible = true;
 			pnlBorder.Refresh();
-			_splitterCLicked = false;
+			_splitterClicked = false;
 		}
 	}
 
 	private void splitter1_MouseMove(object sender, MouseEventArgs e)
 	{
-		if (!_splitterCLicked)
+		if (!_splitterClicked)
 		{
 			return;
 		}

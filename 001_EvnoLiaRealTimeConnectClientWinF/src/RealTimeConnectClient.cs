@@ -220,7 +220,7 @@ namespace EvnoLia.RealTimeConnect.Client.WinForms
         }
       
         //Constructor
-        public RealTimeConnectClient(InstallationProduct product, string? productVersion, string? TeamName, string? webServiceURL,
+        public RealTimeConnectClient(InstallationProduct product, string? productVersion, string? teamName, string? webServiceURL,
         string? userName, string? password, Control? dockControl, ToolStrip? menuToolStrip,
         int? warehouseID = null, int? locationId = null, string? locationName = null,
         int? stationId = null, string? stationName = null, string? markerId = null) : this(product, productVersion, markerId)
@@ -229,7 +229,7 @@ namespace EvnoLia.RealTimeConnect.Client.WinForms
             {
                 // These must be assigned before CreateSenderHub. It reads TeamName, WebServiceURL,
                 // UserName and _password when constructing the hub client.
-                _teamName = TeamName;
+                _teamName = teamName;
                 _webServiceURL = webServiceURL;
                 _userName = userName;
                 _password = password;
