@@ -99,8 +99,7 @@ namespace EvnoLia.RealTimeConnect.Client.WinForms
 
         private void grdDiff_RowPrePaint(object sender, DataGridViewRowPrePaintEventArgs e)
         {
-            var grid = this.grdDiff;
-            DataGridViewRow row = grid.Rows[e.RowIndex];
+            DataGridViewRow row = this.grdDiff.Rows[e.RowIndex];
             // DataBoundItem is null for rows that have no bound item, and those rows keep their
             // default style.
             SettingDiff diff = (SettingDiff)row?.DataBoundItem;

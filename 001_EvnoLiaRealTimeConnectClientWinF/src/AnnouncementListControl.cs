@@ -91,16 +91,15 @@ public class AnnouncementListControl : UserControl
 
 	private IEnumerable<Announcement> FilterList(IEnumerable<Announcement> list)
 	{
-		IEnumerable<Announcement> list2 = list;
 		if (btnCountNew.Checked)
 		{
-			list2 = list2.Where((Announcement a) => !_read.Contains(a.Id));
+			list = list.Where((Announcement a) => !_read.Contains(a.Id));
 		}
 		if (!btnShowAll.Checked)
 		{
-			list2 = list2.Where((Announcement a) => !_dismissed.Contains(a.Id));
+			list = list.Where((Announcement a) => !_dismissed.Contains(a.Id));
 		}
-		return list2;
+		return list;
 	}
 
 	private void SetCounters()
