@@ -427,7 +427,7 @@ namespace EvnoLia.RealTimeConnect.Client.WinForms
                 if(_announcementListCtrl == null)
                 { 
                     _announcementListCtrl = new AnnouncementListControl(this);
-                    _announcementListCtrl!.Visible = false;
+                    _announcementListCtrl.Visible = false;
                 }
                 return _announcementListCtrl;
             }
@@ -742,7 +742,7 @@ namespace EvnoLia.RealTimeConnect.Client.WinForms
             {
                 Alignment = ToolStripItemAlignment.Right,
                 BackgroundImageLayout = ImageLayout.None,
-                Font = new Font("Segoe UI", 9F, FontStyle.Bold, GraphicsUnit.Point, (byte)204),
+                Font = new Font("Segoe UI", 9F, FontStyle.Bold, GraphicsUnit.Point, 204),
                 ForeColor = SystemColors.MenuText,
                 Image = global::EvnoLia.RealTimeConnect.Client.WinForms.Properties.Resources.bell,
                 ImageAlign = ContentAlignment.MiddleLeft,
@@ -775,14 +775,14 @@ namespace EvnoLia.RealTimeConnect.Client.WinForms
                         ctrl.Hide();
                         if(parent.Controls.Contains(ctrl))
                         { 
-                            parent.Controls!.Remove(ctrl);
+                            parent.Controls.Remove(ctrl);
                         }
                     }
                     else
                     {
                         if (!parent.Controls.Contains(ctrl))
                         {
-                            parent.Controls!.Add(ctrl);
+                            parent.Controls.Add(ctrl);
                             //Frame the control in the dock control
                             ctrl.Left = parent.ClientSize.Width - parent.Padding.Right - ctrl.Width;
                             ctrl.Top = 0;
@@ -1736,9 +1736,7 @@ namespace EvnoLia.RealTimeConnect.Client.WinForms
                 }
 
                 await LogStatusAsync(_TEXT_CHOOSE_SETTINGS).ConfigureAwait(false);
-                var result = ChooseSettingsDialog.AskToChooseSettings(this);
-
-                return result;
+                return ChooseSettingsDialog.AskToChooseSettings(this);
             }
             catch (Exception exc)
             {
