@@ -3,7 +3,7 @@ Imports ShipBridge.ExtensibilityCSharp
 
 ''' <summary>
 ''' Receiving a purchase order. The newer layout of frmScanPO.Designer.vb creates these controls,
-''' which the declarations of frmScanPO.2.Designer.vb lack.
+''' which the declarations of frmScanPO.OlderLayout.Designer.vb lack.
 ''' </summary>
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()>
 Partial Public Class frmScanPO

@@ -19,7 +19,7 @@ namespace RealTimeConnect.Tests
 {
     /// <summary>
     /// A host window like ReceiveBridge's main grid (pnlMain, MenuStrip1) on its own UI thread,
-    /// with the client built there as frmMainGrid.2.vb builds it, pointed at the stand-in hub
+    /// with the client built there as frmMainGrid.Setup.vb builds it, pointed at the stand-in hub
     /// through the ServerURL setting in a private application data folder. The handlers answer
     /// the server the way a host does.
     /// </summary>
@@ -67,7 +67,7 @@ namespace RealTimeConnect.Tests
         }
 
         /// <summary>
-        /// On the UI thread, with the arguments frmMainGrid.2.vb passes. Each client puts its bell
+        /// On the UI thread, with the arguments frmMainGrid.Setup.vb passes. Each client puts its bell
         /// on the menu strip in place of an earlier one, so a second client gets a strip of its own.
         /// </summary>
         public RealTimeConnectClient CreateClient(MenuStrip menuStrip)
