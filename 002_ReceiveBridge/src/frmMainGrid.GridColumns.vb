@@ -46,15 +46,13 @@ Partial Public Class frmMainGrid
         ' is False.
         Dim allAreChecked As Boolean = True
         For Each tempGridViewRowInfo As GridViewRowInfo In currentGrid.Rows
-            ' The literal "Select" has to stay equal to SELECT_COL_NAME, the key both grids give
-            ' their tick column.
-            If (Not CBool(tempGridViewRowInfo.Cells("Select").Value)) Then
+            If (Not CBool(tempGridViewRowInfo.Cells(SELECT_COL_NAME).Value)) Then
                 allAreChecked = False
                 Exit For
             End If
         Next tempGridViewRowInfo
         For Each tempGridViewRowInfo As GridViewRowInfo In currentGrid.Rows
-            tempGridViewRowInfo.Cells("Select").Value = Not allAreChecked
+            tempGridViewRowInfo.Cells(SELECT_COL_NAME).Value = Not allAreChecked
         Next tempGridViewRowInfo
         currentGrid.Refresh()
         If (allAreChecked) Then
@@ -66,7 +64,7 @@ Partial Public Class frmMainGrid
         End If
         For Each tempGridViewRowInfo As GridViewRowInfo In currentGrid.Rows
 
-            If (allAreChecked = CBool(tempGridViewRowInfo.Cells("Select").Value)) Then
+            If (allAreChecked = CBool(tempGridViewRowInfo.Cells(SELECT_COL_NAME).Value)) Then
                 Exit For
             End If
         Next tempGridViewRowInfo
@@ -108,7 +106,7 @@ Partial Public Class frmMainGrid
     Private Sub UpdateSaveButton()
 
         Dim currentModePO As Boolean = CurrentStateRB.Mode = RBMode.PO
-        Dim currentModePORececived As Boolean = CurrentStateRB.Mode = RBMode.POReceived
+        Dim currentModePOReceived As Boolean = CurrentStateRB.Mode = RBMode.POReceived
         Dim currentModeRMA As Boolean = CurrentStateRB.Mode = RBMode.RMA
 
         Dim hideAllControlsButRMA As Boolean = ShipBridge.AppSettings.ShouldUseScanShipOnlyForAnyReason
@@ -120,7 +118,7 @@ Partial Public Class frmMainGrid
 
 
         Me.grdMain.Visible = currentModePO
-        Me.grdReceived.Visible = currentModePORececived
+        Me.grdReceived.Visible = currentModePOReceived
         Me.grdRMA.Visible = currentModeRMA
         Me.ModeRMA.Visible = True
         Me.ModePO.Visible = Not (AppSettingsRB.RMAOnly)
@@ -255,56 +253,56 @@ Partial Public Class frmMainGrid
         Next tempKey
     End Sub
 
-    Private Sub InitializeColumnsRMA(rmaGriType As GridType)
+    Private Sub InitializeColumnsRMA(rmaGridType As GridType)
         ' The tick column is kept in place, at a fixed width and out of sorting, so the check-all
         ' handler always finds it.
-        Dim column As Telerik.WinControls.UI.GridViewDataColumn = AppendNewColumn(rmaGriType, ShipBridge.ColumnType.Flag, 50, "", SELECT_COL_NAME)
+        Dim column As Telerik.WinControls.UI.GridViewDataColumn = AppendNewColumn(rmaGridType, ShipBridge.ColumnType.Flag, 50, "", SELECT_COL_NAME)
         column.AllowHide = False
         column.AllowResize = False
         column.AllowSort = False
 
-        column = AppendNewColumn(rmaGriType, ShipBridge.ColumnType.Text, 50, "RMA #", "ID")
+        column = AppendNewColumn(rmaGridType, ShipBridge.ColumnType.Text, 50, "RMA #", "ID")
         column.TextAlignment = ContentAlignment.MiddleRight
 
-        column = AppendNewColumn(rmaGriType, ShipBridge.ColumnType.Text, 100, "Status", "Status")
+        column = AppendNewColumn(rmaGridType, ShipBridge.ColumnType.Text, 100, "Status", "Status")
         column.TextAlignment = ContentAlignment.MiddleCenter
 
-        column = AppendNewColumn(rmaGriType, ShipBridge.ColumnType.DateTime, 150, "Created On", "CreatedOn")
+        column = AppendNewColumn(rmaGridType, ShipBridge.ColumnType.DateTime, 150, "Created On", "CreatedOn")
         column.TextAlignment = ContentAlignment.MiddleCenter
 
-        column = AppendNewColumn(rmaGriType, ShipBridge.ColumnType.DateTime, 150, "Last Updated", "LastUpdated")
+        column = AppendNewColumn(rmaGridType, ShipBridge.ColumnType.DateTime, 150, "Last Updated", "LastUpdated")
         column.TextAlignment = ContentAlignment.MiddleCenter
 
-        column = AppendNewColumn(rmaGriType, ShipBridge.ColumnType.Number, 75, "Products", "Products")
+        column = AppendNewColumn(rmaGridType, ShipBridge.ColumnType.Number, 75, "Products", "Products")
         column.TextAlignment = ContentAlignment.MiddleCenter
 
-        column = AppendNewColumn(rmaGriType, ShipBridge.ColumnType.Number, 75, "Units", "Units")
+        column = AppendNewColumn(rmaGridType, ShipBridge.ColumnType.Number, 75, "Units", "Units")
         column.TextAlignment = ContentAlignment.MiddleCenter
 
-        column = AppendNewColumn(rmaGriType, ShipBridge.ColumnType.Text, 200, "Return Reason", "ReturnReason")
+        column = AppendNewColumn(rmaGridType, ShipBridge.ColumnType.Text, 200, "Return Reason", "ReturnReason")
 
-        column = AppendNewColumn(rmaGriType, ShipBridge.ColumnType.Text, 150, "Resolution", "Resolution")
+        column = AppendNewColumn(rmaGridType, ShipBridge.ColumnType.Text, 150, "Resolution", "Resolution")
 
         'Problem, Notes
-        column = AppendNewColumn(rmaGriType, ShipBridge.ColumnType.Text, 200, "Problem Description", "Problem")
+        column = AppendNewColumn(rmaGridType, ShipBridge.ColumnType.Text, 200, "Problem Description", "Problem")
 
-        column = AppendNewColumn(rmaGriType, ShipBridge.ColumnType.Text, 300, "Notes", "Notes")
-
-
-        column = AppendNewColumn(rmaGriType, ShipBridge.ColumnType.Text, 200, "SKUs", "SKUs")
-
-        column = AppendNewColumn(rmaGriType, ShipBridge.ColumnType.Text, 200, "Product Names", "ProductNames")
+        column = AppendNewColumn(rmaGridType, ShipBridge.ColumnType.Text, 300, "Notes", "Notes")
 
 
-        column = AppendNewColumn(rmaGriType, ShipBridge.ColumnType.Text, 200, "Source Order #", "SourceOrderID")
+        column = AppendNewColumn(rmaGridType, ShipBridge.ColumnType.Text, 200, "SKUs", "SKUs")
+
+        column = AppendNewColumn(rmaGridType, ShipBridge.ColumnType.Text, 200, "Product Names", "ProductNames")
+
+
+        column = AppendNewColumn(rmaGridType, ShipBridge.ColumnType.Text, 200, "Source Order #", "SourceOrderID")
         column.TextAlignment = ContentAlignment.MiddleCenter
 
 
-        column = AppendNewColumn(rmaGriType, ShipBridge.ColumnType.Text, 200, "Order #", "OrderID")
+        column = AppendNewColumn(rmaGridType, ShipBridge.ColumnType.Text, 200, "Order #", "OrderID")
         column.TextAlignment = ContentAlignment.MiddleCenter
 
 
-        column = AppendNewColumn(rmaGriType, ShipBridge.ColumnType.Text, 200, " Customer Name", "CustomerName")
+        column = AppendNewColumn(rmaGridType, ShipBridge.ColumnType.Text, 200, " Customer Name", "CustomerName")
 
     End Sub
     Private Sub PrepareGridPO(grid As GridType)

@@ -55,7 +55,7 @@ Partial Public Class frmMainGrid
         Next
         btnOpenScanReceive.Text = If(isPO, "Scan Purchase Order", "Scan RMA")
 
-        Dim active As ToolStripItem = If(mode = RBMode.PO, ModePO, If(mode = RBMode.POReceived, CType(ModePOReceived, ToolStripItem), ModeRMA))
+        Dim active As ToolStripItem = If(mode = RBMode.PO, ModePO, If(mode = RBMode.POReceived, ModePOReceived, ModeRMA))
         For Each b As ToolStripItem In {ModePO, ModePOReceived, ModeRMA}
             b.Font = New Font(b.Font, If(b Is active, FontStyle.Bold, FontStyle.Regular))
         Next

@@ -33,8 +33,6 @@ Partial Public Class frmMainGrid
       UpdatePrintedSuccessfully(False)
 
       ' prefetch sorts for all
-      Dim UpdateColumns As New Dictionary(Of String, String)
-
       ' Each saved sort sets its own column and resets every other column to None, so when several
       ' saved sorts match, only the last one present in the grid is kept.
       For Each sort As SortColumnInfo In AppSettings.SortColumns
@@ -129,20 +127,13 @@ Partial Public Class frmMainGrid
       ' A blank or non-numeric order ID leaves OrderId at 0.
       Integer.TryParse(tbFilterOrderID.Text, OrderId)
 
-      Dim custName As String = tbFilterCustomerName.Text
-
       If CurrentStateRB.Mode = RBMode.PO OrElse CurrentStateRB.Mode = RBMode.POReceived Then
          Dim osFilter As POServices.PurchaseOrderSearchOptions = GetPOSearchOptions(CurrentStateRB.Mode)
 
-         If CurrentStateRB.Mode = RBMode.POReceived Then
-            If Not cbDateFrom.Checked AndAlso Not cbDateTo.Checked Then
-            End If
-         End If
+         Dim vendorInvoiceNo As String = tbVendorNo.Text.Trim()
 
-         Dim stringVendor As String = tbVendorNo.Text.Trim()
-
-         If Not String.IsNullOrEmpty(stringVendor) Then
-            osFilter.VendorInvoiceNo = stringVendor
+         If Not String.IsNullOrEmpty(vendorInvoiceNo) Then
+            osFilter.VendorInvoiceNo = vendorInvoiceNo
          End If
 
          If Not String.IsNullOrEmpty(tbFilterOrderNo.Text) Then
@@ -181,18 +172,14 @@ Partial Public Class frmMainGrid
 
       ElseIf CurrentStateRB.Mode = RBMode.RMA Then
 
-         Dim startDate As String = String.Empty
-         Dim endDate As String = String.Empty
-
-
-         Dim RMAGetIDsOptions1 As New POServices.RMAGetIDsOptions With
+         Dim rmaSearchOptions As New POServices.RMAGetIDsOptions With
          {
             .RMAStatus = 0,
             .CustomerName = String.Empty,
             .ProductId = SKU,
             .Reason = -1,
-            .FromDate = startDate,
-            .ToDate = endDate,
+            .FromDate = String.Empty,
+            .ToDate = String.Empty,
             .OrderNumber = OrderId,
             .orderSource = -1,
             .RMANumber = 0,
@@ -208,11 +195,11 @@ Partial Public Class frmMainGrid
          End If
 
          If supportsBetterRMAFilters Then
-            ps.RMA_GetIDsAsync(RMAGetIDsOptions1)
+            ps.RMA_GetIDsAsync(rmaSearchOptions)
          Else
             ' The older call takes separate arguments and has no OrderSourceOrderId, so the source
             ' order filter is not sent on this path.
-            ps.RMA_GetOrderIDsAsync(RMAGetIDsOptions1.RMAStatus, RMAGetIDsOptions1.CustomerName, RMAGetIDsOptions1.ProductId, RMAGetIDsOptions1.Reason, RMAGetIDsOptions1.FromDate, RMAGetIDsOptions1.ToDate, RMAGetIDsOptions1.OrderNumber, RMAGetIDsOptions1.orderSource, RMAGetIDsOptions1.RMANumber, RMAGetIDsOptions1.Resolution, RMAGetIDsOptions1.ReceiveStatus)
+            ps.RMA_GetOrderIDsAsync(rmaSearchOptions.RMAStatus, rmaSearchOptions.CustomerName, rmaSearchOptions.ProductId, rmaSearchOptions.Reason, rmaSearchOptions.FromDate, rmaSearchOptions.ToDate, rmaSearchOptions.OrderNumber, rmaSearchOptions.orderSource, rmaSearchOptions.RMANumber, rmaSearchOptions.Resolution, rmaSearchOptions.ReceiveStatus)
          End If
 
       End If
@@ -317,7 +304,7 @@ Partial Public Class frmMainGrid
          smartOrderDatas = Nothing
          lastException = e.Error
       Else
-         smartOrderDatas = CType(e.Result, POServices.PurchaseOrderInfo())
+         smartOrderDatas = e.Result
       End If
       ' The flag is set last, so the waiting loop finds the data or the error already stored.
       isSmartDataCompleted = True
@@ -590,10 +577,6 @@ Partial Public Class frmMainGrid
       Me.isSmartDataWorking = True
       If ps Is Nothing Then ps = WebHelper.GetPurchaseOrderService()
 
-      If orderIDs Is Nothing Then
-         orderIDs = Nothing
-      End If
-
       ' The ID list is also passed as the user state of the async call.
       ps.GetPurchaseOrderInfosAsync(orderIDs.ToArray, orderIDs)
 
@@ -606,10 +589,6 @@ Partial Public Class frmMainGrid
       Me.isSmartDataCompleted = False
       Me.isSmartDataWorking = True
       If ps Is Nothing Then ps = WebHelper.GetPurchaseOrderService()
-
-      If orderIDs Is Nothing Then
-         orderIDs = Nothing
-      End If
 
       ps.RMA_GetRMAsAsync(orderIDs.ToArray, orderIDs)
 
@@ -627,9 +606,8 @@ Partial Public Class frmMainGrid
 
 
    Private Sub LogOutToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LogOutToolStripMenuItem.Click
-      Dim Disabled As Boolean = False
       ' A disabled main grid means a load is in progress, so logging out is refused until it ends.
-      Disabled = Not grdMain.Enabled
+      Dim Disabled As Boolean = Not grdMain.Enabled
       If Disabled Then
          MessageBox.Show("The grid is currently busy. Please wait for the operation to complete before logging out.", Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Information)
          Exit Sub

@@ -61,9 +61,9 @@ Partial Class frmMainGrid
                     Dim warehouseID = GetCurrentWarehouseID()
                     ' Never Nothing: a stored ID of zero or below is passed as 0. The station
                     ' lookup below uses this value, so a missing location looks up stations for 0.
-                    Dim locationID As Integer? = If(ShipBridge.AppSettings.LocationID > 0, ShipBridge.AppSettings.LocationID, CType(0, Integer?))
+                    Dim locationID As Integer? = If(ShipBridge.AppSettings.LocationID > 0, ShipBridge.AppSettings.LocationID, 0)
                     Dim locationName = (ReceiveBridge.AppSettingsRB.GetLocations()?.FirstOrDefault(Function(l) l.Id = ShipBridge.AppSettings.LocationID))?.LocationName
-                    Dim stationID As Integer? = If(ShipBridge.AppSettings.StationID > 0, ShipBridge.AppSettings.StationID, CType(0, Integer?))
+                    Dim stationID As Integer? = If(ShipBridge.AppSettings.StationID > 0, ShipBridge.AppSettings.StationID, 0)
                     Dim stationName = ReceiveBridge.AppSettingsRB.GetStationsForLocation(locationID)?.FirstOrDefault(Function(s) s.Id = ShipBridge.AppSettings.StationID)?.StationName
 
                     _rtcClient = New EvnoLia.RealTimeConnect.Client.WinForms.RealTimeConnectClient(EvnoLia.RealTimeSupport.Enums.InstallationProduct.Receivebridge, Log.ProductVersion,
@@ -300,14 +300,14 @@ Partial Class frmMainGrid
                         If cellElement.Value IsNot DBNull.Value Then
                             If cellElement.Value Is Nothing Then
                             ElseIf TypeOf cellElement.Value Is Boolean Then
-                                Dim yesTogg As Boolean = True
+                                Dim allChecked As Boolean = True
                                 ' The box is ticked only if every row is ticked. With no rows the
                                 ' loop never runs, so it ends up ticked. A Nothing cell reads as
                                 ' False, while a DBNull cell throws and the outer Catch leaves the
                                 ' box unchanged.
                                 For Each row As Telerik.WinControls.UI.GridViewRowInfo In grid.Rows
                                     If Not CBool(row.Cells(SELECT_COL_NAME).Value) Then
-                                        yesTogg = False
+                                        allChecked = False
                                         Exit For
                                     End If
                                 Next
@@ -317,7 +317,7 @@ Partial Class frmMainGrid
                                 If Not shouldSkip Then
                                     shouldSkip = True
 
-                                    If yesTogg Then
+                                    If allChecked Then
                                         cbCheckAll.Checked = True
                                         toolTip.SetToolTip(Me.cbCheckAll, "Uncheck All")
                                     Else
@@ -348,10 +348,10 @@ Partial Class frmMainGrid
             If e.ColumnIndex = 0 Then
                 ' Click on the checkbox column itself
 
-                Dim yesTogg As Boolean = True
+                Dim allChecked As Boolean = True
                 For Each row As Telerik.WinControls.UI.GridViewRowInfo In grdReceived.Rows
                     If Not CBool(row.Cells(SELECT_COL_NAME).Value) Then
-                        yesTogg = False
+                        allChecked = False
                         Exit For
                     End If
                 Next
@@ -359,7 +359,7 @@ Partial Class frmMainGrid
                 If Not shouldSkip Then
                     shouldSkip = True
 
-                    If yesTogg Then
+                    If allChecked Then
                         cbCheckAllReceived.Checked = True
                         toolTip.SetToolTip(Me.cbCheckAllReceived, "Uncheck All")
                     Else
@@ -486,10 +486,10 @@ Partial Class frmMainGrid
             If e.ColumnIndex = 0 Then
                 ' Click on the checkbox column itself
 
-                Dim yesTogg As Boolean = True
+                Dim allChecked As Boolean = True
                 For Each row As Telerik.WinControls.UI.GridViewRowInfo In grdRMA.Rows
                     If Not CBool(row.Cells(SELECT_COL_NAME).Value) Then
-                        yesTogg = False
+                        allChecked = False
                         Exit For
                     End If
                 Next
@@ -497,7 +497,7 @@ Partial Class frmMainGrid
                 If Not shouldSkip Then
                     shouldSkip = True
 
-                    If yesTogg Then
+                    If allChecked Then
                         cbCheckAllShipped.Checked = True
                         toolTip.SetToolTip(Me.cbCheckAllShipped, "Uncheck All")
                     Else
