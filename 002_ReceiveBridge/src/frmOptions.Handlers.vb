@@ -125,10 +125,10 @@ Partial Public Class frmOptions
                 MapStations(key) = CType(stations, Dictionary(Of Integer, List(Of ShippingStation)))
             End If
         End If
-        isLoaded = MapLocations.ContainsKey(key)
-        lblLocationNo.Visible = Not isLoaded
-        pnlLocation.Enabled = isLoaded
-        If Not isLoaded Then Return
+        locationsLoaded = MapLocations.ContainsKey(key)
+        lblLocationNo.Visible = Not locationsLoaded
+        pnlLocation.Enabled = locationsLoaded
+        If Not locationsLoaded Then Return
 
         tbLocation.DisplayMember = NameOf(SCOrdersWebService.Location.LocationName)
         tbStation.DisplayMember = NameOf(ShippingStation.StationName)
@@ -174,7 +174,7 @@ Partial Public Class frmOptions
         AppSettings.Username = tbUsername.Text.Trim()
         AppSettings.Password = tbPassword.Text
         AppSettings.WebServiceURL = tbWebURLAdmin.Text.Trim()
-        If isLoaded Then
+        If locationsLoaded Then
             AppSettings.LocationID = If(TryCast(tbLocation.SelectedItem, Location)?.Id, 0)
             AppSettings.StationID = If(TryCast(tbStation.SelectedItem, ShippingStation)?.Id, 0)
         End If
@@ -238,7 +238,7 @@ Partial Public Class frmOptions
 
     ''' <summary>The Admin tab opens only after the password of the saved login is entered.</summary>
     Private Sub tcPages_SelectedIndexChanged(sender As Object, e As EventArgs) Handles tcPages.SelectedIndexChanged
-        If pass OrElse Not loaded Then Return
+        If switchingTabBack OrElse Not loaded Then Return
         If tcPages.SelectedTab Is tpAdmin AndAlso Not isUnlocked Then
             Dim entered = InputBox("Admin password:", Me.Text)
             If entered.Length > 0 AndAlso entered = AppSettings.Password Then
@@ -246,9 +246,9 @@ Partial Public Class frmOptions
                 btnCopy.Enabled = True
             Else
                 If entered.Length > 0 Then MessageBox.Show("Wrong password.", Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Warning)
-                pass = True
+                switchingTabBack = True
                 tcPages.SelectedTab = lastPage
-                pass = False
+                switchingTabBack = False
             End If
         End If
         lastPage = tcPages.SelectedTab

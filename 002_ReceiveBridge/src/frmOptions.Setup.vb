@@ -8,7 +8,7 @@ Partial Public Class frmOptions
     Dim isLoading As Boolean = False
     Dim _dontClose As Boolean = False
     Public failedValidation As Boolean = False
-    Dim isLoaded As Boolean = False
+    Dim locationsLoaded As Boolean = False
     Dim isUnlocked As Boolean = False
     ''' <summary>
     ''' Set during construction, before InitializeComponent, so it snapshots settings as they were
@@ -20,7 +20,7 @@ Partial Public Class frmOptions
     ''' Grouped by string key, then by integer key.
     ''' </summary>
     Dim MapStations As New Dictionary(Of String, Dictionary(Of Integer, List(Of ShippingStation)))
-    Dim pass As Boolean = False
+    Dim switchingTabBack As Boolean = False
 
     Public Sub New()
         InitializeComponent()

@@ -1,4 +1,0 @@
-Partial Class frmMainGrid
-    Inherits System.Windows.Forms.Form
-
-End Class
