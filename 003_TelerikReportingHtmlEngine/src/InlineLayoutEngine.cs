@@ -157,7 +157,7 @@ namespace Telerik.Reporting.HtmlEngine
                     case Display.ListItem:
 
                         {
-                            ILineManager lineManager = (ILineManager)this;
+                            ILineManager lineManager = this;
                             //If we have something in current line - flush it.
                             if (lineManager.ExistsCurrentLine)
                             {
