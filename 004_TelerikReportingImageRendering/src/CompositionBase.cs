@@ -94,7 +94,7 @@ namespace Telerik.Reporting.ImageRendering
             // The bitmap only carries the DPI and Graphics settings for measurement, so its pixel
             // size does not matter.
             this.bits = new Bitmap(2, 2);
-            this.bits.SetResolution((float)(this.Context.DpiX), (float)(this.Context.DpiY));
+            this.bits.SetResolution(this.Context.DpiX, this.Context.DpiY);
             this.bitsGraphics = Graphics.FromImage(this.bits);
             SetGraphicsProperites(this.bitsGraphics);
         }

@@ -406,14 +406,14 @@ namespace Telerik.Reporting.ImageRendering
                 // Size in mm and resolution in pixels of the reference device give its mm per
                 // pixel; multiplied by 100 this turns the page's pixel size into the 0.01 mm units
                 // GdiCompatible frames use.
-                var dummyHorzSize = GetDeviceCaps(dc, (int) DeviceCapsParams.HORZSIZE);
-                var dummyVertSize = GetDeviceCaps(dc, (int) DeviceCapsParams.VERTSIZE);
+                var dummyHorzSize = GetDeviceCaps(dc, DeviceCapsParams.HORZSIZE);
+                var dummyVertSize = GetDeviceCaps(dc, DeviceCapsParams.VERTSIZE);
 
-                var dummyHorzRes = GetDeviceCaps(dc, (int) DeviceCapsParams.HORZRES);
-                var dummyvertRes = GetDeviceCaps(dc, (int) DeviceCapsParams.VERTRES);
+                var dummyHorzRes = GetDeviceCaps(dc, DeviceCapsParams.HORZRES);
+                var dummyvertRes = GetDeviceCaps(dc, DeviceCapsParams.VERTRES);
 
-                float dTmmX = GetDeviceCaps(dc, (int) DeviceCapsParams.LOGPIXELSX);
-                float dTmmY = GetDeviceCaps(dc, (int) DeviceCapsParams.LOGPIXELSY);
+                float dTmmX = GetDeviceCaps(dc, DeviceCapsParams.LOGPIXELSX);
+                float dTmmY = GetDeviceCaps(dc, DeviceCapsParams.LOGPIXELSY);
 
                 double pw = dTmmX * 0.03937007874/* in to mm ratio*/ * w;
                 double ph = dTmmY * 0.03937007874/* in to mm ratio*/ * h;

@@ -139,7 +139,7 @@ namespace Telerik.Reporting.ImageRendering
         {
             base.Reset();
 
-            if ((object)pdfDocument != null)
+            if (pdfDocument != null)
             {
             }
         }

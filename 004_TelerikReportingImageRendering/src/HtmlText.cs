@@ -28,7 +28,7 @@ namespace Telerik.Reporting.ImageRendering
 		public HtmlText(HtmlTextElement source, RenderingElement parent, IComposition composition)
             : base(source, parent, composition)
         {
-            this.text = (source as HtmlTextElement).Text;
+            this.text = source.Text;
         }
 
         /// <summary>

@@ -44,7 +44,7 @@ namespace Telerik.Reporting.ImageRendering
                 // 0.9999) = 3, giving 600. A width of 400 leaves remainder 0 and stays at 2 pages,
                 // giving 400.
                 int pagesCount = (int)(width / pageWidth) + (int)((((float)width % pageWidth) / width) + 0.9999F);
-                width = (RoundedFloat)((int)(pagesCount) * pageWidth);
+                width = (RoundedFloat)(pagesCount * pageWidth);
             }
             else
             {

@@ -98,7 +98,7 @@ namespace Telerik.Reporting.ImageRendering
         protected override void Render()
         {
             RectangleF renderBounds = (RectangleF)this.Parent.RectangleToAbsolute(this.TextBounds);
-            RectangleF textBoundingRect = (RectangleF)this.TextBoundingRect;
+            RectangleF textBoundingRect = this.TextBoundingRect;
             ITextContainer container = (ITextContainer)this.Parent;
             CanvasBase canvas = this.Composition.Canvas;
 
