@@ -193,7 +193,6 @@ namespace Telerik.Reporting.ImageRendering
         public override string ToString()
         {
             string result = base.ToString();
-            Processing.TableCell sourceCell = (Processing.TableCell)this.Source;
             result = string.Format("[{0}, {1}] ", this.rowIndex, this.colIndex) + result;
             if (this.IsMerged)
                 return result + " MERGED";
