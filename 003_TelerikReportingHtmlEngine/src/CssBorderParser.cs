@@ -76,8 +76,8 @@ namespace Telerik.Reporting.HtmlEngine
 					}
 
 				case 3:
-					Border border2 = ConvertBorder(names[1]);
-					if (border2 == Border.Undefined)
+					Border sideBorder = ConvertBorder(names[1]);
+					if (sideBorder == Border.Undefined)
 					{
 						return;
 					}
@@ -85,15 +85,15 @@ namespace Telerik.Reporting.HtmlEngine
 					switch (names[2])
 					{
 						case "color":
-							ApplyToSpecificBorderColor(value, border2, style);
+							ApplyToSpecificBorderColor(value, sideBorder, style);
 							break;
 
 						case "style":
-							ApplyToSpecificBorderStyle(value, border2, style);
+							ApplyToSpecificBorderStyle(value, sideBorder, style);
 							break;
 
 						case "width":
-							ApplyToSpecificBorderWidth(value, border2, style);
+							ApplyToSpecificBorderWidth(value, sideBorder, style);
 							break;
 					}
 					return;

@@ -209,8 +209,8 @@ namespace Telerik.Reporting.HtmlEngine
 			// becomes an Any item.
 			string pattern = string.Format(@"(?:{0}(?<font>[^{0}]*){0}|(?<any>[^\s{0}]+))\s*", quote);
 
-			MatchCollection values1 = Regex.Matches(multiValue, pattern);
-			foreach (Match m in values1)
+			MatchCollection matches = Regex.Matches(multiValue, pattern);
+			foreach (Match m in matches)
 			{
 				Group g = m.Groups["any"];
 				if (g.Success)
