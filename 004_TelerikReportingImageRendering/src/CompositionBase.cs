@@ -528,11 +528,11 @@ namespace Telerik.Reporting.ImageRendering
                         for (int c = 0; c < this.Context.ColumnCount - 1; c++)
                         {
                             left += this.ColumnWidth;
-                            RoundedFloat righPos = this.Context.MarginTop + this.Context.PageHeaderHeight;
+                            RoundedFloat topPos = this.Context.MarginTop + this.Context.PageHeaderHeight;
                             RoundedFloat bottomPos = this.Context.PageHeight - this.Context.MarginBottom - this.Context.PageFooterHeight;
-                            this.Canvas.DrawLine(marker, left, righPos, left, bottomPos);
+                            this.Canvas.DrawLine(marker, left, topPos, left, bottomPos);
                             left += this.Context.ColumnSpacing;
-                            this.Canvas.DrawLine(marker, left, righPos, left, bottomPos);
+                            this.Canvas.DrawLine(marker, left, topPos, left, bottomPos);
                         }
                     }
                 }

@@ -464,13 +464,13 @@ namespace Telerik.Reporting.ImageRendering
             for (int i = 0; i < this.columns.Count; i++)
             {
                 TableColumn currentColumn = this.columns[i];
-                RoundedFloat currentRight2 = tableLeft + currentColumn.Right;
-                if (currentRight2 > currentRight && calculatedRight > 0)
+                RoundedFloat columnRight = tableLeft + currentColumn.Right;
+                if (columnRight > currentRight && calculatedRight > 0)
                 {
                     this.reservedRight = (float)(currentRight - (tableLeft + calculatedRight));
                     break;
                 }
-                else if (currentLeft <= currentRight2 && currentRight2 <= currentRight)
+                else if (currentLeft <= columnRight && columnRight <= currentRight)
                 {
                     calculatedRight = currentColumn.Right;
                 }
