@@ -321,20 +321,20 @@ namespace Telerik.Reporting.ImageRendering
             return encoderParameters;
         }
 
-        private void SavePageToStream(ImageFormat format, string extention, string mimeType)
+        private void SavePageToStream(ImageFormat format, string extension, string mimeType)
         {
-            outputStream = CreateStream(GetStreamName(), extention, null, mimeType);
+            outputStream = CreateStream(GetStreamName(), extension, null, mimeType);
             if (bitmapFirstPage != null)
             {
                 bitmapFirstPage.Save(outputStream, format);
             }
         }
 
-        private static int MmToPx(double coordinate, float dPi)
+        private static int MmToPx(double coordinate, float dpi)
         {
             // 0.03937007874 is inches per millimetre, so mm × DPI / 25.4 gives pixels, rounded to
             // the nearest integer.
-            return Convert.ToInt32(dPi * 0.03937007874 /* in to mm ratio*/ * coordinate);
+            return Convert.ToInt32(dpi * 0.03937007874 /* in to mm ratio*/ * coordinate);
         }
 
         private static EncoderValue GetTiffCompression(string compression)
@@ -410,18 +410,18 @@ namespace Telerik.Reporting.ImageRendering
                 var dummyVertSize = GetDeviceCaps(dc, DeviceCapsParams.VERTSIZE);
 
                 var dummyHorzRes = GetDeviceCaps(dc, DeviceCapsParams.HORZRES);
-                var dummyvertRes = GetDeviceCaps(dc, DeviceCapsParams.VERTRES);
+                var dummyVertRes = GetDeviceCaps(dc, DeviceCapsParams.VERTRES);
 
-                float dTmmX = GetDeviceCaps(dc, DeviceCapsParams.LOGPIXELSX);
-                float dTmmY = GetDeviceCaps(dc, DeviceCapsParams.LOGPIXELSY);
+                float logPixelsX = GetDeviceCaps(dc, DeviceCapsParams.LOGPIXELSX);
+                float logPixelsY = GetDeviceCaps(dc, DeviceCapsParams.LOGPIXELSY);
 
-                double pw = dTmmX * 0.03937007874/* in to mm ratio*/ * w;
-                double ph = dTmmY * 0.03937007874/* in to mm ratio*/ * h;
+                double pw = logPixelsX * 0.03937007874/* in to mm ratio*/ * w;
+                double ph = logPixelsY * 0.03937007874/* in to mm ratio*/ * h;
 
                 // For 210 mm at 96 logical DPI, pw is 793.7 pixels; on a device reporting 320 mm
                 // for 1280 pixels this gives 793.7 × 320 × 100 / 1280 ≈ 19843 units.
                 float fw = (float) (pw * dummyHorzSize * 100) / dummyHorzRes;
-                float fh = (float) (ph * dummyVertSize * 100) / dummyvertRes;
+                float fh = (float) (ph * dummyVertSize * 100) / dummyVertRes;
 
                 RectangleF result = new RectangleF(0, 0, fw, fh);
 
