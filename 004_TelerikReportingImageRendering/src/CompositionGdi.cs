@@ -423,9 +423,7 @@ namespace Telerik.Reporting.ImageRendering
                 float fw = (float) (pw * dummyHorzSize * 100) / dummyHorzRes;
                 float fh = (float) (ph * dummyVertSize * 100) / dummyVertRes;
 
-                RectangleF result = new RectangleF(0, 0, fw, fh);
-
-                return result;
+                return new RectangleF(0, 0, fw, fh);
             }
             finally
             {
