@@ -13,7 +13,7 @@ namespace Telerik.Reporting.ImageRendering
     /// </summary>
     internal class CanvasPdf : CanvasBase
     {
-        private const float PointsPerMm = 2.8346457f;
+        internal const float PointsPerMm = 2.8346457f;
 
         public CanvasPdf(CompositionPdf composition)
             : base(composition)

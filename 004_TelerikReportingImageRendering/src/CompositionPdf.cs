@@ -128,8 +128,8 @@ namespace Telerik.Reporting.ImageRendering
             {
                 Id = bookmarkID,
                 Page = currentPage,
-                X = point.X * 2.8346457f,
-                Y = currentPage.Height - (point.Y * 2.8346457f),
+                X = point.X * CanvasPdf.PointsPerMm,
+                Y = currentPage.Height - (point.Y * CanvasPdf.PointsPerMm),
             };
 
             bookmarkInfos.Add(bookmarkInfo.Id, bookmarkInfo);
@@ -167,8 +167,8 @@ namespace Telerik.Reporting.ImageRendering
 
             currentPage = pdfDocument.AddPage();
             // Page size in points, e.g. 210 mm × 2.8346457 ≈ 595.3 points.
-            currentPage.Width = (float)(Context.PageWidth * 2.8346457f);
-            currentPage.Height = (float)(Context.PageHeight * 2.8346457f);
+            currentPage.Width = (float)(Context.PageWidth * CanvasPdf.PointsPerMm);
+            currentPage.Height = (float)(Context.PageHeight * CanvasPdf.PointsPerMm);
 
             pdfGraphics = new Pdf.Drawing.PdfGraphics(currentPage, this.BitsGraphics);
         }
