@@ -287,7 +287,7 @@ namespace Telerik.Reporting.ImageRendering
             RoundedFloat previousBottom = 0;
             for (int i = 0; i < this.rows.Count; i++)
             {
-                TableRow s = this.rows[i];
+                TableRow row = this.rows[i];
                 // A row never starts above the previous row's bottom. A cell pushed lower by
                 // pagination pushes the whole row down with it.
                 RoundedFloat top = previousBottom;
@@ -296,9 +296,9 @@ namespace Telerik.Reporting.ImageRendering
                 // MinValue makes the first non-normal cell's offset always win the maximum.
                 RoundedFloat verticalStateOffset = RoundedFloat.MinValue;
 
-                for (int j = 0; j < s.Cells.Count; j++)
+                for (int j = 0; j < row.Cells.Count; j++)
                 {
-                    TableCell cell = s.Cells[j];
+                    TableCell cell = row.Cells[j];
                     if (!cell.IsMerged)
                     {
                         if (cell.Top > top)
@@ -316,13 +316,13 @@ namespace Telerik.Reporting.ImageRendering
                     }
                 }
 
-                s.Top = top;
-                s.Height = height;
+                row.Top = top;
+                row.Height = height;
 
-                previousBottom = s.Bottom;
-                for (int j = 0; j < s.Cells.Count; j++)
+                previousBottom = row.Bottom;
+                for (int j = 0; j < row.Cells.Count; j++)
                 {
-                    TableCell cell = s.Cells[j];
+                    TableCell cell = row.Cells[j];
                     if (!cell.IsMerged && cell.Visible)
                     {
                         if (top > cell.Top)
@@ -381,15 +381,15 @@ namespace Telerik.Reporting.ImageRendering
             RoundedFloat previousRight = 0;
             for (int i = 0; i < this.columns.Count; i++)
             {
-                TableColumn s = this.columns[i];
+                TableColumn column = this.columns[i];
                 RoundedFloat left = previousRight;
                 RoundedFloat width = 0;
                 HorizontalState horizontalState = HorizontalState.Normal;
                 RoundedFloat horizontalStateOffset = RoundedFloat.MinValue;
 
-                for (int j = 0; j < s.Cells.Count; j++)
+                for (int j = 0; j < column.Cells.Count; j++)
                 {
-                    TableCell cell = s.Cells[j];
+                    TableCell cell = column.Cells[j];
                     if (!cell.IsMerged)
                     {
                         if (cell.Left > left)
@@ -405,13 +405,13 @@ namespace Telerik.Reporting.ImageRendering
                     }
                 }
 
-                s.Left = left;
-                s.Width = width;
+                column.Left = left;
+                column.Width = width;
 
-                previousRight = s.Right;
-                for (int j = 0; j < s.Cells.Count; j++)
+                previousRight = column.Right;
+                for (int j = 0; j < column.Cells.Count; j++)
                 {
-                    TableCell cell = s.Cells[j];
+                    TableCell cell = column.Cells[j];
                     if (!cell.IsMerged && cell.Visible)
                     {
                         if (left > cell.Left)
