@@ -100,7 +100,7 @@ namespace Telerik.Reporting.HtmlEngine
 			}
 		}
 
-		#region Apply concrete borance properties
+		#region Apply concrete border properties
 
 		private static void ApplyToSpecificBorderColor(string value, Border border, Drawing.Style style)
 		{
