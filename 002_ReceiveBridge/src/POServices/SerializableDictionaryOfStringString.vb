@@ -139,7 +139,7 @@ Public Class SerializableDictionaryOfStringString
     Public Function ToReverseLookup(Optional ByVal upperCaseKeys As Boolean = False) As ILookup(Of String, String)
         Dim valueArray As String() = If(Values, New String() {})
         Dim keyArray As String() = If(Keys, New String() {})
-        Return valueArray.Select(Function(value, index) New KeyValuePair(Of String, String)(If(upperCaseKeys, value.ToUpperInvariant(), value), keyArray(index))).
+        Return valueArray.Select(Function(value, index) New KeyValuePair(Of String, String)(If(upperCaseKeys, value?.ToUpperInvariant(), value), keyArray(index))).
                  Where(Function(pair) Not String.IsNullOrEmpty(pair.Key)).
                  ToLookup(Function(pair) pair.Key, Function(pair) pair.Value)
     End Function
