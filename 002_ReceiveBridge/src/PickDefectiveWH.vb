@@ -27,6 +27,7 @@ Public Class frmSelectDefectiveWarehouse
 
 
     Private Sub btnOK_Click(sender As Object, e As EventArgs) Handles btnOK.Click
+        If cmbWH.SelectedItem Is Nothing Then Return
         SelectedWH = DirectCast(cmbWH.SelectedItem, ComboBoxItem).WH
 
         DialogResult = System.Windows.Forms.DialogResult.OK

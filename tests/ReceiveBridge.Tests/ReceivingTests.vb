@@ -262,6 +262,11 @@ Public Class ReceivingTests
             End Using
             Assert.Equal(3, Stored(1004).Receives.Single().WarehouseID)
         End Using
+        Using dlg As New frmSelectDefectiveWarehouse(New List(Of POServices.Warehouse))
+            dlg.Show()
+            dlg.btnOK.PerformClick()
+            Assert.Null(dlg.SelectedWH)
+        End Using
     End Sub
 
     <Fact>
