@@ -538,7 +538,7 @@ Partial Public Class frmMainGrid
                   ' Errors from CancelAsync are ignored, and the loop exits at once. What is
                   ' returned is whatever the data field holds at that moment, which is Nothing if
                   ' no result has arrived.
-                  ws.CancelAsync(True)
+                  ps.CancelAsync(chunk)
                Catch
 
                End Try
